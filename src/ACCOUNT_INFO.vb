@@ -19,12 +19,12 @@ Partial Public Class ACCOUNT_INFO
     Friend WithEvents EmailID1Txt As System.Windows.Forms.TextBox
     Friend WithEvents DOBTxt As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents ShortNameTxt As TAMILTXT.Tamiltxt
+    Friend WithEvents ShortNameTxt As renrifen.Tamiltxt
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents TPin As TAMILTXT.Tamiltxt
+    Friend WithEvents TPin As renrifen.Tamiltxt
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents Districttxt As TAMILTXT.Tamiltxt
+    Friend WithEvents Districttxt As renrifen.Tamiltxt
 
     ''' <summary>
     ''' KeyValue has no initializer, so it is Nothing until assigned, unlike PartyID, which starts
