@@ -12,7 +12,7 @@ Partial Module General_Class
                     Dim Dt = New DataTable
                     Dim f As New MULTIPRINT
                     If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        Dt = Get_Datatable("Select VNo From Sales_Header where VNo Like '" & f.PVNo.Text.Replace("'", "''") & "%' and dbo.removechar(VNo) between " & Val(f.PFrom.Text) & " and " & Val(f.PTo.Text))
+                        Dt = Get_Datatable("Select VNo From Sales_Header where VNo Like '" & f.PVNo.Text.Replace("'", "''") & "%' and dbo.removechar(VNo) between " & Val(f.PFrom.Text) & " and " & Val(f.PTo.Text) & "  ORDER BY dbo.removechar(VNo)")
                         If Dt Is Nothing OrElse Dt.Rows.Count = 0 Then
                             MsgBox("Invalid details") : Return False
                         End If
@@ -24,6 +24,7 @@ Partial Module General_Class
                             End Try
                         Next
                         m.Close()
+                        Return True
                     End If
                 End If
             Else
@@ -45,6 +46,7 @@ Partial Module General_Class
 
                         Next
                         m.Close()
+                        Return True
                     End If
                 End If
             End If

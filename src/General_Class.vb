@@ -480,6 +480,7 @@ Partial Module General_Class
                 " and Status=1"
             Dim DialogNo As String = ""
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Ok = True
                 ' The branch relies on the dialog setting AccessibleDescription to "CUI" for CUI
                 ' rows. Anything else is handled as a GUI layout.
                 If .CAccountType.AccessibleDescription = "CUI" Then
@@ -536,5 +537,6 @@ Partial Module General_Class
                 End If
             End If
         End With
+        Return Ok
     End Function
 End Module
