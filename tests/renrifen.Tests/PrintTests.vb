@@ -1,0 +1,127 @@
+Imports System.IO
+' Voucher printing through General_Class onto the PDF printer (cups-pdf): each test prints and
+' reads the text of the PDFs that hold its voucher's number.
+Public Class PrintTests
+    Private Shared ReadOnly Folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+
+    ' Waits for Count new PDFs that hold Text (a few seconds more for any extra one) and returns
+    ' their text in print order.
+    Private Function Printed(ByVal Since As DateTime, ByVal Text As String, ByVal Count As Integer) As List(Of String)
+        Dim Found As New List(Of String)
+        For Wait As Integer = 1 To 130
+            Application.DoEvents()
+            Threading.Thread.Sleep(500)
+            If Found.Count >= Count Then Wait = 124
+            Found.Clear()
+            If Directory.Exists(Folder) Then
+                For Each F As FileInfo In New DirectoryInfo(Folder).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Since).OrderBy(Function(x) x.LastWriteTime)
+                    Dim P As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & F.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim S As String = P.StandardOutput.ReadToEnd()
+                    P.WaitForExit()
+                    If S.Contains(Text) Then Found.Add(S)
+                Next
+            End If
+        Next
+        Return Found
+    End Function
+
+    Private Function Account(ByVal Name As String) As Integer
+        General_Class.Cmd_Execute("INSERT INTO Master_Account (Name, AccountType, ISGroup) VALUES (N'" & Name & "', 3, 0)")
+        Return General_Class.SingleInteger("SELECT MAX(ID) FROM Master_Account WHERE Name=N'" & Name & "'", False)
+    End Function
+
+    Private Function Sale(ByVal VNo As String, ByVal Customer As Integer, ByVal Item As String, ByVal Amount As Decimal) As String
+        General_Class.Cmd_Execute("INSERT INTO Master_Product (Name, IsGroup) VALUES (N'" & Item & "', 0)")
+        Dim Product As Integer = General_Class.SingleInteger("SELECT MAX(ID) FROM Master_Product WHERE Name=N'" & Item & "'", False)
+        General_Class.Cmd_Execute("INSERT INTO Sales_Header (VNo, Date, Account, InvoiceValue) VALUES (N'" & VNo & "', '2026-12-14', " & Customer & ", " & Amount & ")")
+        General_Class.Cmd_Execute("INSERT INTO Sales_Body (VNo, Product, Quantity, NetAmount) VALUES (N'" & VNo & "', " & Product & ", 2, " & Amount & ")")
+        Return VNo
+    End Function
+
+    <Fact>
+    Public Sub Set_PrintInfo_prints_the_cash_voucher_copy_times_and_a_reprint_once()
+        TestDatabase.Ensure()
+        Dim Key As String = "C" & Now.ToString("HHmmssfff")
+        Dim Party As Integer = Account("PARTY " & Key)
+        General_Class.Cmd_Execute("INSERT INTO Cash_Header (Date, Type, VNo, Account, AccountType, NetAmount) VALUES ('2026-12-14', N'CASH', N'" & Key & "', " & Party & ", 1, 750)")
+        General_Class.Cmd_Execute("INSERT INTO Cash_Body (VNo, Date, Type, TowardsVNo, Account, Amount, NetAmount, Comment3) VALUES (N'" & Key & "', '2026-12-14', N'CASH', N'S-77', " & Party & ", 750, 750, N'DEBIT')")
+        General_Class.Cmd_Execute("UPDATE CUI_Page_Settings SET copy=2, Printer=N'Printer1' WHERE BillFor=N'CASH'")
+        Global.renrifen.My.MySettings.Default.PRINTER1 = "PDF"
+
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        General_Class.Set_PrintInfo("CASH", Key, False)
+        Dim Pages = Printed(Since, Key, 2)
+        Assert.Equal(2, Pages.Count)
+        Assert.Contains("CASH VOUCHER", Pages(0))
+        Assert.Contains("PARTY " & Key, Pages(0))
+        Assert.Contains("S-77", Pages(0))
+        Assert.Contains("750", Pages(0))
+
+        Since = Now.AddSeconds(-1)
+        General_Class.Set_PrintInfo("CASH", Key, True)
+        Assert.Equal(1, Printed(Since, Key, 1).Count)
+    End Sub
+
+    <Fact>
+    Public Sub Set_Print_Dialog_Info_prints_the_layout_chosen_in_the_dialog()
+        TestDatabase.Ensure()
+        Dim Key As String = "D" & Now.ToString("HHmmssfff")
+        Sale(Key, Account("BUYER " & Key), "RING " & Key, 1234)
+        ' The CUI SALES layout is the default; the user picks the drawn (GUI) one.
+        Dim First As String = ""
+        TestDatabase.Answer("MASTER_ACCOUNT_TYPES", Sub(F)
+                                                        Dim D As MASTER_ACCOUNT_TYPES = F
+                                                        First = D.CAccountType.AccessibleDescription
+                                                        D.CAccountType.SelectedItem = "GUI_SALES BILL A4"
+                                                        D.OK_Button.PerformClick()
+                                                    End Sub)
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        Assert.True(General_Class.Set_Print_Dialog_Info("SALES", Key))
+        Assert.Equal("CUI", First)
+        Dim Pages = Printed(Since, Key, 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains("SALES BILL A4", Pages(0))
+        Assert.Contains("BUYER " & Key, Pages(0))
+        Assert.Contains("RING " & Key, Pages(0))
+    End Sub
+
+    <Fact>
+    Public Sub Multi_Print_prints_the_range_of_sales_bills_in_number_order()
+        TestDatabase.Ensure()
+        Dim Prefix As String = "M" & Now.ToString("HHmmss") & "-"
+        Dim Buyer As Integer = Account("MULTI " & Prefix)
+        Sale(Prefix & "12", Buyer, "CHAIN " & Prefix, 300)
+        Sale(Prefix & "11", Buyer, "BANGLE " & Prefix, 200)
+        Sale(Prefix & "13", Buyer, "COIN " & Prefix, 400)
+        TestDatabase.Answer("MASTER_ACCOUNT_TYPES", Sub(F)
+                                                        TestDatabase.Answer("MULTIPRINT", Sub(M)
+                                                                                              Dim P As MULTIPRINT = M
+                                                                                              P.PVNo.Text = Prefix
+                                                                                              P.PFrom.Text = Mid(Prefix, 2, 6) & "11"
+                                                                                              P.PTo.Text = Mid(Prefix, 2, 6) & "12"
+                                                                                              P.OK_Button.PerformClick()
+                                                                                          End Sub)
+                                                        CType(F, MASTER_ACCOUNT_TYPES).OK_Button.PerformClick()
+                                                    End Sub)
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        Dim Menu As ToolStripMenuItem = TestDatabase.Main.MenuStrip1.Items.Cast(Of ToolStripMenuItem).First(Function(m) m.Text = "Sales")
+        Menu.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "Multi Print").PerformClick()
+        Dim Pages = Printed(Since, Prefix, 2)
+        Assert.Equal(2, Pages.Count)
+        Assert.Contains("BANGLE " & Prefix, Pages(0))
+        Assert.Contains("CHAIN " & Prefix, Pages(1))
+    End Sub
+
+    <Fact>
+    Public Sub Report_calls_give_the_text_and_the_preview_tab()
+        TestDatabase.Ensure()
+        Dim Key As String = "R" & Now.ToString("HHmmssfff")
+        Sale(Key, Account("GUEST " & Key), "CUP " & Key, 55)
+        Dim Info As String = General_Class.Set_Print_CUIReportInfo("SALES BILL", Key, True)
+        Assert.Contains("Customer    : GUEST " & Key, Info)
+        Assert.Contains("CUP " & Key, Info)
+
+        General_Class.Set_Print_GUIReportInfo("SALES BILL A4", Key, True, "R1", "BILL " & Key)
+        Assert.Contains(TestDatabase.Main.MDITAB.TabPages.Cast(Of TabPage), Function(t) t.Text = "BILL " & Key)
+    End Sub
+End Class
