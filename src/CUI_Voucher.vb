@@ -64,16 +64,24 @@ Public Class CUI_Voucher
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim M As RectangleF = Margins_In_Points(e)
         Using F As New Font(FontFamily.GenericMonospace, 9)
-            Dim Y As Single = e.MarginBounds.Top
-            While LineNo < Lines.Count AndAlso Y + F.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
-                e.Graphics.DrawString(Lines(LineNo), F, Brushes.Black, e.MarginBounds.Left, Y)
+            Dim Y As Single = M.Top
+            While LineNo < Lines.Count AndAlso Y + F.GetHeight(e.Graphics) <= M.Bottom
+                e.Graphics.DrawString(Lines(LineNo), F, Brushes.Black, M.Left, Y)
                 Y += F.GetHeight(e.Graphics)
                 LineNo += 1
             End While
         End Using
         e.HasMorePages = LineNo < Lines.Count
     End Sub
+
+    ' Pages are drawn in points (the margins come in hundredths of an inch), the unit in which
+    ' text and lines also keep their places on Mono's printing.
+    Friend Shared Function Margins_In_Points(ByVal e As PrintPageEventArgs) As RectangleF
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Return New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+    End Function
 
     ' Runs a layout query with the voucher number as @VNo.
     Friend Shared Function Voucher_Table(ByVal Qry As String, ByVal VNo As Object) As DataTable

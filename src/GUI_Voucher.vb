@@ -34,7 +34,7 @@ Public Class GUI_Voucher
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim G As Graphics = e.Graphics
-        Dim M As Rectangle = e.MarginBounds
+        Dim M As RectangleF = CUI_Voucher.Margins_In_Points(e)
         Using F As New Font(FontFamily.GenericSansSerif, 9), B As New Font(FontFamily.GenericSansSerif, 9, FontStyle.Bold), T As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)
             Dim H As Single = F.GetHeight(G) + 2
             Dim Y As Single = M.Top
@@ -45,7 +45,7 @@ Public Class GUI_Voucher
                 For Each R As DataRow In Header.Rows
                     For Each C As DataColumn In Header.Columns
                         G.DrawString(C.ColumnName, B, Brushes.Black, M.Left, Y)
-                        G.DrawString(R(C).ToString, F, Brushes.Black, M.Left + M.Width \ 4, Y)
+                        G.DrawString(R(C).ToString, F, Brushes.Black, M.Left + M.Width / 4, Y)
                         Y += H
                     Next
                 Next
