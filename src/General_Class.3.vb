@@ -66,7 +66,7 @@ Partial Module General_Class
             Cmd_Execute("ALTER TABLE HOLD_BODY ADD Cess Int NULL,Cessamount Decimal(15,2)")
             Cmd_Execute("ALTER TABLE EDIT_BODY ADD Cess Int NULL,Cessamount Decimal(15,2)")
         End If
-        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='Cash_Body' AND COLUMN_NAME = 'Canvas'", False) = 0 Then
+        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='Cash_Body' AND COLUMN_NAME = 'GoldGain'", False) = 0 Then
             ' GoldGain keeps three decimals, as Chitreceipt.GoldGain does. The chit tables that
             ' follow are created under the same marker check.
             Cmd_Execute("Alter Table Cash_Body Add GoldGain Decimal(15,3) Null,ChitReceiptID BigInt Null,ChitGroupID BigInt Null,ChitMemberID BigInt Null")
@@ -269,7 +269,7 @@ Partial Module General_Class
         End If
 
         If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='Sales_Body' AND COLUMN_NAME = 'TaxRate'", False) = 0 Then
-            Cmd_Execute("Alter Table Internalconsumption_body Add Taxable as Decimal(18,3) Null ,TaxRate Decimal(18,3) Null")
+            Cmd_Execute("Alter Table Internalconsumption_body Add Taxable Decimal(18,3) Null ,TaxRate Decimal(18,3) Null")
             Cmd_Execute("Alter Table Sales_Body Add TaxRate Decimal(18,3) Null")
             Cmd_Execute("Alter Table SalesReturn_Body Add TaxRate Decimal(18,3) Null")
             Cmd_Execute("Alter Table SalesOrder_Body Add TaxRate Decimal(18,3) Null")
@@ -506,10 +506,10 @@ Partial Module General_Class
         If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelRoomBooking_Body' AND COLUMN_NAME = 'ExpRate'", False) = 0 Then
             Cmd_Execute("Alter Table HotelRoomBooking_Body Add ExpRate BigInt Null")
         End If
-        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelBooking_Body' AND COLUMN_NAME = 'Plan'", False) = 0 Then
+        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelBooking_Body' AND COLUMN_NAME = 'FoodPlan'", False) = 0 Then
             Cmd_Execute("Alter Table HotelBooking_Body Add FoodPlan NVarchar(50) Null")
         End If
-        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelRoomBlock_Body' AND COLUMN_NAME = 'datetime'", False) = 0 Then
+        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelRoomBlock_Body' AND COLUMN_NAME = 'StartTime'", False) = 0 Then
             Cmd_Execute("CREATE TABLE [dbo].[HotelRoomBlock_Body](" &
             "	[ID] [bigint] IDENTITY(1,1) NOT NULL," &
             "	[StartTime] [datetime] NULL," &
@@ -832,7 +832,7 @@ Partial Module General_Class
             Cmd_Execute("ALTER TABLE Purchasereturn_Body ADD [DiffGain] Decimal(15,2) NULL")
         End If
 
-        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='PURCHASE_BODY' AND COLUMN_NAME = 'C2000'", False) = 0 Then
+        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='DAYCASH_CLEAR' AND COLUMN_NAME = 'C2000'", False) = 0 Then
             Cmd_Execute("ALTER TABLE DAYCASH_CLEAR ADD [O2000] BIGINT NULL,[C2000] BIGINT NULL")
         End If
         If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='Staffincrement_Body' AND COLUMN_NAME = 'Account'", False) = 0 Then
