@@ -7,12 +7,12 @@ Partial Module General_Class
     Public Sub View_Updates()
         ' Balancevoucher: the bills of every party and what has been paid against them, one row
         ' per bill and one per payment. Bill clear sums it by Mode, VNo and Account and lists
-        ' the groups whose Balance is not 0. A sale is owed by the customer (DEBIT) and a
-        ' purchase to the supplier (CREDIT); their returns run the other way. A payment is a
-        ' Cash_Body row whose TowardsVNo names the bill and whose Comment3 holds the bill's
-        ' Mode; bill clear saves the party in Account for DEBIT and in Contra for CREDIT.
-        ' Example: sale S-1 of 1000 and a receipt of 400 towards it give InvoiceValue 1000,
-        ' Paid 400, Balance 600.
+        ' the groups whose Balance is not 0. A sale is owed by the customer and a purchase
+        ' return by the supplier (DEBIT); a purchase is owed to the supplier and a sales return
+        ' to the customer (CREDIT). A payment is a Cash_Body row whose TowardsVNo names the bill
+        ' and whose Comment3 holds the bill's Mode; bill clear saves the party in Account for
+        ' DEBIT and in Contra for CREDIT. Balance is InvoiceValue less Paid. Example: sale S-1
+        ' of 1000 and a receipt of 400 towards it give InvoiceValue 1000, Paid 400, Balance 600.
         Make_View("Balancevoucher",
             "CREATE VIEW Balancevoucher AS " &
             "SELECT CAST('DEBIT' AS NVarchar(20)) AS Mode,VNo,Account,Date,CAST(ISNULL(InvoiceValue,0) AS Decimal(18,3)) AS InvoiceValue,CAST(0 AS Decimal(18,3)) AS Paid,CAST(ISNULL(InvoiceValue,0) AS Decimal(18,3)) AS Balance FROM Sales_Header " &

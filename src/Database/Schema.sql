@@ -28,13 +28,6 @@
 -- bigint IDENTITY where the program inserts rows without an ID. Dates are written by the
 -- program as 'MM/dd/yyyy' text, so the login's date format must be mdy (us_english).
 
-CREATE TABLE dbo.Master_Company(
-    ID int NOT NULL PRIMARY KEY,
-    Name nvarchar(200) NULL,
-    Enddate date NULL
-)
-GO
-
 CREATE TABLE dbo.Master_User(
     ID bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     UserName nvarchar(50) NOT NULL,
@@ -885,11 +878,19 @@ BEGIN
 END
 GO
 
--- The company row the start reads (CompanyName.Tag = its ID; Update_Database reads id=1).
-INSERT INTO dbo.Master_Company (ID, Name, Enddate) VALUES (1, N'COMPANY', NULL)
-GO
-
 -- The first user, to log in and change the password. Passwords are kept in upper case:
 -- the admin check in bill clear compares Password with the typed text upper-cased.
 INSERT INTO dbo.Master_User (UserName, Password, UserType, Status) VALUES (N'ADMIN', N'ADMIN', N'ADMIN', 1)
+GO
+
+-- Master_Company comes last: the start takes a database that has it as already set up.
+CREATE TABLE dbo.Master_Company(
+    ID int NOT NULL PRIMARY KEY,
+    Name nvarchar(200) NULL,
+    Enddate date NULL
+)
+GO
+
+-- The company row the start reads (CompanyName.Tag = its ID; Update_Database reads id=1).
+INSERT INTO dbo.Master_Company (ID, Name, Enddate) VALUES (1, N'COMPANY', NULL)
 GO
