@@ -585,7 +585,7 @@ Partial Module General_Class
 
 
             End If
-            Cmd_Execute(Val3)
+            If Val3 <> "" Then Cmd_Execute(Val3)
 
             ' INSERT ... SELECT without a column list maps values by position to Menu_Settings'
             ' columns, and the aliases play no part in the matching. The value order must follow
