@@ -8,7 +8,7 @@ Public Class frmGROUP
 
     End Sub
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_New.Click
         DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
@@ -43,7 +43,7 @@ Public Class frmGROUP
     End Sub
     Public Function CheckTime(ByVal Ttime As String) As Boolean
         Dim strsplit() As String = Ttime.Split(":")
-        If Val(strsplit(1)) > 12 Or Val(strsplit(2)) > 60 Then
+        If Val(strsplit(1)) > 12 Or Val(strsplit(2)) > 59 Then
             Return False
         Else
             Return True
@@ -84,7 +84,7 @@ Public Class frmGROUP
                 Success = General_Class.Cmd_Execute("Insert Into ChitGroup(Name,Months,Amount,Status,Date,Time,Type,Due,Scheme)Values('" & TName.Text & "','" & Val(TMonth.Text) & "','" & Val(TAmount.Text) & "','" & Val(Stat) & "','" & Format(TDate.Value, "MM/dd/yyyy") & "','" & TTime.Text & "','(11+1) Gold','" & (Val(TAmount.Text) / Val(TMonth.Text)) & "','" & Schemecmb.Text & "')")
                 If Success = True Then
                     ID = General_Class.SingleInteger("Select ID from ChitGroup Where Name='" & TName.Text & "'", False)
-
+                    ChitGenerate(Val(TMonth.Text))
                     DialogResult = Windows.Forms.DialogResult.OK
                 End If
             Else
@@ -98,6 +98,7 @@ Public Class frmGROUP
         End Try
     End Sub
     Public Sub DropGenerate()
+        General_Class.Cmd_Execute("Delete from Chitreceipt Where ChitGroup='" & ID & "'")
         General_Class.Cmd_Execute("Delete from ChitPayment Where ChitGroup='" & ID & "'")
         General_Class.Cmd_Execute("Delete from Chitmembers Where ChitGroup='" & ID & "'")
         General_Class.Cmd_Execute("Delete from ChitGroup Where ID='" & ID & "'")
@@ -149,7 +150,7 @@ Public Class frmGROUP
 
     Private Sub BTN_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Delete.Click
         If MsgBox("Confirm to Delete this Chit?", MsgBoxStyle.YesNo + MsgBoxStyle.OkOnly, Nothing) = MsgBoxResult.Yes Then
-            General_Class.Cmd_Execute("delete from chitgroup where id='" & Val(TName.Tag) & "'")
+            DropGenerate()
 
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()

@@ -59,17 +59,14 @@ Public Class frmGROUPMEMBER
                 GetData(ID)
             End If
         ElseIf DGV.Columns(e.ColumnIndex).Name = Status.Name Then
-            ' Only a cell reading exactly "c" (any case) becomes CLOSED; every other value,
-            ' including "CLOSED", is written back as ACTIVE.
-            If DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.ToLower = "c" Then
+            ' A cell starting with "c" (any case), "CLOSED" too, stays CLOSED; every other value
+            ' is written back as ACTIVE.
+            If DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.ToLower.StartsWith("c") Then
                 DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "CLOSED"
             Else
                 DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "ACTIVE"
             End If
             Cmd_Execute("Update  Chitmembers SEt Status='" & DGV.Rows(e.RowIndex).Cells(Status.Name).Value & "' Where ID='" & Val(DGV.Rows(e.RowIndex).Tag) & "'")
-        ElseIf DGV.Columns(e.ColumnIndex).Name = CashBack.Name Then
-            ' Val turns non-numeric text into a number, e.g. "12x" saves 12 and "x" saves 0.
-            Cmd_Execute("Update  Chitmembers SEt CashBack='" & Val(DGV.Rows(e.RowIndex).Cells(CashBack.Name).Value) & "' Where ID='" & Val(DGV.Rows(e.RowIndex).Tag) & "'")
         End If
     End Sub
 
@@ -114,13 +111,16 @@ Public Class frmGROUPMEMBER
 
     Private Sub DGV_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellEndEdit
         If DGV.Columns(e.ColumnIndex).Name = Status.Name Then
-            ' Unlike a click, any typed text starting with "c" counts as CLOSED.
+            ' As on a click, any typed text starting with "c" counts as CLOSED.
             If DGV.Rows(e.RowIndex).Cells(Status.Name).Value.ToString.ToLower.StartsWith("c") Then
                 DGV.Rows(e.RowIndex).Cells(Status.Name).Value = "CLOSED"
             Else
                 DGV.Rows(e.RowIndex).Cells(Status.Name).Value = "ACTIVE"
             End If
             Cmd_Execute("Update  Chitmembers SEt STATUS='" & DGV.Rows(e.RowIndex).Cells(Status.Name).Value & "' Where ID='" & Val(DGV.Rows(e.RowIndex).Tag) & "'")
+        ElseIf DGV.Columns(e.ColumnIndex).Name = CashBack.Name Then
+            ' Val turns non-numeric text into a number, e.g. "12x" saves 12 and "x" saves 0.
+            Cmd_Execute("Update  Chitmembers SEt CashBack='" & Val(DGV.Rows(e.RowIndex).Cells(CashBack.Name).Value) & "' Where ID='" & Val(DGV.Rows(e.RowIndex).Tag) & "'")
         End If
     End Sub
 End Class
