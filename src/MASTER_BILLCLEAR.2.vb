@@ -150,10 +150,10 @@ Partial Public Class MASTER_BILLCLEAR
                     ' vouchers get none.
                     If VoucherNo.StartsWith("PI-") Then
                         PGrid.Rows(i).Cells(COMMENT2.Name).Value = SingleString("select 'Date:'+ refdate+', VNo:'++refvno+'Inv:'+Convert(NVarchar(20),ESTIMATEVALUE) from purchase_header Where VNo='" & VoucherLiteral & "'")
-                        PGrid.Rows(i).HeaderCell.Value = SingleInteger("select IsNull(Remarks5,'') as Type from purchase_header Where VNo='" & VoucherLiteral & "'", False).ToString
+                        PGrid.Rows(i).HeaderCell.Value = SingleString("select IsNull(Remarks5,'') as Type from purchase_header Where VNo='" & VoucherLiteral & "'")
                     ElseIf Not VoucherNo.StartsWith("PI-") And Not VoucherNo.StartsWith("CB") And Not VoucherNo.StartsWith("DB") Then
                         PGrid.Rows(i).Cells(COMMENT2.Name).Value = SingleString("select 'Date:'+ Convert(nvarchar(20),date,3)+', VNo:'+vno+'Inv:'+Convert(NVarchar(20),INVOICEVALUE) from SALES_header Where VNo='" & VoucherLiteral & "'")
-                        PGrid.Rows(i).HeaderCell.Value = SingleInteger("select IsNull(Remarks5,'') as Type from Sales_header Where VNo='" & VoucherLiteral & "'", False).ToString
+                        PGrid.Rows(i).HeaderCell.Value = SingleString("select IsNull(Remarks5,'') as Type from Sales_header Where VNo='" & VoucherLiteral & "'")
                     End If
                 End If
 

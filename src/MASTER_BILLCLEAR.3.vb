@@ -17,10 +17,10 @@ Partial Public Class MASTER_BILLCLEAR
             PGrid.Rows.Add()
             TVNo.Text = DT.Rows(ROWCNT)("VNo")
             TDate.Text = Format(CDate(DT.Rows(0)("Date")), "dd/MM/yyyy")
-            DateValue = Format(CDate(DT.Rows(0)("Date")), "MM/dd/yyyy")
+            DateValue = CDate(DT.Rows(0)("Date"))
             Try
                 BTNPostDate.Text = Format(CDate(DT.Rows(0)("PostDate")), "dd/MM/yyyy")
-                PostDateValue = Format(CDate(DT.Rows(0)("PostDate")), "MM/dd/yyyy")
+                PostDateValue = CDate(DT.Rows(0)("PostDate"))
             Catch ex As Exception
 
             End Try

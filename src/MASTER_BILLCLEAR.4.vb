@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices.Marshal
 Partial Public Class MASTER_BILLCLEAR
     Inherits System.Windows.Forms.Form
 
-    Private Sub BTNSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs, Optional ByVal PRINT As String = "")
+    Private Sub BTNSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs, Optional ByVal PRINT As String = "") Handles BTNSave.Click
 
 
         Dim TAC As String
@@ -104,8 +104,10 @@ Sub Template()
     If MAINFORM.Usertype.Text <> "ADMIN" Then
         If MAINFORM.GENERAL_OPTIONS_1("DISABLE_SEARCH_EXCEPT_ADMIN") = 1 Then BTNSearch.Enabled = False
     End If
+    ' Without a saved template for this SalesType the designer's layout stays; Template saves it.
+    Dim HasTemplate As Boolean = SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & SalesType.Text & "'", False) <> 0
     For c = 0 To PGrid.ColumnCount - 1
-        PGrid.Columns(c).Visible = False
+        If HasTemplate Then PGrid.Columns(c).Visible = False
 
     Next
     Dim dt_grid, st_grid As New DataTable
@@ -196,7 +198,7 @@ End Sub
             NE1 = Val(VL)
             For i As Integer = 0 To PGrid.RowCount - 1
                 NE2 = Val(PGrid.Rows(i).Cells("BALANCE").Tag)
-                If NE2 <> 0 Then
+                If NE2 > 0 Then
                     If Val(NE2) >= NE1 Then  ' -------------AMOUNT CHECKING AND NET AMOUNT VALUE PLACING
                         PGrid.Rows(i).Cells("NETAMOUNT").Value = (NE1)
                         PGrid.Rows(i).Cells("COMMENT1").Value = DESC
@@ -235,7 +237,7 @@ End Sub
             SF.AccessibleName = (SalesType.Text)
             SF.AccessibleDescription = " And Date='" & Format(DateValue, "MM/dd/yyyy") & "'"
             If SF.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Call Set_PrintInfo(SalesType.Text, TVNo.Text, False)
+                Call Set_PrintInfo(SalesType.Text, SF.SEARCHTXT.Text, True)
             End If
         End Using
     End Sub
