@@ -9,21 +9,20 @@ Partial Class MAINFORM
     ' supplier), SalesType.Text is the voucher Type, template and print name (CASH offers the
     ' cash accounts, AccountType 1, as contra) and SalesType.Tag the AccountType list of the
     ' default contra account.
-    Private Sub Open_CustomerBillClear(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub Open_CustomerBillClear(ByVal sender As Object, ByVal e As EventArgs)
         Open_BillClear("DEBITNOTE_BILLS")
     End Sub
-    Private Sub Open_SupplierBillClear(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub Open_SupplierBillClear(ByVal sender As Object, ByVal e As EventArgs)
         Open_BillClear("CREDITNOTE_BILLS")
     End Sub
-    Friend Function Open_BillClear(ByVal Kind As String) As MASTER_BILLCLEAR
+    Private Sub Open_BillClear(ByVal Kind As String)
         Dim F As New MASTER_BILLCLEAR
         F.Text = Kind
         F.SalesType.Text = "CASH"
         F.SalesType.Tag = "1"
         MDITAB.TabPages.Add(F)
-        Return F
-    End Function
-    Private Sub Open_StockValue(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+    Friend Sub Open_StockValue(ByVal sender As Object, ByVal e As EventArgs)
         MDITAB.TabPages.Add(New LINECASH_POSTINGS)
     End Sub
 End Class
