@@ -322,7 +322,11 @@ CREATE TABLE dbo.CUI_Page_Settings(
     SetDefault int NULL,
     copy int NULL,
     printtype nvarchar(50) NULL,
-    Status int NULL
+    Status int NULL,
+    Printer nvarchar(100) NULL,
+    Width int NULL,
+    HeaderQuery nvarchar(max) NULL,
+    BodyQuery nvarchar(max) NULL
 )
 GO
 
@@ -333,7 +337,10 @@ CREATE TABLE dbo.GUI_Page_Settings(
     SetDefault int NULL,
     copy int NULL,
     printtype nvarchar(50) NULL,
-    Status int NULL
+    Status int NULL,
+    Printer nvarchar(100) NULL,
+    HeaderQuery nvarchar(max) NULL,
+    BodyQuery nvarchar(max) NULL
 )
 GO
 
@@ -890,6 +897,51 @@ CREATE TABLE dbo.Master_Company(
     Enddate date NULL
 )
 GO
+
+-- ===== Print layouts (issue 11, branch print) =====
+-- A layout row says what its voucher prints: HeaderQuery (one "name : value" line per column)
+-- and BodyQuery (a table of its rows), both taking the voucher number as @VNo. Printer is a
+-- printer name or Printer1-5 (General_Class.Get_Printer); NULL prints on the default printer.
+-- Width is the line width in characters of a text (CUI) layout.
+-- One default layout for each BillFor the program prints.
+INSERT INTO dbo.GUI_Page_Settings (BillName, BillFor, SetDefault, copy, printtype, Status, HeaderQuery, BodyQuery) VALUES
+(N'HOTEL BOOKING', N'HOTELBOOK', 1, 1, N'print', 1,
+ N'SELECT H.VNo AS [Booking No], CONVERT(nvarchar(10), H.Date, 103) AS [Date], A.Name AS Guest, A.Phone1 AS Phone, H.Adult AS Adults, H.Child AS Children, H.Advance FROM HotelBooking_Body H LEFT JOIN Master_Account A ON A.ID = H.AccountID WHERE H.ID = @VNo',
+ N'SELECT M.RoomNo AS Room, M.Type, R.Days, R.Rate FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo WHERE R.VNo = @VNo'),
+(N'HOTEL CHECK IN', N'HOTELCHECKIN', 1, 1, N'print', 1,
+ N'SELECT H.VNo AS [Booking No], A.Name AS Guest, A.Phone1 AS Phone, CONVERT(nvarchar(20), H.CheckInTime, 120) AS [Check In], H.Adult AS Adults, H.Child AS Children, H.Advance FROM HotelBooking_Body H LEFT JOIN Master_Account A ON A.ID = H.AccountID WHERE H.ID = @VNo',
+ N'SELECT M.RoomNo AS Room, M.Type, R.Days, R.Rate FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo WHERE R.VNo = @VNo'),
+(N'HOTEL BILL', N'HOTELCHECKOUT', 1, 1, N'print', 1,
+ N'SELECT H.G_VNo AS [Invoice No], H.VNo AS [Booking No], A.Name AS Guest, CONVERT(nvarchar(20), H.CheckInTime, 120) AS [Check In], CONVERT(nvarchar(20), H.CheckoutTime, 120) AS [Check Out], H.Expenses, H.Advance, H.NetAmount AS [Net Amount], H.Balance FROM HotelBooking_Body H LEFT JOIN Master_Account A ON A.ID = H.AccountID WHERE H.ID = @VNo',
+ N'SELECT M.RoomNo AS Room, R.Days, R.Rate, R.Gst, R.Amount FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo WHERE R.VNo = @VNo'),
+(N'SALES BILL A4', N'SALES', 0, 1, N'print', 1,
+ N'SELECT H.VNo AS [Bill No], CONVERT(nvarchar(10), H.Date, 103) AS [Date], A.Name AS Customer, H.InvoiceValue AS [Bill Amount] FROM Sales_Header H LEFT JOIN Master_Account A ON A.ID = H.Account WHERE H.VNo = @VNo',
+ N'SELECT P.Name AS Item, B.Quantity AS Qty, B.TaxAmount AS Tax, B.NetAmount AS Amount FROM Sales_Body B LEFT JOIN Master_Product P ON P.ID = B.Product WHERE B.VNo = @VNo ORDER BY B.ID')
+GO
+INSERT INTO dbo.CUI_Page_Settings (BillName, BillFor, SetDefault, copy, printtype, Status, Width, HeaderQuery, BodyQuery) VALUES
+(N'SALES BILL', N'SALES', 1, 1, N'print', 1, 40,
+ N'SELECT H.VNo AS [Bill No], CONVERT(nvarchar(10), H.Date, 103) AS [Date], A.Name AS Customer, H.InvoiceValue AS [Bill Amount] FROM Sales_Header H LEFT JOIN Master_Account A ON A.ID = H.Account WHERE H.VNo = @VNo',
+ N'SELECT P.Name AS Item, B.Quantity AS Qty, B.NetAmount AS Amount FROM Sales_Body B LEFT JOIN Master_Product P ON P.ID = B.Product WHERE B.VNo = @VNo ORDER BY B.ID'),
+(N'CASH VOUCHER', N'CASH', 1, 1, N'print', 1, 48,
+ N'SELECT H.VNo AS [Voucher No], CONVERT(nvarchar(10), H.Date, 103) AS [Date], A.Name AS Account, C.Name AS Cash, H.NetAmount AS Amount FROM Cash_Header H LEFT JOIN Master_Account A ON A.ID = H.Account LEFT JOIN Master_Account C ON C.ID = H.Contra WHERE H.VNo = @VNo',
+ N'SELECT TowardsVNo AS [Bill No], Comment3 AS Mode, Comment1 AS Remarks, NetAmount AS Amount FROM Cash_Body WHERE VNo = @VNo ORDER BY ID'),
+(N'BANK VOUCHER', N'BANK', 1, 1, N'print', 1, 48,
+ N'SELECT H.VNo AS [Voucher No], CONVERT(nvarchar(10), H.Date, 103) AS [Date], A.Name AS Account, C.Name AS Bank, H.NetAmount AS Amount FROM Cash_Header H LEFT JOIN Master_Account A ON A.ID = H.Account LEFT JOIN Master_Account C ON C.ID = H.Contra WHERE H.VNo = @VNo',
+ N'SELECT TowardsVNo AS [Bill No], Comment3 AS Mode, ChequeNo AS Cheque, NetAmount AS Amount FROM Cash_Body WHERE VNo = @VNo ORDER BY ID'),
+(N'ORDER FORM', N'ORDERFORM', 1, 1, N'print', 1, 48,
+ N'SELECT Name AS Supplier, Phone1 AS Phone, CONVERT(nvarchar(10), GETDATE(), 103) AS [Date] FROM Master_Account WHERE ID = @VNo',
+ N'SELECT Name AS Item, Unit, OrderQty AS Qty FROM Master_Product WHERE Supplier = @VNo AND IsGroup = 0 AND ISNULL(OrderQty, 0) > 0 ORDER BY Parent, Name'),
+(N'PRODUCT GROUP', N'PRODUCTGROUPPRINT', 1, 1, N'print', 1, 48,
+ N'SELECT @VNo AS [Group]',
+ N'SELECT Name AS Item, Quantity AS Stock, MRP FROM Master_Product WHERE Parent = @VNo AND IsGroup = 0 ORDER BY Name'),
+(N'LABEL 4 INCH', N'LABEL4INCH', 1, 1, N'print', 1, 40, NULL,
+ N'SELECT P.Name AS Item, B.BatchNo AS Batch, B.MRP FROM Master_BatchList B JOIN Master_Product P ON P.ID = B.Product WHERE ISNULL(P.PrintLabel, 0) = 1 AND ISNULL(B.StopSales, 0) = 0 ORDER BY P.Name'),
+(N'LABEL 5 INCH', N'LABEL5INCH', 1, 1, N'print', 1, 50, NULL,
+ N'SELECT P.Name AS Item, B.BatchNo AS Batch, B.MRP, B.SalesRate AS Rate FROM Master_BatchList B JOIN Master_Product P ON P.ID = B.Product WHERE ISNULL(P.PrintLabel, 0) = 1 AND ISNULL(B.StopSales, 0) = 0 ORDER BY P.Name'),
+(N'LABEL 8 INCH', N'LABEL8INCH', 1, 1, N'print', 1, 80, NULL,
+ N'SELECT P.Name AS Item, P.BarCode AS Barcode, B.BatchNo AS Batch, B.MRP, B.SalesRate AS Rate FROM Master_BatchList B JOIN Master_Product P ON P.ID = B.Product WHERE ISNULL(P.PrintLabel, 0) = 1 AND ISNULL(B.StopSales, 0) = 0 ORDER BY P.Name')
+GO
+-- ===== end of print layouts =====
 
 -- The company row the start reads (CompanyName.Tag = its ID; Update_Database reads id=1).
 INSERT INTO dbo.Master_Company (ID, Name, Enddate) VALUES (1, N'COMPANY', NULL)
