@@ -18,6 +18,35 @@ Public Module TestDatabase
         Started = True
     End Sub
 
+    ' A logged-in admin, with the main window shown so the forms in its tabs load.
+    Public Sub Ready()
+        Ensure()
+        If Not Main.Visible Then
+            Answer("LOGINFORM", Sub(F)
+                                    Dim L As LOGINFORM = F
+                                    L.TUserName.Text = "ADMIN" : L.TPassword.Text = "ADMIN"
+                                    L.OK_Button.PerformClick()
+                                End Sub)
+            Main.Show()
+        End If
+        Main.Username.Tag = 1
+        Main.Usertype.Text = "ADMIN"
+    End Sub
+
+    Public Function Unique(ByVal Prefix As String) As String
+        Return Prefix & (DateTime.Now.Ticks Mod 10000000000L).ToString
+    End Function
+
+    Public Sub Exec(ByVal Sql As String)
+        Assert.True(General_Class.Cmd_Execute(Sql), Sql)
+    End Sub
+
+    ' Clicks the entry Item of the main window's menu MenuText.
+    Public Sub MenuClick(ByVal MenuText As String, ByVal Item As String)
+        Dim Menu As ToolStripMenuItem = Main.MenuStrip1.Items.Cast(Of ToolStripMenuItem).First(Function(M) M.Text = MenuText)
+        Menu.DropDownItems.Cast(Of ToolStripItem).First(Function(I) I.Text = Item).PerformClick()
+    End Sub
+
     ' Answers the next modal dialog or message box: finds the open form whose type name is
     ' FormName (or any form but MAINFORM when it is "") and hands it to Answer on the UI thread.
     Public Sub Answer(ByVal FormName As String, ByVal AnswerIt As Action(Of Form))
