@@ -1,0 +1,65 @@
+' Brings the test database up once per run, the way MAINFORM starts the program: schema on an
+' empty database, Update_Database, options. RENRIFEN_TEST_CONNECTION overrides the connection.
+Public Module TestDatabase
+    Private Started As Boolean
+
+    ' The program's default instance of its main window, the one its forms read.
+    Public ReadOnly Property Main() As MAINFORM
+        Get
+            Return Global.renrifen.My.MyProject.Forms.MAINFORM
+        End Get
+    End Property
+
+    Public Sub Ensure()
+        If Started Then Exit Sub
+        Dim Override As String = Environment.GetEnvironmentVariable("RENRIFEN_TEST_CONNECTION")
+        If Not String.IsNullOrEmpty(Override) Then Global.renrifen.My.MySettings.Default.ConnectionString = Override
+        Assert.True(Main.Start_Database(), "the database did not start")
+        Started = True
+    End Sub
+
+    ' A logged-in admin, with the main window shown so the forms in its tabs load.
+    Public Sub Ready()
+        Ensure()
+        If Not Main.Visible Then
+            Answer("LOGINFORM", Sub(F)
+                                    Dim L As LOGINFORM = F
+                                    L.TUserName.Text = "ADMIN" : L.TPassword.Text = "ADMIN"
+                                    L.OK_Button.PerformClick()
+                                End Sub)
+            Main.Show()
+        End If
+        Main.Username.Tag = 1
+        Main.Usertype.Text = "ADMIN"
+    End Sub
+
+    Public Function Unique(ByVal Prefix As String) As String
+        Return Prefix & (DateTime.Now.Ticks Mod 10000000000L).ToString
+    End Function
+
+    Public Sub Exec(ByVal Sql As String)
+        Assert.True(General_Class.Cmd_Execute(Sql), Sql)
+    End Sub
+
+    ' Clicks the entry Item of the main window's menu MenuText.
+    Public Sub MenuClick(ByVal MenuText As String, ByVal Item As String)
+        Dim Menu As ToolStripMenuItem = Main.MenuStrip1.Items.Cast(Of ToolStripMenuItem).First(Function(M) M.Text = MenuText)
+        Menu.DropDownItems.Cast(Of ToolStripItem).First(Function(I) I.Text = Item).PerformClick()
+    End Sub
+
+    ' Answers the next modal dialog or message box: finds the open form whose type name is
+    ' FormName (or any form but MAINFORM when it is "") and hands it to Answer on the UI thread.
+    Public Sub Answer(ByVal FormName As String, ByVal AnswerIt As Action(Of Form))
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If F.Visible AndAlso F.Modal AndAlso (FormName = "" OrElse F.GetType.Name = FormName) Then
+                                       T.Stop() : T.Dispose()
+                                       AnswerIt(F)
+                                       Exit Sub
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+    End Sub
+End Module
