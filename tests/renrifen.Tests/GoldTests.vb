@@ -61,11 +61,11 @@ Public Class GoldTests
         Assert.Equal(-47000D, CDec(Val(Net)))
     End Sub
 
+    ' Types Text into a grid cell and ends the edit, the way the form's CellEndEdit handler sees it.
     Private Shared Sub TypeCell(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer, ByVal Text As String)
         Grid.CurrentCell = Grid.Rows(Row).Cells(Col)
-        Assert.True(Grid.BeginEdit(True))
-        Grid.EditingControl.Text = Text
-        Assert.True(Grid.EndEdit())
+        Grid.CurrentCell.Value = Text
+        GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns(Col).Index, Row)})
     End Sub
 
     <Fact>

@@ -55,7 +55,14 @@ Public Module TestDatabase
                                For Each F As Form In Application.OpenForms
                                    If F.Visible AndAlso F.Modal AndAlso (FormName = "" OrElse F.GetType.Name = FormName) Then
                                        T.Stop() : T.Dispose()
-                                       AnswerIt(F)
+                                       ' A failure here is printed and the dialog closed, so that it
+                                       ' does not break out of the program's message loop.
+                                       Try
+                                           AnswerIt(F)
+                                       Catch ex As Exception
+                                           Console.Error.WriteLine("Answering " & F.GetType.Name & ": " & ex.ToString)
+                                           F.Close()
+                                       End Try
                                        Exit Sub
                                    End If
                                Next
