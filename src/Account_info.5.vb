@@ -51,6 +51,9 @@ Partial Public Class ACCOUNT_INFO
         BTNPHOTOEXPORT.Enabled = False
         ' An empty Tag means no photo file has been picked for this record.
         TImage.Tag = ""
+        TImage.Image = Nothing
+        TImage.AccessibleName = ""
+        ResumeNameTxt.Tag = "" : Proof1NameTxt.Tag = "" : Proof2Nametxt.Tag = ""
     End Sub
     Sub ENABLE()
         NameTxt.Enabled = True
@@ -154,6 +157,7 @@ Partial Public Class ACCOUNT_INFO
     Private Sub NEWPRODUCT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNNEW.Click
         Clear(NameData)
         ENABLE()
+        NewMode()
         NameTxt.Focus()
         ' This must follow ENABLE, which would otherwise turn the group button back on for a new
         ' record.
@@ -208,6 +212,10 @@ Partial Public Class ACCOUNT_INFO
             NameTxt.Focus()
         End If
     End Sub
+    ' Cancel drops the entry: the account is loaded again, or a new one is started afresh.
+    Private Sub BTNCANCEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNCANCEL.Click
+        GoToEdit()
+    End Sub
     Private Sub BTN_BULKPRODUCT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim F As New MASTER_BULK_PRODUCT
         MAINFORM.MDITAB.TabPages.Add(F)
@@ -221,6 +229,7 @@ Partial Public Class ACCOUNT_INFO
                 Case "TImage"
                     TImage.ImageLocation = OPF.FileName
                     TImage.Tag = OPF.FileName
+                    TImage.AccessibleName = OPF.SafeFileName
             End Select
         End If
 
@@ -346,6 +355,11 @@ Partial Public Class ACCOUNT_INFO
 
     End Sub
 
+    ' Save reads the date from Tag (MM/dd/yyyy): a date typed or cleared in the field goes there too.
+    Private Sub DOBTxt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DOBTxt.TextChanged
+        Dim D As Date
+        DOBTxt.Tag = If(Date.TryParseExact(DOBTxt.Text, "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, D), Format(D, "MM/dd/yyyy"), "")
+    End Sub
     Private Sub DateSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
         Dim f As New DATESEARCH()
         If f.ShowDialog = DialogResult.OK Then
