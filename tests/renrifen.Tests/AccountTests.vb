@@ -5,28 +5,6 @@ Imports System.Runtime.InteropServices
 ' EDIT_ACCOUNT / Goto_Info as the hotel screen opens it.
 Public Class AccountTests
 
-    Private Sub Ready()
-        TestDatabase.Ensure()
-        If Not Main.Visible Then
-            TestDatabase.Answer("LOGINFORM", Sub(F)
-                                                 Dim L As LOGINFORM = F
-                                                 L.TUserName.Text = "ADMIN" : L.TPassword.Text = "ADMIN"
-                                                 L.OK_Button.PerformClick()
-                                             End Sub)
-            Main.Show()
-        End If
-        Main.Username.Tag = 1
-        Main.Usertype.Text = "ADMIN"
-    End Sub
-
-    Private Shared Function Unique(ByVal Prefix As String) As String
-        Return Prefix & (DateTime.Now.Ticks Mod 10000000000L).ToString
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        Assert.True(General_Class.Cmd_Execute(Sql), Sql)
-    End Sub
-
     Private Shared Function Value(ByVal Sql As String) As String
         Return General_Class.SingleString(Sql)
     End Function
@@ -36,12 +14,12 @@ Public Class AccountTests
     End Function
 
     Private Shared Function NewAccount(ByVal Name As String, ByVal Type As Integer, ByVal PartyType As String) As Integer
-        Exec("Insert Into Master_Account(Name,Child,Root,Parent,FullName,City,Phone1,ISGroup,AccountType,PartyType) Values('" & Name & "','" & Name & "','" & PartyType & "','" & PartyType & "','" & Name & " Full','Madurai','99',0," & Type & ",'" & PartyType & "')")
+        Exec("Insert Into Master_Account(Name,Child,Root,Parent,FullName,Street,Address1,Address2,City,District,PIN,State,Country,DrugLicenceNO,RegisterNo,TIN,CST,Phone1,ISGroup,AccountType,PartyType) Values('" & Name & "','" & Name & "','" & PartyType & "','" & PartyType & "','" & Name & " Full','','','','Madurai','','','','','','','','','99',0," & Type & ",'" & PartyType & "')")
         Return Val(Value("Select ID From Master_Account Where Name='" & Name & "'"))
     End Function
 
-    ' Opens the menu entry of that kind; Pick is the account picked in the list (0: none).
-    Private Function OpenFromMenu(ByVal PartyType As String, ByVal Type As Integer, ByVal Pick As Integer) As ACCOUNT_INFO
+    ' Opens the Accounts menu entry Item; Pick is the account picked in the list (0: none).
+    Private Function OpenFromMenu(ByVal Item As String, ByVal Pick As Integer) As ACCOUNT_INFO
         Ready()
         TestDatabase.Answer("SEARCHDIALOG", Sub(S)
                                                 If Pick = 0 Then S.DialogResult = DialogResult.Cancel : Exit Sub
@@ -49,8 +27,8 @@ Public Class AccountTests
                                                 S.DialogResult = DialogResult.OK
                                             End Sub)
         Main.Activate()
-        Main.Open_Account(PartyType, Type)
-        Dim F As ACCOUNT_INFO = Main.MDITAB.SelectedTab.Controls.OfType(Of ACCOUNT_INFO)().First()
+        MenuClick("Accounts", Item)
+        Dim F As ACCOUNT_INFO = Main.MDITAB.TabPages(Main.MDITAB.TabPages.Count - 1).Controls.OfType(Of ACCOUNT_INFO)().First()
         Pump()
         Return F
     End Function
@@ -106,17 +84,26 @@ Public Class AccountTests
                                 End Sub)
     End Sub
 
-    ' Answers the next open or save file dialog with Path.
+    ' Answers the next open or save file dialog (the modal form with a file name box) with Path.
     Private Shared Sub AnswerFile(ByVal Path As String)
-        TestDatabase.Answer("", Sub(F)
-                                    AllControls(F).OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = Path
-                                    F.AcceptButton.PerformClick()
-                                End Sub)
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If Not (F.Visible AndAlso F.Modal) Then Continue For
+                                   Dim Box As ComboBox = AllControls(F).OfType(Of ComboBox).FirstOrDefault(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown)
+                                   If Box Is Nothing OrElse F.AcceptButton Is Nothing Then Continue For
+                                   T.Stop() : T.Dispose()
+                                   Box.Text = Path
+                                   F.AcceptButton.PerformClick()
+                                   Exit Sub
+                               Next
+                           End Sub
+        T.Start()
     End Sub
 
     <Fact>
     Public Sub New_customer_from_the_menu_is_saved_with_its_group_and_typed_birth_date()
-        Dim F As ACCOUNT_INFO = OpenFromMenu("CUSTOMER", 3, 0)
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Customer", 0)
         Dim Name As String = Unique("AN")
         Assert.True(F.BTNSave.Visible)
         F.NameTxt.Text = Name : F.Phone1Txt.Text = "98400 12345" : F.CityTxt.Text = "Trichy"
@@ -127,14 +114,14 @@ Public Class AccountTests
         Dim R As DataRow = Row(ID)
         Assert.Equal("CUSTOMER|CUSTOMER|3|Trichy|STANDARD", R("Parent") & "|" & R("PartyType") & "|" & R("AccountType") & "|" & R("City") & "|" & R("PriceList"))
         Assert.Equal(New Date(2001, 3, 5), R("DateofBirth"))
-        F.Close()
     End Sub
 
     <Fact>
     Public Sub Picked_supplier_is_shown_locked_then_edited_and_saved()
+        Ready()
         Dim Name As String = Unique("AV")
         Dim ID As Integer = NewAccount(Name, 4, "SUPPLIER")
-        Dim F As ACCOUNT_INFO = OpenFromMenu("SUPPLIER", 4, ID)
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Supplier", ID)
         Assert.Equal(Name, F.NameTxt.Text)
         Assert.Equal("Madurai", F.CityTxt.Text)
         Assert.False(F.CityTxt.Enabled)
@@ -145,14 +132,14 @@ Public Class AccountTests
         F.BTNSave.PerformClick()
         Assert.Equal("Salem", Value("Select City From Master_Account Where ID=" & ID))
         Assert.Equal(1, Val(Value("Select Count(*) From Master_Account Where Name='" & Name & "'")))
-        F.Close()
     End Sub
 
     <Fact>
     Public Sub Staff_is_deleted_after_the_question()
+        Ready()
         Dim Name As String = Unique("AD")
         Dim ID As Integer = NewAccount(Name, 6, "STAFF")
-        Dim F As ACCOUNT_INFO = OpenFromMenu("STAFF", 6, ID)
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Staff", ID)
         F.BTNEDIT.PerformClick()
         Dim Seen As New List(Of String)
         AnswerMsg(Seen, DialogResult.No, DialogResult.OK)
@@ -163,15 +150,15 @@ Public Class AccountTests
         Assert.Equal(0, Val(Value("Select Count(*) From Master_Account Where ID=" & ID)))
         Assert.Equal({Name & " Can I Delete IT?", Name & " Could Not Deleted!", Name & " Can I Delete IT?", Name & " Deleted!"}, Seen.ToArray)
         Assert.Equal("0", F.IDTxt.Text)
-        F.Close()
     End Sub
 
     <Fact>
     Public Sub Save_refuses_a_bad_price_list_a_login_name_a_taken_name_or_short_name()
+        Ready()
         Dim Taken As String = Unique("AT")
         NewAccount(Taken, 3, "CUSTOMER")
         Exec("Update Master_Account Set ShortName='SHT" & Taken & "' Where Name='" & Taken & "'")
-        Dim F As ACCOUNT_INFO = OpenFromMenu("CUSTOMER", 3, 0)
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Customer", 0)
         Dim Seen As New List(Of String)
         Dim Name As String = Unique("AR")
         Dim Refused = Sub(Field As TextBox, Text As String)
@@ -197,14 +184,14 @@ Public Class AccountTests
         F.PriceListTxt.Text = " price 2"
         F.BTNSave.PerformClick()
         Assert.Equal("PRICE2", Value("Select PriceList From Master_Account Where Name='" & Name & "'"))
-        F.Close()
     End Sub
 
     <Fact>
     Public Sub Group_is_picked_with_Ctrl_G_and_saved_as_parent()
+        Ready()
         Dim Group As String = Unique("AG")
         Exec("Insert Into Master_Account(Name,Root,Parent,ISGroup,AccountType,PartyType) Values('" & Group & "','CUSTOMER','CUSTOMER',1,3,'CUSTOMER')")
-        Dim F As ACCOUNT_INFO = OpenFromMenu("CUSTOMER", 3, 0)
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Customer", 0)
         Dim Name As String = Unique("AP")
         F.NameTxt.Text = Name
         F.NameTxt.Focus()
@@ -216,26 +203,23 @@ Public Class AccountTests
                                             End Sub)
         Press(CtrlKey, AscW("g"))
         Assert.Equal(Group, F.GroupNameTxt.Text)
-        Press(CtrlKey, AscW("s"))
+        F.BTNSave.PerformClick()
         Assert.Equal(Group, Value("Select Parent From Master_Account Where Name='" & Name & "'"))
-        F.Close()
     End Sub
 
     <Fact>
     Public Sub Birth_date_is_picked_with_F5()
-        Dim F As ACCOUNT_INFO = OpenFromMenu("CUSTOMER", 3, 0)
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Customer", 0)
         F.NameTxt.Text = Unique("AB")
         F.DOBTxt.Focus()
         TestDatabase.Answer("DATESEARCH", Sub(D)
-                                              Dim X As Object = D
-                                              X.MCalender.SetDate(New Date(1990, 12, 25))
-                                              D.DialogResult = DialogResult.OK
+                                              CType(D, DATESEARCH).MCalender.SetDate(New Date(1990, 12, 25))
+                                              CType(D, DATESEARCH).OK.PerformClick()
                                           End Sub)
         Press(F5Key)
         Assert.Equal("25/12/1990", F.DOBTxt.Text)
         F.BTNSave.PerformClick()
         Assert.Equal(New Date(1990, 12, 25), Row(F.IDTxt.Text)("DateofBirth"))
-        F.Close()
     End Sub
 
     <Fact>
@@ -249,7 +233,7 @@ Public Class AccountTests
         End Using
         Dim Cv As String = Path.Combine(Dir, "cv.pdf")
         File.WriteAllBytes(Cv, New Byte() {37, 80, 68, 70, 0, 255, 1})
-        Dim F As ACCOUNT_INFO = OpenFromMenu("STAFF", 6, 0)
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Staff", 0)
         F.NameTxt.Text = Unique("AF")
         AnswerFile(Photo)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.TImage, New Object() {EventArgs.Empty})
@@ -266,20 +250,19 @@ Public Class AccountTests
         AnswerFile(Path.Combine(Dir, "pic"))
         F.BTNPHOTOEXPORT.PerformClick()
         Assert.Equal(File.ReadAllBytes(Photo), File.ReadAllBytes(Path.Combine(Dir, "pic.png")))
-        F.Close()
 
-        Dim V As ACCOUNT_INFO = OpenFromMenu("STAFF", 6, ID)
+        Dim V As ACCOUNT_INFO = OpenFromMenu("Staff", ID)
         Assert.Equal(Color.Red.ToArgb, CType(V.TImage.Image, Bitmap).GetPixel(1, 1).ToArgb)
         Assert.Equal("cv.pdf", V.ResumeNameTxt.Text)
-        V.Close()
     End Sub
 
     <Fact>
     Public Sub Points_customer_is_numbered_and_its_ID_changed_only_to_a_free_number_up_to_the_next()
+        Ready()
         Main.GENERAL_OPTIONS_1("AUTO_POINTS_CUSTOMERID") = 1
         Try
             Dim Top As Integer = Val(Value("Select Max(CONVERT(BigInt,Name)) From Master_Account Where isNumeric(Name)=1 And AccountType=14"))
-            Dim F As ACCOUNT_INFO = OpenFromMenu("POINTSCUSTOMER", 14, 0)
+            Dim F As ACCOUNT_INFO = OpenFromMenu("Points customer", 0)
             Dim Number As String = (Top + 1).ToString.PadLeft(4, "0"c)
             Assert.Equal(Number, F.NameTxt.Text)
             Assert.True(F.NameTxt.ReadOnly)
@@ -299,7 +282,6 @@ Public Class AccountTests
             F.BTN_Change_PointsID.PerformClick()
             Assert.Equal((Top + 2).ToString & "|" & (Top + 2).ToString, Row(ID)("Name") & "|" & Row(ID)("Child"))
             Assert.Equal(DialogResult.OK, F.DialogResult)
-            F.Close()
         Finally
             Main.GENERAL_OPTIONS_1.Remove("AUTO_POINTS_CUSTOMERID")
         End Try
