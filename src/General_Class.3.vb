@@ -501,10 +501,10 @@ Partial Module General_Class
         End If
 
         If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelBooking_Body' AND COLUMN_NAME = 'Restaurent'", False) = 0 Then
-            Cmd_Execute("Alter Table HotelBooking_Body Add Restaurent BigInt Null")
+            Cmd_Execute("Alter Table HotelBooking_Body Add Restaurent Decimal(18,2) Null")
         End If
         If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelRoomBooking_Body' AND COLUMN_NAME = 'ExpRate'", False) = 0 Then
-            Cmd_Execute("Alter Table HotelRoomBooking_Body Add ExpRate BigInt Null")
+            Cmd_Execute("Alter Table HotelRoomBooking_Body Add ExpRate Decimal(18,2) Null")
         End If
         If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='HotelBooking_Body' AND COLUMN_NAME = 'Plan'", False) = 0 Then
             Cmd_Execute("Alter Table HotelBooking_Body Add FoodPlan NVarchar(50) Null")

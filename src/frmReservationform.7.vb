@@ -8,10 +8,10 @@ Partial Public Class frmReservationform
     Sub LoadAmount(Optional ByVal IDVS As String = "")
         TabPage1.Focus()
         Try
-            ' Despite its name, Hrs holds a day count: the stay in whole hours, divided by 24 and
-            ' rounded up, minus LGraceHrs. For example, 50 hours with grace 0 gives 3. DateDiff
-            ' truncates partial hours first.
-            Dim Hrs As Decimal = (Math.Ceiling(DateDiff(DateInterval.Hour, Check_In_Time, Check_OUT_Time) / 24)) - Val(LGraceHrs.Text)
+            ' Despite its name, Hrs holds a day count: the stay in whole hours less LGraceHrs,
+            ' divided by 24 and rounded up, as the table's TDays. For example, 50 hours with grace 0
+            ' gives 3. DateDiff truncates partial hours first.
+            Dim Hrs As Decimal = Math.Ceiling((DateDiff(DateInterval.Hour, Check_In_Time, Check_OUT_Time) - Val(LGraceHrs.Text)) / 24)
             LStayedHours.Text = DateDiff(DateInterval.Hour, Check_In_Time, Check_OUT_Time)
             ' A stay under one hour, or one that grace reduces to zero, is billed in minutes
             ' rounded up to a day. For example, 30 minutes gives 1. This fallback ignores grace.
@@ -61,13 +61,13 @@ Partial Public Class frmReservationform
                 ' Checked-out bookings reuse the rates stored on the booking. Open bookings take
                 ' current price-list rates, so later price changes never alter a checkout.
                 If LStatus.Text = "CHECKOUT" Or LStatus.Text = "CHECKOUTED" Then
-                    PRate = SingleInteger("Select GRate from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ", False)
-                    Price = SingleInteger("Select Rate from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ", False)
-                    MRP = SingleInteger("Select ExpRate from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ", False)
+                    PRate = SingleDecimal("Select GRate from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ")
+                    Price = SingleDecimal("Select Rate from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ")
+                    MRP = SingleDecimal("Select ExpRate from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ")
                 Else
-                    Price = SingleInteger("Select Salesrate from Master_PriceList Where ProductName=" & Prod, False)
-                    PRate = SingleInteger("Select PurchaseRate from Master_PriceList Where ProductName=" & Prod, False)
-                    MRP = SingleInteger("Select MRPRate from Master_PriceList Where ProductName=" & Prod, False)
+                    Price = SingleDecimal("Select Salesrate from Master_PriceList Where ProductName=" & Prod)
+                    PRate = SingleDecimal("Select PurchaseRate from Master_PriceList Where ProductName=" & Prod)
+                    MRP = SingleDecimal("Select MRPRate from Master_PriceList Where ProductName=" & Prod)
                 End If
                 Dim RQTY As Decimal = SingleInteger("Select MaxQty from Master_Product Where ID=" & Prod, False)
                 ' A nonzero online share overrides the rate from either source.
@@ -285,14 +285,13 @@ Partial Public Class frmReservationform
                 ElseIf LStatus.Text = "CHECKIN" Then
                     Set_PrintInfo("HOTELCHECKIN", VNo, False)
                 ElseIf LStatus.Text = "CHECKOUT" Or LStatus.Text = "CHECKOUTED" Then
-                    ' The PRINT button saves the header with the status temporarily set to CHECKIN
-                    ' and Print_ASK set to "Yes". If Save_Header throws, both stay set, because
-                    ' the restore lines are skipped.
-                    If CType(sender, Button).Text = "PRINT" Then
+                    ' At CHECKOUT the PRINT button saves the header with the status temporarily set
+                    ' to CHECKIN and Print_ASK set to "Yes"; a finished stay only prints. If
+                    ' Save_Header throws, both stay set, because the restore lines are skipped.
+                    If CType(sender, Button).Text = "PRINT" And LStatus.Text = "CHECKOUT" Then
                         Print_ASK = "Yes"
                         LStatus.Text = "CHECKIN"
                         Save_Header(CType(sender, Button).Name)
-                        ' The status is restored as CHECKOUT even when it was CHECKOUTED before.
                         LStatus.Text = "CHECKOUT"
                         Print_ASK = ""
                     End If

@@ -272,7 +272,7 @@ Partial Public Class frmReservationform
 
     Private Sub BTN_Delete_ROOM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Delete_ROOM.Click
         If MsgBox("Confirm To Remove " & RGrid.CurrentRow.Cells(RoomNo.Name).Value & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If Cmd_Execute("Delete from Hotelroombooking_body where vno='" & Val(RGrid.CurrentRow.Tag) & "'") = True Then RGrid.Rows.RemoveAt(RGrid.CurrentRow.Index) : summ()
+            If Cmd_Execute("Delete from Hotelroombooking_body where id='" & Val(RGrid.CurrentRow.Tag) & "'") = True Then RGrid.Rows.RemoveAt(RGrid.CurrentRow.Index) : summ()
         End If
     End Sub
 

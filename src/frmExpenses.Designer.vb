@@ -1,0 +1,131 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmExpenses
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.LRoomNo = New System.Windows.Forms.ComboBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.ParticularTxt = New System.Windows.Forms.TextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.AmountTXT = New System.Windows.Forms.TextBox
+        Me.OK_Button = New System.Windows.Forms.Button
+        Me.Cancel_Button = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(100, 20)
+        Me.Label1.Text = "Room No"
+        '
+        'LRoomNo
+        '
+        Me.LRoomNo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.LRoomNo.Location = New System.Drawing.Point(120, 12)
+        Me.LRoomNo.Name = "LRoomNo"
+        Me.LRoomNo.Size = New System.Drawing.Size(200, 22)
+        Me.LRoomNo.TabIndex = 0
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(12, 45)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(100, 20)
+        Me.Label2.Text = "Particular"
+        '
+        'ParticularTxt
+        '
+        Me.ParticularTxt.Location = New System.Drawing.Point(120, 42)
+        Me.ParticularTxt.MaxLength = 100
+        Me.ParticularTxt.Name = "ParticularTxt"
+        Me.ParticularTxt.Size = New System.Drawing.Size(200, 22)
+        Me.ParticularTxt.TabIndex = 1
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(12, 75)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(100, 20)
+        Me.Label3.Text = "Amount"
+        '
+        'AmountTXT
+        '
+        Me.AmountTXT.Location = New System.Drawing.Point(120, 72)
+        Me.AmountTXT.Name = "AmountTXT"
+        Me.AmountTXT.Size = New System.Drawing.Size(200, 22)
+        Me.AmountTXT.TabIndex = 2
+        Me.AmountTXT.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'OK_Button
+        '
+        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.OK_Button.Location = New System.Drawing.Point(134, 108)
+        Me.OK_Button.Name = "OK_Button"
+        Me.OK_Button.Size = New System.Drawing.Size(90, 28)
+        Me.OK_Button.TabIndex = 3
+        Me.OK_Button.Text = "OK"
+        '
+        'Cancel_Button
+        '
+        Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Cancel_Button.Location = New System.Drawing.Point(230, 108)
+        Me.Cancel_Button.Name = "Cancel_Button"
+        Me.Cancel_Button.Size = New System.Drawing.Size(90, 28)
+        Me.Cancel_Button.TabIndex = 4
+        Me.Cancel_Button.Text = "Cancel"
+        '
+        'frmExpenses
+        '
+        Me.AcceptButton = Me.OK_Button
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.Cancel_Button
+        Me.ClientSize = New System.Drawing.Size(334, 148)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.LRoomNo)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.ParticularTxt)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.AmountTXT)
+        Me.Controls.Add(Me.OK_Button)
+        Me.Controls.Add(Me.Cancel_Button)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmExpenses"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Add Expenses"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LRoomNo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ParticularTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents AmountTXT As System.Windows.Forms.TextBox
+    Friend WithEvents OK_Button As System.Windows.Forms.Button
+    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+End Class
