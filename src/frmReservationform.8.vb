@@ -14,7 +14,7 @@ Partial Public Class frmReservationform
             ExRate = Val(RGrid.CurrentRow.Cells(GRate.Name).Value) + Val(RGrid.CurrentRow.Cells(ExAmt.Name).Value)
             GSTFactor = Val(RGrid.CurrentRow.Cells(GST.Name).Value) * 0.01 + 1
             TotalDays = Val(RGrid.CurrentRow.Cells(TDays.Name).Value)
-            TotalRate = (ExRate - (IncludeValue / GSTFactor)) * TotalDays
+            TotalRate = (ExRate - (IncludeValue / GSTFactor)) * TotalDays - Val(RGrid.CurrentRow.Cells(ExAmt.Name).Value) * (TotalDays - 1)
             RGrid.CurrentRow.Cells(Disc.Name).Value = Math.Round(TotalRate, 2)
             Cal(RGrid.CurrentRow.Index)
             summ()
@@ -181,6 +181,8 @@ Partial Public Class frmReservationform
                     PCheckoutDate.Text = Format(Dialog.MCalender.Value.AddDays(1), "dd/MM/yyyy hh:mm ttt")
                     PCheckoutDate.AccessibleDescription = Format(Dialog.MCalender.Value.AddDays(1), "MM/dd/yyyy")
                 End If
+                PActualoutDate.Tag = PCheckoutDate.Tag : PActualoutDate.Text = PCheckoutDate.Text
+                Check_In_Time = PCheckInDate.Tag : Check_OUT_Time = PCheckoutDate.Tag : LoadAmount("")
             End If
         End If
     End Sub
