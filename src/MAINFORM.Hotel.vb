@@ -8,21 +8,21 @@ Partial Class MAINFORM
         Menu_Entry("Hotel Booking", "Checked Out Bill", AddressOf Open_HotelCheckedOut)
     End Sub
 
-    Friend Sub Open_HotelNewBooking(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Open_HotelNewBooking(ByVal sender As Object, ByVal e As EventArgs)
         Hotel_New("BOOKING", "BOOK NOW")
     End Sub
-    Friend Sub Open_HotelNewCheckIn(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Open_HotelNewCheckIn(ByVal sender As Object, ByVal e As EventArgs)
         Hotel_New("CHECKIN", "CHECK IN NOW")
     End Sub
     ' An existing booking or stay as it is: DONE checks it in (or saves it), UPDATE saves it as it is.
-    Friend Sub Open_HotelStay(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Open_HotelStay(ByVal sender As Object, ByVal e As EventArgs)
         Hotel_Open("'BOOKING','CHECKIN'", "", "DONE")
     End Sub
-    Friend Sub Open_HotelCheckOut(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Open_HotelCheckOut(ByVal sender As Object, ByVal e As EventArgs)
         Hotel_Open("'CHECKIN'", "CHECKOUT", "CHECK OUT")
     End Sub
     ' A finished stay, to see and reprint its bill.
-    Friend Sub Open_HotelCheckedOut(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Open_HotelCheckedOut(ByVal sender As Object, ByVal e As EventArgs)
         Hotel_Open("'CHECKOUT'", "CHECKOUTED", "DONE")
     End Sub
 

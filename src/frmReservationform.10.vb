@@ -61,7 +61,7 @@ Partial Public Class frmReservationform
 
     ' The next booking number (VNo) or GST invoice number (G_VNo) of HotelBooking_Body into VNo.
     Sub GenerateVNO(ByVal Column As String)
-        VNo.Text = SingleInteger("Select Max(Convert(BigInt," & Column & ")) from HotelBooking_Body Where IsNumeric(" & Column & ")=1", False) + 1
+        VNo.Text = SingleInteger("Select Max(Case When IsNumeric(" & Column & ")=1 Then Convert(BigInt," & Column & ") End) from HotelBooking_Body", False) + 1
     End Sub
 
 End Class

@@ -9,29 +9,28 @@ Public Class HotelTests
     End Class
 
     Private Function Seed() As Setup
-        TestDatabase.Ensure()
-        TestDatabase.Main.Usertype.Text = "ADMIN"
+        TestDatabase.Ready()
         TestDatabase.Main.Username.Tag = General_Class.SingleInteger("Select ID from Master_User Where UserName='ADMIN'", False)
         Dim S As New Setup With {.Key = "H" & (DateTime.Now.Ticks \ 10000) Mod 100000000}
         S.RoomNo = "R" & S.Key : S.Staff = "Staff " & S.Key
-        General_Class.Cmd_Execute("Insert Into Master_Account(Name,FullName,AccountType,TaxRate) Values('GST12 " & S.Key & "','',0,12)")
+        TestDatabase.Exec("Insert Into Master_Account(Name,FullName,AccountType,TaxRate) Values('GST12 " & S.Key & "','',0,12)")
         Dim Tax As Integer = General_Class.SingleInteger("Select ID from Master_Account Where Name='GST12 " & S.Key & "'", False)
-        General_Class.Cmd_Execute("Insert Into Master_Product(Name,Tax,MaxQty) Values('Deluxe " & S.Key & "'," & Tax & ",2)")
+        TestDatabase.Exec("Insert Into Master_Product(Name,Tax,MaxQty) Values('Deluxe " & S.Key & "'," & Tax & ",2)")
         S.Product = General_Class.SingleInteger("Select ID from Master_Product Where Name='Deluxe " & S.Key & "'", False)
-        General_Class.Cmd_Execute("Insert Into Master_PriceList(ProductName,Salesrate,PurchaseRate,MRPRate) Values(" & S.Product & ",1500,1200.50,300.25)")
-        General_Class.Cmd_Execute("Insert Into Master_Room(RoomNo,Type) Values('" & S.RoomNo & "','" & S.Product & "')")
+        TestDatabase.Exec("Insert Into Master_PriceList(ProductName,Salesrate,PurchaseRate,MRPRate) Values(" & S.Product & ",1500,1200.50,300.25)")
+        TestDatabase.Exec("Insert Into Master_Room(RoomNo,Type) Values('" & S.RoomNo & "','" & S.Product & "')")
         S.Room = General_Class.SingleInteger("Select ID from Master_Room Where RoomNo='" & S.RoomNo & "'", False)
-        General_Class.Cmd_Execute("Insert Into Master_Account(Name,FullName,AccountType,City,Phone1,Prefix) Values('Guest " & S.Key & "','Guest Full',3,'Town','99','Mr')")
+        TestDatabase.Exec("Insert Into Master_Account(Name,FullName,AccountType,City,Phone1,Prefix) Values('Guest " & S.Key & "','Guest Full',3,'Town','99','Mr')")
         S.Guest = General_Class.SingleInteger("Select ID from Master_Account Where Name='Guest " & S.Key & "'", False)
-        General_Class.Cmd_Execute("Insert Into Master_Account(Name,FullName,AccountType) Values('" & S.Staff & "','',6)")
+        TestDatabase.Exec("Insert Into Master_Account(Name,FullName,AccountType) Values('" & S.Staff & "','',6)")
         Return S
     End Function
 
     ' A stay saved as the form saves one: header and one room line.
     Private Function SeedStay(ByVal S As Setup, ByVal Status As String, ByVal InTime As Date, ByVal OutTime As Date, ByVal Adult As Integer, ByVal Grace As Integer) As Integer
-        General_Class.Cmd_Execute("Insert Into HotelBooking_Body(VNo,Date,AccountID,StaffID,Adult,Child,Status,CheckINTime,CheckOutTime,BookingType,GraceHours,Advance,GSTBill,RoomNo,Rooms) Values('" & S.Key & "','" & Format(InTime, "MM/dd/yyyy") & "'," & S.Guest & ",(Select ID from Master_Account Where Name='" & S.Staff & "')," & Adult & ",0,'" & Status & "','" & Format(InTime, "MM/dd/yyyy HH:mm") & "','" & Format(OutTime, "MM/dd/yyyy HH:mm") & "','Walk In'," & Grace & ",1000,0,1,1)")
+        TestDatabase.Exec("Insert Into HotelBooking_Body(VNo,Date,AccountID,StaffID,Adult,Child,Status,CheckINTime,CheckOutTime,BookingType,GraceHours,Advance,GSTBill,RoomNo,Rooms) Values('" & S.Key & "','" & Format(InTime, "MM/dd/yyyy") & "'," & S.Guest & ",(Select ID from Master_Account Where Name='" & S.Staff & "')," & Adult & ",0,'" & Status & "','" & Format(InTime, "MM/dd/yyyy HH:mm") & "','" & Format(OutTime, "MM/dd/yyyy HH:mm") & "','Walk In'," & Grace & ",1000,0,1,1)")
         Dim ID As Integer = General_Class.SingleInteger("Select ID from HotelBooking_Body Where VNo='" & S.Key & "'", False)
-        General_Class.Cmd_Execute("Insert Into HotelRoomBooking_Body(VNo,RoomNo,RoomQty,Days,Rate,GRate,Gst,ExPer,ExpRate,Discount,ExAmt,Amount) Values(" & ID & "," & S.Room & ",1,1,1500,1200.50,12,1,300.25,100,0,0)")
+        TestDatabase.Exec("Insert Into HotelRoomBooking_Body(VNo,RoomNo,RoomQty,Days,Rate,GRate,Gst,ExPer,ExpRate,Discount,ExAmt,Amount) Values(" & ID & "," & S.Room & ",1,1,1500,1200.50,12,1,300.25,100,0,0)")
         Return ID
     End Function
 
@@ -70,7 +69,7 @@ Public Class HotelTests
                    VNo = F.VNo.Text
                    F.BTNSave.PerformClick()
                End Sub)
-        TestDatabase.Main.Open_HotelNewBooking(Nothing, Nothing)
+        TestDatabase.MenuClick("Hotel Booking", "New Booking")
         Dim ID As Integer = General_Class.SingleInteger("Select ID from HotelBooking_Body Where VNo='" & VNo & "' And Status='BOOKING' And AccountID=" & S.Guest, False)
         Assert.NotEqual(0, ID)
         Assert.Equal(1500D, Value("Select Rate from HotelRoomBooking_Body Where VNo=" & ID & " And RoomNo=" & S.Room))
@@ -78,7 +77,7 @@ Public Class HotelTests
         Dim Shown As New List(Of String)
         Pick(ID, VNo)
         OnForm(Sub(F) Shown.AddRange({F.PName.Text, F.PAdult.Text, F.LStatus.Text, F.RGrid.Rows(0).Cells(F.RoomNo.Name).Value, F.VNo.Text}))
-        TestDatabase.Main.Open_HotelStay(Nothing, Nothing)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
         Assert.Equal({"Guest " & S.Key, "2", "BOOKING", S.RoomNo, VNo}, Shown.ToArray)
     End Sub
 
@@ -89,7 +88,7 @@ Public Class HotelTests
         Dim ID As Integer = SeedStay(S, "BOOKING", InTime, InTime.AddDays(2), 2, 0)
         Pick(ID, S.Key)
         OnForm(Sub(F) F.BTNSave.PerformClick())
-        TestDatabase.Main.Open_HotelStay(Nothing, Nothing)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
         Assert.Equal("CHECKIN", General_Class.SingleString("Select Status from HotelBooking_Body Where ID=" & ID))
         Assert.Equal(2, General_Class.SingleInteger("Select TDays from HotelBooking_Body Where ID=" & ID, False))
     End Sub
@@ -120,7 +119,7 @@ Public Class HotelTests
                    Reply(DialogResult.No)
                    F.BTNSave.PerformClick()
                End Sub)
-        TestDatabase.Main.Open_HotelCheckOut(Nothing, Nothing)
+        TestDatabase.MenuClick("Hotel Booking", "Check Out")
         Assert.Equal({"5500.75", "Balance", "1500.75"}, Bill)
         Assert.True(Refused)
         Assert.Equal({3D, 900.75D, 4402.25D, 528.27D, 5300.75D}, Line.Select(Function(V) CDec(V)).ToArray)
@@ -157,7 +156,7 @@ Public Class HotelTests
         Dim Days As Object = Nothing
         Pick(ID, S.Key)
         OnForm(Sub(F) Days = F.RGrid.Rows(0).Cells(F.TDays.Name).Value)
-        TestDatabase.Main.Open_HotelStay(Nothing, Nothing)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
         Assert.Equal(2D, CDec(Days))
         Assert.Equal(2, General_Class.SingleInteger("Select TDays from HotelBooking_Body Where ID=" & ID, False))
     End Sub
@@ -178,7 +177,7 @@ Public Class HotelTests
                    F.BTNSave.PerformClick()
                    Counts = {F.LAllowedPerson.Text, F.LExtraPerson.Text, F.PAdult.Text, F.PChild.Text}
                End Sub)
-        TestDatabase.Main.Open_HotelStay(Nothing, Nothing)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
         Assert.Equal({"2", "1", "3", "2"}, Counts)
         Assert.Equal(5, General_Class.SingleInteger("Select Adult from HotelBooking_Body Where ID=" & ID, False))
     End Sub
@@ -188,7 +187,7 @@ Public Class HotelTests
     Public Sub Deleting_a_receipt_needs_the_admin_password()
         Dim S As Setup = Seed()
         Dim ID As Integer = SeedStay(S, "CHECKIN", Now.AddHours(-5), Now.AddHours(19), 2, 0)
-        General_Class.Cmd_Execute("Insert Into HotelRoomReceipt_Body(VNo,Particular,Amount,RoomNo,PaymentMode) Values(" & ID & ",'SETTLEMENT:CASH',500," & S.Room & ",'CASH')")
+        TestDatabase.Exec("Insert Into HotelRoomReceipt_Body(VNo,Particular,Amount,RoomNo,PaymentMode) Values(" & ID & ",'SETTLEMENT:CASH',500," & S.Room & ",'CASH')")
         Dim Left As New List(Of Integer)
         Pick(ID, S.Key)
         OnForm(Sub(F)
@@ -203,7 +202,7 @@ Public Class HotelTests
                        Left.Add(General_Class.SingleInteger("Select Count(*) from HotelRoomReceipt_Body Where VNo=" & ID, False))
                    Next
                End Sub)
-        TestDatabase.Main.Open_HotelStay(Nothing, Nothing)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
         Assert.Equal({1, 0}, Left.ToArray)
     End Sub
 End Class
