@@ -22,10 +22,20 @@ Partial Class SEARCHDIALOG
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.TITLELabel = New System.Windows.Forms.Label
         Me.SEARCHTXT = New System.Windows.Forms.TextBox
         Me.DGV = New System.Windows.Forms.DataGridView
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        '
+        'TITLELabel
+        '
+        Me.TITLELabel.Dock = System.Windows.Forms.DockStyle.Top
+        Me.TITLELabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
+        Me.TITLELabel.Location = New System.Drawing.Point(0, 0)
+        Me.TITLELabel.Name = "TITLELabel"
+        Me.TITLELabel.Size = New System.Drawing.Size(484, 22)
+        Me.TITLELabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'SEARCHTXT
         '
@@ -58,6 +68,7 @@ Partial Class SEARCHDIALOG
         Me.ClientSize = New System.Drawing.Size(484, 361)
         Me.Controls.Add(Me.DGV)
         Me.Controls.Add(Me.SEARCHTXT)
+        Me.Controls.Add(Me.TITLELabel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.KeyPreview = True
         Me.Name = "SEARCHDIALOG"
@@ -69,6 +80,7 @@ Partial Class SEARCHDIALOG
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents TITLELabel As System.Windows.Forms.Label
     Friend WithEvents SEARCHTXT As System.Windows.Forms.TextBox
     Friend WithEvents DGV As System.Windows.Forms.DataGridView
 End Class
