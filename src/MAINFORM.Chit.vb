@@ -3,10 +3,10 @@ Partial Class MAINFORM
         Menu_Entry("Chit", "Jwell Chit", AddressOf Open_ChitGroups)
         Menu_Entry("Chit", "Group Members", AddressOf Open_ChitMembers)
     End Sub
-    Friend Sub Open_ChitGroups(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Open_ChitGroups(ByVal sender As Object, ByVal e As EventArgs)
         MDITAB.TabPages.Add(New frmGROUPMASTER)
     End Sub
-    Friend Sub Open_ChitMembers(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Open_ChitMembers(ByVal sender As Object, ByVal e As EventArgs)
         MDITAB.TabPages.Add(New frmGROUPMEMBER)
     End Sub
 End Class

@@ -3,41 +3,18 @@ Imports System.Reflection
 ' opened as MAINFORM's menu entries open them.
 Public Class ChitTests
 
-    ' A logged-in admin, with the main window shown so the forms in its tabs can be clicked.
-    Private Sub Ready()
-        TestDatabase.Ensure()
-        If Not Main.Visible Then
-            TestDatabase.Answer("LOGINFORM", Sub(F)
-                                                 Dim L As LOGINFORM = F
-                                                 L.TUserName.Text = "ADMIN" : L.TPassword.Text = "ADMIN"
-                                                 L.OK_Button.PerformClick()
-                                             End Sub)
-            Main.Show()
-        End If
-        Main.Username.Tag = 1
-        Main.Usertype.Text = "ADMIN"
-    End Sub
-
-    Private Shared Function Unique(ByVal Prefix As String) As String
-        Return Prefix & (DateTime.Now.Ticks Mod 10000000000L).ToString
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        Assert.True(General_Class.Cmd_Execute(Sql), Sql)
-    End Sub
-
     Private Shared Function Number(ByVal Sql As String) As Integer
         Return General_Class.SingleInteger(Sql, False)
     End Function
 
     ' A chit group made straight in the database: Months months of Amount, Status 1 or 0.
     Private Shared Function NewGroup(ByVal Name As String, ByVal Months As Integer, ByVal Amount As Integer, Optional ByVal Status As Integer = 1) As Integer
-        Exec("Insert Into ChitGroup(Name,Type,Months,Amount,Due,Status,Date,Time,Scheme) Values('" & Name & "','(11+1) Gold'," & Months & "," & Amount & "," & Amount \ Months & "," & Status & ",'01/15/2024','PM:06:00','GOLD')")
+        TestDatabase.Exec("Insert Into ChitGroup(Name,Type,Months,Amount,Due,Status,Date,Time,Scheme) Values('" & Name & "','(11+1) Gold'," & Months & "," & Amount & "," & Amount \ Months & "," & Status & ",'01/15/2024','PM:06:00','GOLD')")
         Return Number("Select ID from ChitGroup Where Name='" & Name & "'")
     End Function
 
     Private Shared Function NewCustomer(ByVal Name As String) As Integer
-        Exec("Insert Into Master_Account(Name,ISGroup,AccountType,Phone1,Address1,Address2,City) Values('" & Name & "',0,3,'9000000000','1 Main Road','North','Madurai')")
+        TestDatabase.Exec("Insert Into Master_Account(Name,ISGroup,AccountType,Phone1,Address1,Address2,City) Values('" & Name & "',0,3,'9000000000','1 Main Road','North','Madurai')")
         Return Number("Select ID from Master_Account Where Name='" & Name & "'")
     End Function
 
@@ -73,7 +50,7 @@ Public Class ChitTests
         G.TDate.Value = New Date(2024, 1, 15)
         If Seen Is Nothing Then AnswerMsg(Nothing, DialogResult.Yes) Else AnswerMsg(Seen, DialogResult.Yes, DialogResult.OK)
         G.BTNSave.PerformClick()
-        If G.Visible Then G.BTN_New.PerformClick()
+        If G.DialogResult = DialogResult.None Then G.BTN_New.PerformClick()
     End Sub
 
     Private Shared Function Column(ByVal Grid As DataGridView, ByVal Name As String) As List(Of String)
@@ -96,11 +73,11 @@ Public Class ChitTests
 
     <Fact>
     Public Sub Group_list_shows_active_and_finished_groups_and_reloads_after_a_new_one()
-        Ready()
-        Dim Active As String = Unique("ACT"), Finished As String = Unique("FIN"), Created As String = Unique("NEW")
+        TestDatabase.Ready()
+        Dim Active As String = TestDatabase.Unique("ACT"), Finished As String = TestDatabase.Unique("FIN"), Created As String = TestDatabase.Unique("NEW")
         NewGroup(Active, 12, 12000)
         NewGroup(Finished, 12, 12000, 0)
-        Main.Open_ChitGroups(Nothing, EventArgs.Empty)
+        TestDatabase.MenuClick("Chit", "Jwell Chit")
         Dim F As frmGROUPMASTER = Opened(Of frmGROUPMASTER)()
         Assert.Contains(Active, Column(F.DGV, "Groupname"))
         Assert.DoesNotContain(Finished, Column(F.DGV, "Groupname"))
@@ -118,9 +95,9 @@ Public Class ChitTests
 
     <Fact>
     Public Sub Group_is_created_with_its_allocation_edited_and_deleted()
-        Ready()
-        Dim Name As String = Unique("GRP")
-        Main.Open_ChitGroups(Nothing, EventArgs.Empty)
+        TestDatabase.Ready()
+        Dim Name As String = TestDatabase.Unique("GRP")
+        TestDatabase.MenuClick("Chit", "Jwell Chit")
         Dim F As frmGROUPMASTER = Opened(Of frmGROUPMASTER)()
         TestDatabase.Answer("frmGROUP", Sub(G) FillAndSave(G, "grp " & Name.Substring(3).Insert(2, "."), "3000", "3", "PM:07:30"))
         F.BTN_New.PerformClick()
@@ -159,12 +136,12 @@ Public Class ChitTests
 
     <Fact>
     Public Sub Group_members_are_added_with_receipts_closed_given_cash_back_and_deleted()
-        Ready()
-        Dim Group As String = Unique("MEM"), Customer As String = Unique("CUST")
+        TestDatabase.Ready()
+        Dim Group As String = TestDatabase.Unique("MEM"), Customer As String = TestDatabase.Unique("CUST")
         Dim GroupID As Integer = NewGroup(Group, 3, 3000)
         Dim AccountID As Integer = NewCustomer(Customer)
         AnswerSearch(Group)
-        Main.Open_ChitMembers(Nothing, EventArgs.Empty)
+        TestDatabase.MenuClick("Chit", "Group Members")
         Dim F As frmGROUPMEMBER = Opened(Of frmGROUPMEMBER)()
         Assert.Equal(Group, F.BTN_Groupname.Text)
         Assert.Equal("3000", F.BTN_Amount.Text)
@@ -207,8 +184,8 @@ Public Class ChitTests
     <InlineData("X", "1000", "10", "PM:13:00", "Invalid Time")>
     <InlineData("X", "1000", "10", "PM:06:60", "Invalid Time")>
     Public Sub Group_save_refuses_a_bad_entry(ByVal Name As String, ByVal Amount As String, ByVal Months As String, ByVal Time As String, ByVal Message As String)
-        Ready()
-        If Name <> "" Then Name = Unique("BAD")
+        TestDatabase.Ready()
+        If Name <> "" Then Name = TestDatabase.Unique("BAD")
         Dim Before As Integer = Number("Select Count(*) from ChitGroup")
         Dim Seen As New List(Of String)
         Using G As New frmGROUP
@@ -221,8 +198,8 @@ Public Class ChitTests
 
     <Fact>
     Public Sub Group_save_refuses_a_name_that_exists()
-        Ready()
-        Dim Name As String = Unique("DUP")
+        TestDatabase.Ready()
+        Dim Name As String = TestDatabase.Unique("DUP")
         Dim ID As Integer = NewGroup(Name, 12, 12000)
         Dim Seen As New List(Of String)
         Using G As New frmGROUP
@@ -236,14 +213,14 @@ Public Class ChitTests
 
     <Fact>
     Public Sub Member_status_click_keeps_the_status_and_an_edit_sets_it_by_its_first_letter()
-        Ready()
-        Dim Group As String = Unique("STA")
+        TestDatabase.Ready()
+        Dim Group As String = TestDatabase.Unique("STA")
         Dim GroupID As Integer = NewGroup(Group, 2, 2000)
-        Dim AccountID As Integer = NewCustomer(Unique("CST"))
-        Exec("Insert Into Chitmembers(ChitGroup,AccountID,SNo,Status) Values(" & GroupID & "," & AccountID & ",1,'CLOSED')")
-        Exec("Insert Into Chitmembers(ChitGroup,AccountID,SNo,Status) Values(" & GroupID & "," & AccountID & ",2,NULL)")
+        Dim AccountID As Integer = NewCustomer(TestDatabase.Unique("CST"))
+        TestDatabase.Exec("Insert Into Chitmembers(ChitGroup,AccountID,SNo,Status) Values(" & GroupID & "," & AccountID & ",1,'CLOSED')")
+        TestDatabase.Exec("Insert Into Chitmembers(ChitGroup,AccountID,SNo,Status) Values(" & GroupID & "," & AccountID & ",2,NULL)")
         AnswerSearch(Group)
-        Main.Open_ChitMembers(Nothing, EventArgs.Empty)
+        TestDatabase.MenuClick("Chit", "Group Members")
         Dim F As frmGROUPMEMBER = Opened(Of frmGROUPMEMBER)()
         Dim Status As Func(Of Integer, String) = Function(SNo) General_Class.SingleString("Select Status from Chitmembers Where ChitGroup=" & GroupID & " And SNo=" & SNo)
         ' A missing status lists as ACTIVE; a click writes the shown status, a CLOSED member stays closed.
@@ -262,12 +239,12 @@ Public Class ChitTests
 
     <Fact>
     Public Sub Member_serial_number_follows_the_member_count()
-        Ready()
-        Dim Group As String = Unique("SNO"), Customer As String = Unique("CSN")
+        TestDatabase.Ready()
+        Dim Group As String = TestDatabase.Unique("SNO"), Customer As String = TestDatabase.Unique("CSN")
         Dim GroupID As Integer = NewGroup(Group, 1, 500)
         NewCustomer(Customer)
         AnswerSearch(Group)
-        Main.Open_ChitMembers(Nothing, EventArgs.Empty)
+        TestDatabase.MenuClick("Chit", "Group Members")
         Dim F As frmGROUPMEMBER = Opened(Of frmGROUPMEMBER)()
         For I As Integer = 1 To 2
             AnswerSearch(Customer)
