@@ -47,7 +47,10 @@ Public Class FormTabPages
         Page.Controls.Add(F)
         MyBase.Add(Page)
         Owner.SelectedTab = Page
-        AddHandler F.FormClosed, Sub() Owner.TabPages.Remove(Page)
+        AddHandler F.FormClosed, Sub()
+                                     Owner.SelectedIndex = -1
+                                     Owner.TabPages.Remove(Page)
+                                 End Sub
         F.Show()
     End Sub
 End Class
