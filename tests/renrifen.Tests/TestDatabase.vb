@@ -2,6 +2,9 @@
 ' empty database, Update_Database, options. RENRIFEN_TEST_CONNECTION overrides the connection.
 Public Module TestDatabase
     Private Started As Boolean
+    ' The answers still waiting, and the watchdog that closes a dialog nobody answers.
+    Private ReadOnly Pending As New List(Of Timer)
+    Private Watchdog As Timer
 
     ' The program's default instance of its main window, the one its forms read.
     Public ReadOnly Property Main() As MAINFORM
@@ -11,6 +14,12 @@ Public Module TestDatabase
     End Property
 
     Public Sub Ensure()
+        ' A test starts with no answer left over from the one before it.
+        For Each T As Timer In Pending.ToArray
+            T.Dispose()
+        Next
+        Pending.Clear()
+        Guard()
         If Started Then Exit Sub
         Dim Override As String = Environment.GetEnvironmentVariable("RENRIFEN_TEST_CONNECTION")
         If Not String.IsNullOrEmpty(Override) Then Global.renrifen.My.MySettings.Default.ConnectionString = Override
@@ -51,10 +60,11 @@ Public Module TestDatabase
     ' FormName (or any form but MAINFORM when it is "") and hands it to Answer on the UI thread.
     Public Sub Answer(ByVal FormName As String, ByVal AnswerIt As Action(Of Form))
         Dim T As New Timer With {.Interval = 200}
+        Pending.Add(T)
         AddHandler T.Tick, Sub()
                                For Each F As Form In Application.OpenForms
                                    If F.Visible AndAlso F.Modal AndAlso (FormName = "" OrElse F.GetType.Name = FormName) Then
-                                       T.Stop() : T.Dispose()
+                                       T.Stop() : T.Dispose() : Pending.Remove(T)
                                        ' A failure here is printed and the dialog closed, so that it
                                        ' does not break out of the program's message loop.
                                        Try
@@ -68,5 +78,24 @@ Public Module TestDatabase
                                Next
                            End Sub
         T.Start()
+    End Sub
+
+    ' Closes a dialog that stays open for a minute with no answer, so that a failing test cannot
+    ' hang the run; the dialog's text is printed.
+    Private Sub Guard()
+        If Watchdog IsNot Nothing Then Watchdog.Dispose()
+        Dim Seen As New Dictionary(Of Form, DateTime)
+        Watchdog = New Timer With {.Interval = 1000}
+        AddHandler Watchdog.Tick, Sub()
+                                      For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                          If Not (F.Visible AndAlso F.Modal) Then Continue For
+                                          If Not Seen.ContainsKey(F) Then Seen(F) = DateTime.Now
+                                          If (DateTime.Now - Seen(F)).TotalSeconds > 60 Then
+                                              Console.Error.WriteLine("Closing unanswered " & F.GetType.Name & ": " & F.Text)
+                                              F.Close()
+                                          End If
+                                      Next
+                                  End Sub
+        Watchdog.Start()
     End Sub
 End Module
