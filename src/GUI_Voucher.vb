@@ -35,6 +35,7 @@ Public Class GUI_Voucher
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim G As Graphics = e.Graphics
         Dim M As RectangleF = CUI_Voucher.Margins_In_Points(e)
+        Dim One As New StringFormat(StringFormatFlags.NoWrap)
         Using F As New Font(FontFamily.GenericSansSerif, 9), B As New Font(FontFamily.GenericSansSerif, 9, FontStyle.Bold), T As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)
             Dim H As Single = F.GetHeight(G) + 2
             Dim Y As Single = M.Top
@@ -56,13 +57,13 @@ Public Class GUI_Voucher
                 Y += 4
                 G.DrawLine(Pens.Black, M.Left, Y, M.Right, Y)
                 For c As Integer = 0 To Body.Columns.Count - 1
-                    G.DrawString(Body.Columns(c).ColumnName, B, Brushes.Black, New RectangleF(M.Left + c * W, Y + 2, W, H))
+                    G.DrawString(Body.Columns(c).ColumnName, B, Brushes.Black, New RectangleF(M.Left + c * W, Y + 2, W, H), One)
                 Next
                 Y += H + 2
                 G.DrawLine(Pens.Black, M.Left, Y, M.Right, Y)
                 While RowNo < Body.Rows.Count AndAlso Y + H <= M.Bottom
                     For c As Integer = 0 To Body.Columns.Count - 1
-                        G.DrawString(Body.Rows(RowNo)(c).ToString, F, Brushes.Black, New RectangleF(M.Left + c * W, Y + 2, W, H))
+                        G.DrawString(Body.Rows(RowNo)(c).ToString, F, Brushes.Black, New RectangleF(M.Left + c * W, Y + 2, W, H), One)
                     Next
                     Y += H
                     RowNo += 1

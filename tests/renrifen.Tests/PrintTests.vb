@@ -8,10 +8,11 @@ Public Class PrintTests
     ' their text in print order.
     Private Function Printed(ByVal Since As DateTime, ByVal Text As String, ByVal Count As Integer) As List(Of String)
         Dim Found As New List(Of String)
-        For Wait As Integer = 1 To 130
+        Dim Until As DateTime = Now.AddSeconds(60)
+        While Now < Until
             Application.DoEvents()
             Threading.Thread.Sleep(500)
-            If Found.Count >= Count Then Wait = 124
+            If Found.Count >= Count AndAlso Until > Now.AddSeconds(3) Then Until = Now.AddSeconds(3)
             Found.Clear()
             If Directory.Exists(Folder) Then
                 For Each F As FileInfo In New DirectoryInfo(Folder).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Since).OrderBy(Function(x) x.LastWriteTime)
@@ -21,7 +22,7 @@ Public Class PrintTests
                     If S.Contains(Text) Then Found.Add(S)
                 Next
             End If
-        Next
+        End While
         Return Found
     End Function
 
@@ -87,12 +88,12 @@ Public Class PrintTests
 
     <Fact>
     Public Sub Multi_Print_prints_the_range_of_sales_bills_in_number_order()
-        TestDatabase.Ensure()
+        TestDatabase.Ready()
         Dim Prefix As String = "M" & Now.ToString("HHmmss") & "-"
         Dim Buyer As Integer = Account("MULTI " & Prefix)
-        Sale(Prefix & "12", Buyer, "CHAIN " & Prefix, 300)
-        Sale(Prefix & "11", Buyer, "BANGLE " & Prefix, 200)
-        Sale(Prefix & "13", Buyer, "COIN " & Prefix, 400)
+        Sale(Prefix & "12", Buyer, "CHAIN", 300)
+        Sale(Prefix & "11", Buyer, "BANGLE", 200)
+        Sale(Prefix & "13", Buyer, "COIN", 400)
         TestDatabase.Answer("MASTER_ACCOUNT_TYPES", Sub(F)
                                                         TestDatabase.Answer("MULTIPRINT", Sub(M)
                                                                                               Dim P As MULTIPRINT = M
@@ -104,22 +105,21 @@ Public Class PrintTests
                                                         CType(F, MASTER_ACCOUNT_TYPES).OK_Button.PerformClick()
                                                     End Sub)
         Dim Since As DateTime = Now.AddSeconds(-1)
-        Dim Menu As ToolStripMenuItem = TestDatabase.Main.MenuStrip1.Items.Cast(Of ToolStripMenuItem).First(Function(m) m.Text = "Sales")
-        Menu.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "Multi Print").PerformClick()
+        TestDatabase.MenuClick("Sales", "Multi Print")
         Dim Pages = Printed(Since, Prefix, 2)
         Assert.Equal(2, Pages.Count)
-        Assert.Contains("BANGLE " & Prefix, Pages(0))
-        Assert.Contains("CHAIN " & Prefix, Pages(1))
+        Assert.Contains("BANGLE", Pages(0))
+        Assert.Contains("CHAIN", Pages(1))
     End Sub
 
     <Fact>
     Public Sub Report_calls_give_the_text_and_the_preview_tab()
         TestDatabase.Ensure()
         Dim Key As String = "R" & Now.ToString("HHmmssfff")
-        Sale(Key, Account("GUEST " & Key), "CUP " & Key, 55)
+        Sale(Key, Account("GUEST " & Key), "CUP", 55)
         Dim Info As String = General_Class.Set_Print_CUIReportInfo("SALES BILL", Key, True)
         Assert.Contains("Customer    : GUEST " & Key, Info)
-        Assert.Contains("CUP " & Key, Info)
+        Assert.Contains("CUP", Info)
 
         General_Class.Set_Print_GUIReportInfo("SALES BILL A4", Key, True, "R1", "BILL " & Key)
         Assert.Contains(TestDatabase.Main.MDITAB.TabPages.Cast(Of TabPage), Function(t) t.Text = "BILL " & Key)
