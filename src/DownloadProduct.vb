@@ -42,7 +42,7 @@ Public Class DownloadProduct
     Dim A_Dt As New DataTable
     Public Sub SQL_LoadData()
         Try
-            Dim ServerName As String = "203.0.113.10"
+            Dim ServerName As String = My.Settings.OnlineStoreServer
             Dim DatabaseName As String = "OnlineStore"
             Dim UserName As String = "sa"
             Dim Password As String = "<password>"
@@ -73,7 +73,7 @@ Public Class DownloadProduct
     End Sub
     Public Sub SQL_Update()
         Try
-            Dim ServerName As String = "203.0.113.10"
+            Dim ServerName As String = My.Settings.OnlineStoreServer
             Dim DatabaseName As String = "OnlineStore"
             Dim UserName As String = "sa"
             Dim Password As String = "<password>"
@@ -104,14 +104,14 @@ Public Class DownloadProduct
     End Sub
     Public Sub AccountUpdate()
         Try
-            Dim Str As String = "INSERT INTO Master_Account(Name,Root,Parent,Child,IsGroup,ShortName,FullName,Description,Street,Address1,Address2,City,District,State,Country,DrugLicenceNO,RegisterNo,TIN,CST,Religion,MaritalStatus,Phone1,Phone2,EmailID1,EmailID2,DateOfJoin,PriceList,PointsID,Discount,DebitLimit,CreditLimit,Dateofreleave,BasicSalary,EmployeeID,ImageName,ResumeName,Proof1Name,Proof2Name,PartyType,AccountType,DateofBirth,Duedays,Online_ID,Password) VALUES(N'#Name#',N'CUSTOMER',N'Online Customer',N'#Name#',N'0',N'',N'#Fullname#',N'',N'',N'#Address1#',N'',N'#City#',N'', N'', N'',N'',N'',N'',N'',N'#Religion#',N'',N'#Phone#',N'',N'',N'',N'',N'STANDARD',N'',N'0',N'',N'',N'',N'0',N'',N'',N'',N'',N'',N'CUSTOMER',N'3',Null,'0','#Online_ID#','#Password#')"
+            Dim Str As String = "INSERT INTO Master_Account(Name,Root,Parent,Child,IsGroup,ShortName,FullName,Description,Street,Address1,Address2,City,District,State,Country,DrugLicenceNO,RegisterNo,TIN,CST,PIN,MaritalStatus,Phone1,Phone2,EmailID1,EmailID2,DateOfJoin,PriceList,PointsID,Discount,DebitLimit,CreditLimit,Dateofreleave,BasicSalary,EmployeeID,ImageName,ResumeName,Proof1Name,Proof2Name,PartyType,AccountType,DateofBirth,Duedays,Online_ID,Password) VALUES(N'#Name#',N'CUSTOMER',N'Online Customer',N'#Name#',N'0',N'',N'#Fullname#',N'',N'',N'#Address1#',N'',N'#City#',N'', N'', N'',N'',N'',N'',N'',N'#Pin#',N'',N'#Phone#',N'',N'',N'',N'',N'STANDARD',N'',N'0',N'',N'',N'',N'0',N'',N'',N'',N'',N'',N'CUSTOMER',N'3',Null,'0','#Online_ID#','#Password#')"
             For i As Integer = 0 To Account_Dt.Rows.Count - 1
                 If General_Class.SingleInteger("Select Count(*) from Master_Account where Online_ID='" & Account_Dt.Rows(i).Item("Customer").ToString.Replace("'", "''") & "'", False) = 0 Then
                     Dim cmd As String = Str
                     cmd = cmd.Replace("#Online_ID#", CStr(Account_Dt.Rows(i).Item("Customer")).Replace("'", "''"))
                     cmd = cmd.Replace("#Name#", Account_Dt.Rows(i).Item("Name").ToString.Replace("'", ""))
                     cmd = cmd.Replace("#Fullname#", Account_Dt.Rows(i).Item("Fullname").ToString.Replace("'", ""))
-                    cmd = cmd.Replace("#Phone#", CStr(Account_Dt.Rows(i).Item("Phone")).Replace("'", "''"))
+                    cmd = cmd.Replace("#Phone#", Account_Dt.Rows(i).Item("Phone").ToString.Replace("'", "''"))
                     cmd = cmd.Replace("#Address1#", Account_Dt.Rows(i).Item("Address1").ToString.Replace("'", ""))
                     cmd = cmd.Replace("#City#", Account_Dt.Rows(i).Item("City").ToString.Replace("'", ""))
                     cmd = cmd.Replace("#Pin#", Account_Dt.Rows(i).Item("Pin").ToString.Replace("'", ""))
@@ -133,7 +133,7 @@ Public Class DownloadProduct
                 StrCmd = StrCmd.Replace("#Ref_ID#", CStr(Order_Dt.Rows(i).Item("Ref_ID")).Replace("'", "''"))
                 StrCmd = StrCmd.Replace("#AccountID#", General_Class.SingleInteger("Select ID from Master_Account Where Online_ID='" & Order_Dt.Rows(i).Item("Customer").ToString.Replace("'", "''") & "'", False))
                 StrCmd = StrCmd.Replace("#ProductID#", Order_Dt.Rows(i).Item("ProductID").ToString.Replace("'", ""))
-                StrCmd = StrCmd.Replace("#BatchID#", CStr(Order_Dt.Rows(i).Item("BatchID")).Replace("'", "''"))
+                StrCmd = StrCmd.Replace("#BatchID#", Order_Dt.Rows(i).Item("BatchID").ToString.Replace("'", "''"))
                 StrCmd = StrCmd.Replace("#Quantity#", Order_Dt.Rows(i).Item("Qty").ToString.Replace("'", ""))
                 StrCmd = StrCmd.Replace("#Discount#", "0")
                 StrCmd = StrCmd.Replace("#Rate#", Order_Dt.Rows(i).Item("Rate").ToString.Replace("'", ""))

@@ -218,7 +218,7 @@ Partial Module General_Class
         Dim connetionString As String
         Dim cnn As MySql.Data.MySqlClient.MySqlConnection
         Dim cmd As MySql.Data.MySqlClient.MySqlCommand
-        connetionString = "Server=db.example; User Id=YOUR_USER_ID; Password=YOUR_PASSWORD; Database=appdata"
+        connetionString = My.Settings.MySQLConnectionString
         Dim con As New MySql.Data.MySqlClient.MySqlConnection
         Dim tab As New DataTable
         cnn = New MySql.Data.MySqlClient.MySqlConnection(connetionString)
@@ -227,15 +227,12 @@ Partial Module General_Class
 
             cmd = New MySql.Data.MySqlClient.MySqlCommand()
             With cmd
-                .CommandText = "INSERT INTO contacts (`companyname`, `phone`, `city`, `email`, `datafile`, `name`) values (@companyname,@phone,@city,@email,@datafile,@name)"
+                .CommandText = Qry
                 .Connection = cnn
                 .CommandType = CommandType.Text
-                .Parameters.AddWithValue("@companyname", "SampleCompany")
-                .Parameters.AddWithValue("@phone", "5550100200")
-                .Parameters.AddWithValue("@city", "TRM")
-                .Parameters.AddWithValue("@email", "info@company.example")
-                .Parameters.AddWithValue("@datafile", "khdfkasfhkashdfkasjfhkjsad")
-                .Parameters.AddWithValue("@name", "MyPC")
+                For i As Integer = 0 To al_field.Count - 1
+                    .Parameters.AddWithValue(al_field(i), al_values(i))
+                Next
 
             End With
 

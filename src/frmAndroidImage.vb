@@ -17,7 +17,7 @@ Public Class frmAndroidImage
     Dim L_Entry As Decimal = 0D
     Dim C_Row As Integer = 0
     Dim L_VNo As Integer = 0
-    Dim Servername As String = "203.0.113.10,2179"
+    Dim Servername As String = My.Settings.StoreCatalogServer
     Dim Database As String = "StoreCatalog"
     Dim A_ID As String = "sa"
     Dim A_Password As String = "YOUR_PASSWORD"

@@ -58,4 +58,12 @@ if ! port_open "$TPORT"; then
   echo $! > "$DIR/tds.pid"
   wait_port "$TPORT" "TDS server, see $LOG"
 fi
+# The online store's databases (stubs/OnlineStore.sql, StoreCatalog.sql; plain T-SQL that
+# MariaDB takes as it is) and its MySQL database appdata: loaded when they have no tables.
+for DB in OnlineStore StoreCatalog appdata; do
+  if [ -z "$(mariadb --socket="$SOCK" -u root -N -e "SELECT 1 FROM information_schema.tables WHERE table_schema='$DB' LIMIT 1")" ]; then
+    mariadb --socket="$SOCK" -u root -e "CREATE DATABASE IF NOT EXISTS \`$DB\`"
+    mariadb --socket="$SOCK" -u root "$DB" < "$HERE/$DB.sql"
+  fi
+done
 echo "start.sh: MariaDB on 127.0.0.1:$MPORT, TDS on 127.0.0.1:$TPORT (log $LOG)"

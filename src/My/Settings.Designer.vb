@@ -566,6 +566,42 @@ Namespace My
                 Me("Profit_ReportTitle") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10")>  _
+        Public Property OnlineStoreServer() As String
+            Get
+                Return CType(Me("OnlineStoreServer"),String)
+            End Get
+            Set
+                Me("OnlineStoreServer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10,2179")>  _
+        Public Property StoreCatalogServer() As String
+            Get
+                Return CType(Me("StoreCatalogServer"),String)
+            End Get
+            Set
+                Me("StoreCatalogServer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Server=db.example; User Id=YOUR_USER_ID; Password=YOUR_PASSWORD; Database=appdata")>  _
+        Public Property MySQLConnectionString() As String
+            Get
+                Return CType(Me("MySQLConnectionString"),String)
+            End Get
+            Set
+                Me("MySQLConnectionString") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
