@@ -200,6 +200,7 @@ Public Class OnlineTests
 
     <Fact>
     Public Sub Insert_MYSQL_inserts_the_given_fields_and_values()
+        TestDatabase.Ensure()
         Dim Name As String = TestDatabase.Unique("PC")
         Dim Fields As New ArrayList From {"@companyname", "@phone", "@city", "@email", "@datafile", "@name"}
         Dim Values As New ArrayList From {"Asha Stores", "9000000003", "Salem", "asha@shop.test", "key-1", Name}
