@@ -5,7 +5,13 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
 dotnet build tests/renrifen.Tests -nologo -v q
-if [ -f stubs/start.sh ]; then bash stubs/start.sh; fi
+bash stubs/start.sh
+# The tests' own database, new on every run (the runner under Mono does not read a test
+# project's App.config, so the connection comes from this variable).
+db=renrifen_test
+export RENRIFEN_TEST_CONNECTION="${RENRIFEN_TEST_CONNECTION:-Data Source=127.0.0.1,${RENRIFEN_TDS_PORT:-1433};Initial Catalog=$db;User ID=sa;Password=renrifen}"
+db=$(sed -E 's/.*Initial Catalog=([^;]*).*/\1/' <<<"$RENRIFEN_TEST_CONNECTION")
+mariadb --socket="${RENRIFEN_MARIADB_DIR:-/tmp/renrifen-mariadb}/mysqld.sock" -u root -e "DROP DATABASE IF EXISTS \`$db\`"
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
 out=$(mktemp)
 set +e
