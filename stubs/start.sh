@@ -66,4 +66,11 @@ for DB in OnlineStore StoreCatalog appdata; do
     mariadb --socket="$SOCK" -u root "$DB" < "$HERE/$DB.sql"
   fi
 done
+# The printer PDF (cupsd with cups-pdf): a print lands as a PDF file in ~/PDF.
+if command -v cupsd >/dev/null; then
+  pgrep -x cupsd >/dev/null || cupsd
+  for _ in $(seq 1 20); do lpstat -r 2>/dev/null | grep -qx "scheduler is running" && break; sleep 0.5; done
+  lpstat -v PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+  lpadmin -d PDF
+fi
 echo "start.sh: MariaDB on 127.0.0.1:$MPORT, TDS on 127.0.0.1:$TPORT (log $LOG)"
