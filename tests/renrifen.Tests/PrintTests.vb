@@ -124,4 +124,30 @@ Public Class PrintTests
         General_Class.Set_Print_GUIReportInfo("SALES BILL A4", Key, True, "R1", "BILL " & Key)
         Assert.Contains(TestDatabase.Main.MDITAB.TabPages.Cast(Of TabPage), Function(t) t.Text = "BILL " & Key)
     End Sub
+    <Fact>
+    Public Sub A_booking_prints_its_slip_from_the_hotel_form()
+        TestDatabase.Ready()
+        Dim Key As String = TestDatabase.Unique("P")
+        Dim Guest As Integer = Account("GUEST " & Key)
+        TestDatabase.Exec("INSERT INTO Master_Room (RoomNo, Type) VALUES ('R" & Key & "', '0')")
+        Dim Room As Integer = General_Class.SingleInteger("SELECT ID FROM Master_Room WHERE RoomNo='R" & Key & "'", False)
+        TestDatabase.Exec("INSERT INTO HotelBooking_Body (VNo, Date, AccountID, Adult, Child, Status, CheckINTime, CheckOutTime, RoomNo, Rooms, Advance) VALUES ('" & Key & "', '12/14/2026', " & Guest & ", 2, 0, 'BOOKING', '12/20/2026 12:00', '12/21/2026 12:00', 1, 1, 500)")
+        Dim ID As Integer = General_Class.SingleInteger("SELECT ID FROM HotelBooking_Body WHERE VNo='" & Key & "'", False)
+        TestDatabase.Exec("INSERT INTO HotelRoomBooking_Body (VNo, RoomNo, RoomQty, Days, Rate) VALUES (" & ID & ", " & Room & ", 1, 1, 1500)")
+        TestDatabase.Answer("frmSEARCH", Sub(F)
+                                             CType(F, frmSEARCH).QuotaID = ID : CType(F, frmSEARCH).Quota = Key
+                                             F.DialogResult = DialogResult.OK
+                                         End Sub)
+        TestDatabase.Answer("frmReservationform", Sub(F)
+                                                      CType(F, frmReservationform).BTN_Print.PerformClick()
+                                                      F.DialogResult = DialogResult.Cancel
+                                                  End Sub)
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
+        Dim Pages = Printed(Since, Key, 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains("HOTEL BOOKING", Pages(0))
+        Assert.Contains("GUEST " & Key, Pages(0))
+        Assert.Contains("R" & Key, Pages(0))
+    End Sub
 End Class
