@@ -113,6 +113,19 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub Set_BillPrintInfo_prints_the_drawn_layout_of_that_name()
+        TestDatabase.Ensure()
+        Dim Key As String = "B" & Now.ToString("HHmmssfff")
+        Sale(Key, Account("CLIENT " & Key), "BOWL", 88)
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        General_Class.Set_BillPrintInfo("SALES BILL A4", Key)
+        Dim Pages = Printed(Since, Key, 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains("CLIENT " & Key, Pages(0))
+        Assert.Contains("BOWL", Pages(0))
+    End Sub
+
+    <Fact>
     Public Sub Report_calls_give_the_text_and_the_preview_tab()
         TestDatabase.Ensure()
         Dim Key As String = "R" & Now.ToString("HHmmssfff")
