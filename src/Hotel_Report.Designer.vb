@@ -39,12 +39,14 @@ Partial Class Hotel_Report
         Me.CPanel = New System.Windows.Forms.Panel()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.BTN_CleaningSummary = New System.Windows.Forms.Button()
+        Me.Excel_BTN = New System.Windows.Forms.Button()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.Color.SlateGray
+        Me.Panel1.Controls.Add(Me.Excel_BTN)
         Me.Panel1.Controls.Add(Me.Label5)
         Me.Panel1.Controls.Add(Me.BTN_CleaningSummary)
         Me.Panel1.Controls.Add(Me.Label7)
@@ -296,6 +298,20 @@ Partial Class Hotel_Report
         Me.BTN_CleaningSummary.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
         Me.BTN_CleaningSummary.UseVisualStyleBackColor = True
         '
+        'Excel_BTN
+        '
+        Me.Excel_BTN.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Excel_BTN.FlatAppearance.BorderSize = 0
+        Me.Excel_BTN.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Excel_BTN.Font = New System.Drawing.Font("Tahoma", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Excel_BTN.ForeColor = System.Drawing.Color.White
+        Me.Excel_BTN.Location = New System.Drawing.Point(0, 465)
+        Me.Excel_BTN.Name = "Excel_BTN"
+        Me.Excel_BTN.Size = New System.Drawing.Size(100, 38)
+        Me.Excel_BTN.TabIndex = 35
+        Me.Excel_BTN.Text = "Excel"
+        Me.Excel_BTN.UseVisualStyleBackColor = True
+        '
         'Hotel_Report
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
@@ -332,4 +348,5 @@ Partial Class Hotel_Report
     Friend WithEvents Receipt_Details As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents BTN_CleaningSummary As System.Windows.Forms.Button
+    Friend WithEvents Excel_BTN As System.Windows.Forms.Button
 End Class

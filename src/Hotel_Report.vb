@@ -51,7 +51,7 @@ Public Class Hotel_Report
     End Sub
 
  
-    Private Sub Excel_BTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Excel_BTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Excel_BTN.Click
         Try
             Call ExportToExcel()
         Catch ex As Exception
@@ -103,6 +103,7 @@ Public Class Hotel_Report
                 For II As Integer = 0 To My.Settings.Super_DGV.RowCount - 1 Step 1
                     r = s.Table.Rows.Add()
                     For III As Integer = 0 To My.Settings.Super_DGV.ColumnCount - 1 Step 1
+                        If My.Settings.Super_DGV.Columns(III).Visible = False Then Continue For
                         If IsDBNull(My.Settings.Super_DGV.Rows(II).Cells(III).Value) Then
                             ' This writes the empty string back into the shared grid itself, so
                             ' the DBNull values stay replaced after the export.

@@ -12,10 +12,9 @@ Public Class REP_GENERATE
     Dim GST_Condition As String = ""
 
     ''' <summary>
-    ''' One handler serves six buttons and picks the view by the sender's Name. BTN_Hotel is not in
-    ''' this list, so the hotel view opens only from the Shown handler.
+    ''' One handler serves the seven buttons and picks the view by the sender's Name.
     ''' </summary>
-    Private Sub BTN_Sales_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Sales.Click, BTN_Purchase.Click, BTN_Product.Click, BTN_Account.Click, BTN_Profit.Click, BTN_FinalAccounts.Click
+    Private Sub BTN_Sales_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Sales.Click, BTN_Purchase.Click, BTN_Product.Click, BTN_Account.Click, BTN_Profit.Click, BTN_FinalAccounts.Click, BTN_Hotel.Click
         Select Case sender.Name
             Case BTN_Sales.Name
                 Sales()
@@ -29,6 +28,8 @@ Public Class REP_GENERATE
                 Profit()
             Case BTN_FinalAccounts.Name
                 Finalaccount()
+            Case BTN_Hotel.Name
+                Hotel()
 
         End Select
     End Sub
@@ -93,8 +94,8 @@ Public Class REP_GENERATE
                 Me.CPanel.Controls(l).Hide()
                 If Me.CPanel.Controls(l).Name = "REPProfit_Module" Then
                     Y = CPanel.Controls(l)
-                    My.Settings.Sales_DGV = Y.DGV
-                    My.Settings.Sales_ReportTitle = Y.SubTitle
+                    My.Settings.Profit_DGV = Y.DGV
+                    My.Settings.Profit_ReportTitle = Y.SubTitle
                     Me.CPanel.Controls(l).Show()
                     added = 1
                 End If
@@ -126,8 +127,8 @@ Public Class REP_GENERATE
                 Me.CPanel.Controls(l).Hide()
                 If Me.CPanel.Controls(l).Name = "REPFinalAccounts_Module" Then
                     Y = CPanel.Controls(l)
-                    My.Settings.Sales_DGV = Y.DGV
-                    My.Settings.Sales_ReportTitle = Y.SubTitle
+                    My.Settings.Final_DGV = Y.DGV
+                    My.Settings.Final_ReportTitle = Y.SubTitle
                     Me.CPanel.Controls(l).Show()
                     added = 1
                 End If
@@ -158,8 +159,8 @@ Public Class REP_GENERATE
                 Me.CPanel.Controls(l).Hide()
                 If Me.CPanel.Controls(l).Name = "REPHotel_Module" Then
                     KG = CPanel.Controls(l)
-                    My.Settings.Sales_DGV = KG.DGV
-                    My.Settings.Sales_ReportTitle = KG.SubTitle
+                    My.Settings.Final_DGV = KG.DGV
+                    My.Settings.Final_ReportTitle = KG.SubTitle
                     Me.CPanel.Controls(l).Show()
                     added = 1
                 End If
@@ -284,7 +285,9 @@ Public Class REP_GENERATE
                 Case "product"
                     ExportToExcel(My.Settings.Product_DGV, My.Settings.Product_ReportTitle)
                 Case "profit"
-                    ExportToExcel(My.Settings.Profit_DGV, My.Settings.Product_ReportTitle)
+                    ExportToExcel(My.Settings.Profit_DGV, My.Settings.Profit_ReportTitle)
+                Case "final accounts", "hotel"
+                    ExportToExcel(My.Settings.Final_DGV, My.Settings.Final_ReportTitle)
                 Case Else
                     Exit Sub
             End Select
@@ -549,9 +552,10 @@ Public Class REP_GENERATE
 
   
     ''' <summary>
-    ''' BTN_Hotel, Excel_BTN and Print_BTN are not touched and keep their designer visibility.
+    ''' Excel_BTN and Print_BTN are not touched and keep their designer visibility.
     ''' </summary>
     Sub HideInfo()
+        Me.BTN_Hotel.Visible = False
         Me.BTN_Account.Visible = False
         Me.BTN_Product.Visible = False
         Me.BTN_Sales.Visible = False
@@ -589,6 +593,7 @@ Public Class REP_GENERATE
 
             Me.BTN_FinalAccounts.Visible = True
         End If
+        If Me.Tag = "M5_1_10" Then Me.BTN_Hotel.Visible = True
     End Sub
 
     Private Sub REP_GENERATE_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.LostFocus
@@ -603,8 +608,7 @@ Public Class REP_GENERATE
     End Sub
 
     ''' <summary>
-    ''' The same ids open the matching report when the form first appears. M5_1_10 opens the hotel
-    ''' view, which has no button case in the Load handler.
+    ''' The same ids open the matching report when the form first appears.
     ''' </summary>
     Private Sub REP_GENERATE_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         If Me.Tag = "M5_1_1" Then
