@@ -50,7 +50,7 @@ Public Class REP_Module
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        SubTitle = BTN_Ledger.Text & " " & FromDate.Value.ToString("dd/MM/yyyy") & " - " & ToDate.Value.ToString("dd/MM/yyyy")
+        SubTitle = BTN_Ledger.Text & " " & FromDate.Value.ToString("dd-MM-yyyy") & " to " & ToDate.Value.ToString("dd-MM-yyyy")
         Publish()
     End Sub
 End Class
@@ -100,7 +100,7 @@ Public Class REPAccount_Module
         Text = "Account Balance Report" : DGV.Name = "Account_Portrait"
     End Sub
     Protected Overrides Function Query() As String
-        Return "Select A.Name as Party,V.Mode,Count(*) as Bills,Sum(V.InvoiceValue) as [Bill Amount],Sum(V.Paid) as Paid,Sum(V.Balance) as Balance From Balancevoucher V Join Master_Account A On A.ID=V.Account Where V.Date Between @From And @To Group By A.Name,V.Mode Order By A.Name"
+        Return "Select A.Name as Party,V.Mode,Count(*) as Bills,Sum(V.InvoiceValue) as [Bill Amount],Sum(V.Paid) as Paid,Sum(V.Balance) as Balance From Balancevoucher V Join Master_Account A On A.ID=V.Account Where V.Date<=@To Group By A.Name,V.Mode Order By A.Name"
     End Function
     Protected Overrides Sub Publish()
         My.Settings.Account_DGV = DGV : My.Settings.Account_ReportTitle = SubTitle
