@@ -20,23 +20,23 @@ Namespace CarlosAg.ExcelXmlWriter
             Using W As XmlWriter = XmlWriter.Create(Path, Settings)
                 W.WriteStartDocument()
                 W.WriteProcessingInstruction("mso-application", "progid=""Excel.Sheet""")
-                W.WriteStartElement("Workbook", SS)
+                W.WriteStartElement("", "Workbook", SS)
                 W.WriteAttributeString("xmlns", "ss", Nothing, SS)
                 For Each Sheet As Worksheet In Worksheets
-                    W.WriteStartElement("Worksheet", SS)
-                    W.WriteAttributeString("Name", SS, If(Sheet.Name = "", "Sheet1", Sheet.Name))
-                    W.WriteStartElement("Table", SS)
+                    W.WriteStartElement("", "Worksheet", SS)
+                    W.WriteAttributeString("ss", "Name", SS, If(Sheet.Name = "", "Sheet1", Sheet.Name))
+                    W.WriteStartElement("", "Table", SS)
                     For Each Column As WorksheetColumn In Sheet.Table.Columns
-                        W.WriteStartElement("Column", SS)
-                        W.WriteAttributeString("Width", SS, Column.Width.ToString)
+                        W.WriteStartElement("", "Column", SS)
+                        W.WriteAttributeString("ss", "Width", SS, Column.Width.ToString)
                         W.WriteEndElement()
                     Next
                     For Each Row As WorksheetRow In Sheet.Table.Rows
-                        W.WriteStartElement("Row", SS)
+                        W.WriteStartElement("", "Row", SS)
                         For Each Cell As WorksheetCell In Row.Cells
-                            W.WriteStartElement("Cell", SS)
-                            W.WriteStartElement("Data", SS)
-                            W.WriteAttributeString("Type", SS, Cell.Type.ToString)
+                            W.WriteStartElement("", "Cell", SS)
+                            W.WriteStartElement("", "Data", SS)
+                            W.WriteAttributeString("ss", "Type", SS, Cell.Type.ToString)
                             W.WriteString(Cell.Data)
                             W.WriteEndElement()
                             W.WriteEndElement()
