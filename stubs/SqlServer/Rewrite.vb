@@ -304,7 +304,7 @@ Public Class Rw
                     Case "@@ERROR" : out.Add(X("0"))
                     Case Else : out.Add(If(InFunc, X("v_" & t.Text.TrimStart("@"c)), t))
                 End Select
-            ElseIf t.IsW("INFORMATION_SCHEMA", "sys") AndAlso nx IsNot Nothing AndAlso nx.IsP(".") AndAlso i + 2 < nodes.Count Then
+            ElseIf (t.IsW("INFORMATION_SCHEMA", "sys") OrElse (t.Kind = K.Q AndAlso t.Text.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase))) AndAlso nx IsNot Nothing AndAlso nx.IsP(".") AndAlso i + 2 < nodes.Count Then
                 Dim nm = nodes(i + 2).Text
                 out.Add(X(SysTable(t.Text, nm)))
                 i += 2
@@ -437,7 +437,7 @@ Public Class Rw
             Return X("CAST(COALESCE(STR_TO_DATE(" & ve & ", '%m/%d/%Y %h:%i:%s %p'), STR_TO_DATE(" & ve & ", '%m/%d/%Y %h:%i %p'), STR_TO_DATE(" & ve & ", '%m/%d/%Y %H:%i:%s'), STR_TO_DATE(" & ve & ", '%m/%d/%Y'), " & ve & ") AS " & ty & ")")
         End If
         If tt(0).IsW("bit") Then Return X("(CAST(" & ve & " AS DECIMAL(38,10))<>0)")
-        Return X("CAST(" & ve & " AS " & ty & ")", str)
+        Return X("CAST(" & ve & " AS " & ty & ")" & If(str, " COLLATE utf8mb4_unicode_ci", ""), str)
     End Function
 
     Private Shared Function Unit(t As Tk) As String
