@@ -14,6 +14,7 @@ Public Class PRINT_Preview_Control
     ''' <summary>Mode "PREVIEW" shows the pages here; any other mode prints them.</summary>
     Public Sub Print_BTN_Click(ByVal sender As Object, ByVal e As EventArgs, ByVal mode As String, ByVal title As String)
         Me.Title = title
+        Dock = DockStyle.Fill
         PDoc.DocumentName = title
         PDoc.DefaultPageSettings.Landscape = Orientation.ToLower.Contains("landscape")
         If mode = "PREVIEW" Then

@@ -43,6 +43,7 @@ Public Class REP_Module
                 If C.ValueType Is GetType(Decimal) OrElse C.ValueType Is GetType(Double) OrElse C.ValueType Is GetType(Long) OrElse C.ValueType Is GetType(Integer) Then
                     C.Tag = "num"
                     C.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    If C.ValueType Is GetType(Decimal) OrElse C.ValueType Is GetType(Double) Then C.DefaultCellStyle.Format = "0.00"
                 ElseIf C.ValueType Is GetType(Date) Then
                     C.DefaultCellStyle.Format = "dd/MM/yyyy HH:mm"
                 End If
