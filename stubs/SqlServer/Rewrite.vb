@@ -437,7 +437,7 @@ Public Class Rw
             Return X("CAST(COALESCE(STR_TO_DATE(" & ve & ", '%m/%d/%Y %h:%i:%s %p'), STR_TO_DATE(" & ve & ", '%m/%d/%Y %h:%i %p'), STR_TO_DATE(" & ve & ", '%m/%d/%Y %H:%i:%s'), STR_TO_DATE(" & ve & ", '%m/%d/%Y'), " & ve & ") AS " & ty & ")")
         End If
         If tt(0).IsW("bit") Then Return X("(CAST(" & ve & " AS DECIMAL(38,10))<>0)")
-        Return X("CAST(" & ve & " AS " & ty & ")", str)
+        Return X("CAST(" & ve & " AS " & ty & ")" & If(str, " COLLATE utf8mb4_unicode_ci", ""), str)
     End Function
 
     Private Shared Function Unit(t As Tk) As String
