@@ -45,7 +45,7 @@ Public Class MASTER_AGENCY_ORDER
         EXECmd = " Parent "
         If Def_SupGroup <> "" Then EXECmd = Def_SupGroup
 
-        ADDORDER = " '' as OrderQty,"
+        ADDORDER = " IsNull(OrderQty,0) as OrderQty,"
         If OrderbySales <> "" Then ADDORDER = OrderbySales
 
         ' Products are grouped under a header row each time a new Parent value is first seen.
@@ -54,7 +54,7 @@ Public Class MASTER_AGENCY_ORDER
         ' and whose BatchDate equals the product's Bdate, or over all such batches when Bdate is
         ' null; they fall back to 0 when no batch matches.
         RCD = Get_Datatable("Select ID,Name," & EXECmd & " as Parent," & _
-                            "Description,(Select IsNull(Max(WSQty),0) from Master_Batchlist Where ID=Mp.ID) " & _
+                            "Description,(Select IsNull(Max(WSQty),0) from Master_Batchlist Where Product=Mp.ID) " & _
                             " as WSQty,Quantity as Qty,IsNull((select Max(MRP) from master_Batchlist where PRODUCT=mp.id " & _
                             "And ISNull(StopSales,0)=0 And (BatchDate =Mp.Bdate or isnull(convert(NVarchar(20),Mp.bdate),'')='') ),0) as MRP," & _
                             "IsNull((select Max(Salesrate) from master_Batchlist where PRODUCT=mp.id And ISNull(StopSales,0)=0 " & _

@@ -2,9 +2,13 @@ Imports System.Data.SqlClient
 Public Class SEARCHDIALOG
     ' Tag names the list: ACCOUNT (Master_Account; AccessibleDescription adds to the Where) or
     ' CASH_BILL (Cash_Header vouchers of the Type in AccessibleName; AccessibleDescription adds to
-    ' the Where). The row picked is returned in SEARCHTXT: Text = name or VNo, Tag = ID or VNo.
+    ' the Where), ALLPRODUCT (Master_Product, groups shown as #name) or GROUPPRODUCT (the product
+    ' groups). The row picked is returned in SEARCHTXT: Text = name or VNo, Tag = ID or VNo.
+    ' NameDATA names what is searched for, in the title.
+    Public NameDATA As String = ""
 
     Private Sub SEARCHDIALOG_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If NameDATA <> "" Then Me.Text = "Search " & NameDATA
         LoadList()
     End Sub
 
@@ -15,6 +19,10 @@ Public Class SEARCHDIALOG
                 Qry = "Select Top(50) ID,Name,Fullname,City From Master_Account Where Name Like @Text " & Me.AccessibleDescription & " Order By Name"
             Case "CASH_BILL"
                 Qry = "Select Top(50) VNo,Convert(Nvarchar(20),Date,103) as Date,(Select Name From Master_Account Where ID=H.Account) as Account,NetAmount From Cash_Header H Where Type=@Type And VNo Like @Text " & Me.AccessibleDescription & " Order By Date,VNo"
+            Case "ALLPRODUCT"
+                Qry = "Select Top(50) ID,Case When IsGroup=1 Then '#'+Name Else Name End as Name,Parent,Quantity From Master_Product Where Name Like @Text " & Me.AccessibleDescription & " Order By IsGroup Desc,Name"
+            Case "GROUPPRODUCT"
+                Qry = "Select Top(50) ID,Name,Root From Master_Product Where IsGroup=1 And Name Like @Text " & Me.AccessibleDescription & " Order By Name"
         End Select
         If Qry = "" Then Exit Sub
         Dim DT As New DataTable
@@ -36,7 +44,7 @@ Public Class SEARCHDIALOG
         Dim Row As DataRowView = DGV.CurrentRow.DataBoundItem
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Select Case Convert.ToString(Me.Tag)
-            Case "ACCOUNT"
+            Case "ACCOUNT", "ALLPRODUCT", "GROUPPRODUCT"
                 SEARCHTXT.Tag = Row("ID")
                 SEARCHTXT.Text = Row("Name").ToString
             Case "CASH_BILL"
