@@ -38,10 +38,14 @@ Public Class frmKotproduct
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If NameTxt.Text.Trim = "" Then NameTxt.Focus() : Exit Sub
-        ' A unit typed that is not in the list is added to Master_Unit.
-        If UnitCombo.SelectedValue Is Nothing And UnitCombo.Text.Trim <> "" Then
+        ' The unit is the one named in the box; a name not in the list is added to Master_Unit.
+        Dim UnitID As Object = DBNull.Value
+        Dim UnitIndex As Integer = UnitCombo.FindStringExact(UnitCombo.Text.Trim)
+        If UnitIndex >= 0 Then
+            UnitID = CType(UnitCombo.Items(UnitIndex), DataRowView)("ID")
+        ElseIf UnitCombo.Text.Trim <> "" Then
             General_Class.Cmd_ExecuteParameter("Insert Into Master_Unit(Name) Values(@Name)", New Hashtable From {{"@Name", UnitCombo.Text.Trim}})
-            UnitCombo.SelectedValue = CLng(Table("Select Max(ID) From Master_Unit Where Name=@Name", "@Name", UnitCombo.Text.Trim).Rows(0)(0))
+            UnitID = Table("Select Max(ID) From Master_Unit Where Name=@Name", "@Name", UnitCombo.Text.Trim).Rows(0)(0)
         End If
         Dim HT As New Hashtable
         HT("@Name") = NameTxt.Text.Trim
@@ -63,7 +67,7 @@ Public Class frmKotproduct
         If Val(IDTxt.Text) = 0 Then Exit Sub
         Dim PR As New Hashtable
         PR("@ID") = CLng(Val(IDTxt.Text))
-        PR("@Unit") = If(UnitCombo.SelectedValue Is Nothing, CObj(DBNull.Value), UnitCombo.SelectedValue)
+        PR("@Unit") = UnitID
         PR("@SalesRate") = HT("@SalesRate")
         PR("@PurchaseRate") = HT("@PurchaseRate")
         PR("@MRP") = HT("@MRP")

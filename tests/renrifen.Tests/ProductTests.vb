@@ -349,4 +349,174 @@ Public Class ProductTests
         Assert.Equal(24D, CDec(Lines.Rows(0)("Quantity")))
         F.Close()
     End Sub
+    ' The list's grid (a Private field of its designer).
+    Private Shared Function KotGrid(ByVal F As MASTER_Kotproduct) As DataGridView
+        Return F.Controls.Find("DGV", True)(0)
+    End Function
+
+    Private Shared Function KotRow(ByVal F As MASTER_Kotproduct, ByVal Name As String) As DataGridViewRow
+        Return KotGrid(F).Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(R) Convert.ToString(R.Cells("Product").Value) = Name)
+    End Function
+
+    ' Two KOT groups: each heads its products, with the tax name and the default unit's rate.
+    <Fact>
+    Public Sub Kot_master_lists_the_KOT_products_by_group_and_refreshes()
+        Ready()
+        Dim Key As String = Unique("KT")
+        Exec("Insert Into Master_Account(Name,FullName,ISGroup,AccountType,TaxRate) Values('GST5" & Key & "','',0,50,5)")
+        Dim P1 As Integer = Product(Key & "TEA", "A" & Key, 0, 0, 0, 0, "KOTPRODUCT")
+        Product(Key & "COFFEE", "B" & Key, 0, 0, 0, 0, "KOTPRODUCT")
+        Product(Key & "SOAP", "A" & Key, 0, 0, 0, 0, "OTHER")
+        Exec("Update Master_Product Set Tax=(Select Max(ID) From Master_Account Where Name='GST5" & Key & "') Where ID=" & P1)
+        Main.Open_KotMaster(Nothing, EventArgs.Empty)
+        Dim F As MASTER_Kotproduct = Opened(Of MASTER_Kotproduct)()
+        Dim Head As DataGridViewRow = KotRow(F, "A" & Key)
+        Assert.Equal(Color.Green, Head.DefaultCellStyle.BackColor)
+        Dim Tea As DataGridViewRow = KotGrid(F).Rows(Head.Index + 1)
+        Assert.Equal(Key & "TEA", Tea.Cells("Product").Value)
+        Assert.Equal("GST5" & Key, Tea.Cells("Tax").Value)
+        Assert.Equal(10D, CDec(Tea.Cells("SalesRate").Value))
+        Assert.Equal(Key & "COFFEE", KotGrid(F).Rows(KotRow(F, "B" & Key).Index + 1).Cells("Product").Value)
+        Assert.Null(KotRow(F, Key & "SOAP"))
+        Product(Key & "MILK", "A" & Key, 0, 0, 0, 0, "KOTPRODUCT")
+        Click(F.BTN_REFRESH)
+        Assert.NotNull(KotRow(F, Key & "MILK"))
+        F.Close()
+    End Sub
+
+    ' New product: the group is picked (a new name makes the group), then the product is filled.
+    <Fact>
+    Public Sub Kot_master_new_product_in_a_new_group_and_edit_with_Enter()
+        Ready()
+        Dim Key As String = Unique("KN")
+        Main.Open_KotMaster(Nothing, EventArgs.Empty)
+        Dim F As MASTER_Kotproduct = Opened(Of MASTER_Kotproduct)()
+        TestDatabase.Answer("PRODUCTGROUP", Sub(D)
+                                                Dim G As PRODUCTGROUP = D
+                                                G.GroupNameTxt.Text = "JUICE" & Key
+                                                TestDatabase.Answer("frmKotproduct", Sub(D2)
+                                                                                         Dim P As frmKotproduct = D2
+                                                                                         Assert.Equal("JUICE" & Key, P.GroupNameTxt.Text)
+                                                                                         P.NameTxt.Text = "LIME" & Key
+                                                                                         P.UnitCombo.Text = "GLS" & Key
+                                                                                         P.SalesRateTxt.Text = "30"
+                                                                                         P.OK_Button.PerformClick()
+                                                                                     End Sub)
+                                                G.OK_Button.PerformClick()
+                                            End Sub)
+        Click(F.BTN_Newproduct)
+        Assert.Equal(1, Number("Select Count(*) From Master_Product Where Name='JUICE" & Key & "' And IsGroup=1 And Root='KOTPRODUCT'"))
+        Assert.Equal(1, Number("Select Count(*) From Master_Product Where Name='LIME" & Key & "' And Parent='JUICE" & Key & "' And Root='KOTPRODUCT' And IsGroup=0"))
+        Assert.Equal("GLS" & Key, General_Class.SingleString("Select Name From Master_Unit Where ID=(Select Unit From Master_PriceList Where ID=(Select DefaultUnit From Master_Product Where Name='LIME" & Key & "'))"))
+        Dim Lime As DataGridViewRow = KotRow(F, "LIME" & Key)
+        Assert.Equal(30D, CDec(Lime.Cells("SalesRate").Value))
+        KotGrid(F).CurrentCell = Lime.Cells("Product")
+        TestDatabase.Answer("frmKotproduct", Sub(D)
+                                                 Dim P As frmKotproduct = D
+                                                 Assert.Equal("LIME" & Key, P.NameTxt.Text)
+                                                 Assert.Equal("30", P.SalesRateTxt.Text)
+                                                 P.SalesRateTxt.Text = "35"
+                                                 P.OK_Button.PerformClick()
+                                             End Sub)
+        GetType(MASTER_Kotproduct).GetMethod("DGV_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, New Object() {KotGrid(F), New KeyEventArgs(Keys.Enter)})
+        Assert.Equal(35D, CDec(KotRow(F, "LIME" & Key).Cells("SalesRate").Value))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Kot_master_new_group_and_tax_master()
+        Ready()
+        Dim Key As String = Unique("KG")
+        Main.Open_KotMaster(Nothing, EventArgs.Empty)
+        Dim F As MASTER_Kotproduct = Opened(Of MASTER_Kotproduct)()
+        AnswerInputGroup("SNACK" & Key)
+        Click(F.MPGroup)
+        Assert.Equal(1, Number("Select Count(*) From Master_Product Where Name='SNACK" & Key & "' And IsGroup=1 And Root='KOTPRODUCT'"))
+        TestDatabase.Answer("MASTER_TAX", Sub(D)
+                                              Dim T As MASTER_TAX = D
+                                              Dim i As Integer = T.DGV.Rows.Add()
+                                              T.DGV.Rows(i).Cells("TaxName").Value = "GST12" & Key
+                                              T.DGV.Rows(i).Cells("TaxRate").Value = "12"
+                                              T.BTN_Save.PerformClick()
+                                              T.Close()
+                                          End Sub)
+        Click(F.BTN_Tax)
+        Assert.Equal(12, Number("Select TaxRate From Master_Account Where Name='GST12" & Key & "' And AccountType=50"))
+        F.Close()
+    End Sub
+
+    Private Shared Sub AnswerInputGroup(ByVal Name As String)
+        TestDatabase.Answer("PRODUCTGROUP", Sub(D)
+                                                Dim G As PRODUCTGROUP = D
+                                                G.GroupNameTxt.Text = Name
+                                                G.OK_Button.PerformClick()
+                                            End Sub)
+    End Sub
+
+    ' Opens the weighing-scale screen, lets Act drive it and closes it.
+    Private Sub Weighing(ByVal Act As Action(Of frmBarcodeWeighingSticker))
+        Ready()
+        TestDatabase.Answer("frmBarcodeWeighingSticker", Sub(D)
+                                                             Act(D)
+                                                             D.Close()
+                                                         End Sub)
+        Main.Open_WeighingSticker(Nothing, EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub Weighing_scale_settings_are_saved_and_loaded_again()
+        Dim Path As String = IO.Path.Combine(IO.Path.GetTempPath(), Unique("scale") & ".txt")
+        Dim Seen As New List(Of String)
+        Weighing(Sub(W)
+                     W.Value1_Sticker_CHK.Checked = True
+                     W.Separator_TXT.Text = " ; "
+                     W.Value2_Location_TXT.Text = Path
+                     W.Value3_Product_Txt.Text = "~FRUIT~"
+                     W.Wei_Sep_Scan_Sticker_CHK.Checked = True
+                     AnswerMsg(Seen, DialogResult.OK)
+                     W.BTN_Save_Settings.PerformClick()
+                 End Sub)
+        Assert.Equal(New String() {"Stored"}, Seen.ToArray)
+        Assert.Equal(Path, General_Class.SingleString("Select Value2 From General_Settings Where Description='Barcode_Weighing_Sticker'"))
+        Assert.Equal(";", Main.GENERAL_OPTIONS_4("Barcode_Weighing_Sticker"))
+        Assert.Equal("1", General_Class.SingleString("Select Value1 From General_Settings Where Description='Wei_Sep_Scan_Sticker'"))
+        Dim Loaded As String = ""
+        Weighing(Sub(W) Loaded = W.Value2_Location_TXT.Text & "|" & W.Value3_Product_Txt.Text & "|" & W.Separator_TXT.Text & "|" & W.Value1_Sticker_CHK.Checked)
+        Assert.Equal(Path & "|~FRUIT~|;|True", Loaded)
+    End Sub
+
+    ' The item file: a line per product without batches (barcode as number and code), a line per
+    ' batch of a batched product (batch number as code), for the groups picked only.
+    <Fact>
+    Public Sub Weighing_scale_item_file_has_a_line_per_item_or_batch_of_the_chosen_groups()
+        Dim Key As String = Unique("WS")
+        Dim Path As String = IO.Path.Combine(IO.Path.GetTempPath(), Key & ".txt")
+        TestDatabase.Ensure()
+        Exec("Insert Into Master_Unit(Name) Values('KG" & Key & "')")
+        Exec("Insert Into Master_Product(Name,IsGroup) Values('F" & Key & "',1)")
+        Dim Apple As Integer = Product(Key & "APPLE", "F" & Key, 0, 0, 0, 0)
+        Dim Grape As Integer = Product(Key & "GRAPE", "F" & Key, 0, 0, 0, 0)
+        Product(Key & "NAIL", "N" & Key, 0, 0, 0, 0)
+        Exec("Update Master_Product Set BarCode='101' Where ID=" & Apple)
+        Exec("Update Master_Product Set BarCode='102',Batch=1 Where ID=" & Grape)
+        Exec("Update Master_PriceList Set Unit=(Select ID From Master_Unit Where Name='KG" & Key & "'),Salesrate=120.5 Where ProductName=" & Apple)
+        Exec("Insert Into Master_BatchList(Product,BatchNo,SalesRate) Values(" & Grape & ",'G1',80)")
+        Exec("Insert Into Master_BatchList(Product,BatchNo,SalesRate) Values(" & Grape & ",'G2',90)")
+        Dim Seen As New List(Of String)
+        Weighing(Sub(W)
+                     W.Value3_Product_Txt.Text = ""
+                     AnswerSearch("F" & Key)
+                     W.BTN_ProductGroup.PerformClick()
+                     W.Value2_Location_TXT.Text = Path
+                     AnswerMsg(Seen, DialogResult.OK)
+                     W.BTN_Update_Items.PerformClick()
+                     Assert.Equal("~F" & Key & "~", W.Value3_Product_Txt.Text)
+                 End Sub)
+        Assert.Equal(New String() {"Updated Success"}, Seen.ToArray)
+        Dim Lines() As String = File.ReadAllLines(Path)
+        Assert.Equal(3, Lines.Length)
+        Assert.Contains("101,101," & Key & "APPLE,120.50,KG" & Key, Lines)
+        Assert.Contains("102,G1," & Key & "GRAPE,80.00,", Lines)
+        Assert.Contains("102,G2," & Key & "GRAPE,90.00,", Lines)
+    End Sub
 End Class
