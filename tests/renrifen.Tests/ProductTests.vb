@@ -62,18 +62,6 @@ Public Class ProductTests
                                               End Sub)
     End Sub
 
-    Private Shared Sub AnswerInput(ByVal Text As String)
-        TestDatabase.Answer("", Sub(F)
-                                    Dim Box As TextBox = AllControls(F).OfType(Of TextBox).First
-                                    Box.Text = Text
-                                    If F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() Else F.DialogResult = DialogResult.OK
-                                End Sub)
-    End Sub
-
-    Private Shared Function AllControls(ByVal C As Control) As IEnumerable(Of Control)
-        Return C.Controls.Cast(Of Control).SelectMany(Function(X) (New Control() {X}).Concat(AllControls(X)))
-    End Function
-
     ' Answers the next SEARCHDIALOG: types Typed and picks the first row with Enter.
     Private Shared Sub AnswerSearch(ByVal Typed As String)
         TestDatabase.Answer("SEARCHDIALOG", Sub(F)
