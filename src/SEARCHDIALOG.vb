@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Public Class SEARCHDIALOG
-    ' Tag names the list: ACCOUNT (Master_Account; AccessibleDescription adds to the Where) or
+    ' Tag names the list: ACCOUNT or POINTSCUSTOMER (Master_Account; AccessibleDescription adds to the Where) or
     ' CASH_BILL (Cash_Header vouchers of the Type in AccessibleName; AccessibleDescription adds to
     ' the Where), ALLPRODUCT (Master_Product, groups shown as #name) or GROUPPRODUCT (the product
     ' groups). The row picked is returned in SEARCHTXT: Text = name or VNo, Tag = ID or VNo.
@@ -15,7 +15,7 @@ Public Class SEARCHDIALOG
     Private Sub LoadList()
         Dim Qry As String = ""
         Select Case Convert.ToString(Me.Tag)
-            Case "ACCOUNT"
+            Case "ACCOUNT", "POINTSCUSTOMER"
                 Qry = "Select Top(50) ID,Name,Fullname,City From Master_Account Where Name Like @Text " & Me.AccessibleDescription & " Order By Name"
             Case "CASH_BILL"
                 Qry = "Select Top(50) VNo,Convert(Nvarchar(20),Date,103) as Date,(Select Name From Master_Account Where ID=H.Account) as Account,NetAmount From Cash_Header H Where Type=@Type And VNo Like @Text " & Me.AccessibleDescription & " Order By Date,VNo"
@@ -44,7 +44,7 @@ Public Class SEARCHDIALOG
         Dim Row As DataRowView = DGV.CurrentRow.DataBoundItem
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Select Case Convert.ToString(Me.Tag)
-            Case "ACCOUNT", "ALLPRODUCT", "GROUPPRODUCT"
+            Case "ACCOUNT", "POINTSCUSTOMER", "ALLPRODUCT", "GROUPPRODUCT"
                 SEARCHTXT.Tag = Row("ID")
                 SEARCHTXT.Text = Row("Name").ToString
             Case "CASH_BILL"

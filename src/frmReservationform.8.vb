@@ -14,7 +14,7 @@ Partial Public Class frmReservationform
             ExRate = Val(RGrid.CurrentRow.Cells(GRate.Name).Value) + Val(RGrid.CurrentRow.Cells(ExAmt.Name).Value)
             GSTFactor = Val(RGrid.CurrentRow.Cells(GST.Name).Value) * 0.01 + 1
             TotalDays = Val(RGrid.CurrentRow.Cells(TDays.Name).Value)
-            TotalRate = (ExRate - (IncludeValue / GSTFactor)) * TotalDays
+            TotalRate = (ExRate - (IncludeValue / GSTFactor)) * TotalDays - Val(RGrid.CurrentRow.Cells(ExAmt.Name).Value) * (TotalDays - 1)
             RGrid.CurrentRow.Cells(Disc.Name).Value = Math.Round(TotalRate, 2)
             Cal(RGrid.CurrentRow.Index)
             summ()
@@ -181,6 +181,8 @@ Partial Public Class frmReservationform
                     PCheckoutDate.Text = Format(Dialog.MCalender.Value.AddDays(1), "dd/MM/yyyy hh:mm ttt")
                     PCheckoutDate.AccessibleDescription = Format(Dialog.MCalender.Value.AddDays(1), "MM/dd/yyyy")
                 End If
+                PActualoutDate.Tag = PCheckoutDate.Tag : PActualoutDate.Text = PCheckoutDate.Text
+                Check_In_Time = PCheckInDate.Tag : Check_OUT_Time = PCheckoutDate.Tag : LoadAmount("")
             End If
         End If
     End Sub
@@ -272,7 +274,7 @@ Partial Public Class frmReservationform
 
     Private Sub BTN_Delete_ROOM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Delete_ROOM.Click
         If MsgBox("Confirm To Remove " & RGrid.CurrentRow.Cells(RoomNo.Name).Value & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If Cmd_Execute("Delete from Hotelroombooking_body where vno='" & Val(RGrid.CurrentRow.Tag) & "'") = True Then RGrid.Rows.RemoveAt(RGrid.CurrentRow.Index) : summ()
+            If Cmd_Execute("Delete from Hotelroombooking_body where id='" & Val(RGrid.CurrentRow.Tag) & "'") = True Then RGrid.Rows.RemoveAt(RGrid.CurrentRow.Index) : summ()
         End If
     End Sub
 

@@ -8,10 +8,11 @@ Public Class PrintTests
     ' their text in print order.
     Private Function Printed(ByVal Since As DateTime, ByVal Text As String, ByVal Count As Integer) As List(Of String)
         Dim Found As New List(Of String)
-        For Wait As Integer = 1 To 130
+        Dim Until As DateTime = Now.AddSeconds(60)
+        While Now < Until
             Application.DoEvents()
             Threading.Thread.Sleep(500)
-            If Found.Count >= Count Then Wait = 124
+            If Found.Count >= Count AndAlso Until > Now.AddSeconds(3) Then Until = Now.AddSeconds(3)
             Found.Clear()
             If Directory.Exists(Folder) Then
                 For Each F As FileInfo In New DirectoryInfo(Folder).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Since).OrderBy(Function(x) x.LastWriteTime)
@@ -21,7 +22,7 @@ Public Class PrintTests
                     If S.Contains(Text) Then Found.Add(S)
                 Next
             End If
-        Next
+        End While
         Return Found
     End Function
 
@@ -87,12 +88,12 @@ Public Class PrintTests
 
     <Fact>
     Public Sub Multi_Print_prints_the_range_of_sales_bills_in_number_order()
-        TestDatabase.Ensure()
+        TestDatabase.Ready()
         Dim Prefix As String = "M" & Now.ToString("HHmmss") & "-"
         Dim Buyer As Integer = Account("MULTI " & Prefix)
-        Sale(Prefix & "12", Buyer, "CHAIN " & Prefix, 300)
-        Sale(Prefix & "11", Buyer, "BANGLE " & Prefix, 200)
-        Sale(Prefix & "13", Buyer, "COIN " & Prefix, 400)
+        Sale(Prefix & "12", Buyer, "CHAIN", 300)
+        Sale(Prefix & "11", Buyer, "BANGLE", 200)
+        Sale(Prefix & "13", Buyer, "COIN", 400)
         TestDatabase.Answer("MASTER_ACCOUNT_TYPES", Sub(F)
                                                         TestDatabase.Answer("MULTIPRINT", Sub(M)
                                                                                               Dim P As MULTIPRINT = M
@@ -104,24 +105,62 @@ Public Class PrintTests
                                                         CType(F, MASTER_ACCOUNT_TYPES).OK_Button.PerformClick()
                                                     End Sub)
         Dim Since As DateTime = Now.AddSeconds(-1)
-        Dim Menu As ToolStripMenuItem = TestDatabase.Main.MenuStrip1.Items.Cast(Of ToolStripMenuItem).First(Function(m) m.Text = "Sales")
-        Menu.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "Multi Print").PerformClick()
+        TestDatabase.MenuClick("Sales", "Multi Print")
         Dim Pages = Printed(Since, Prefix, 2)
         Assert.Equal(2, Pages.Count)
-        Assert.Contains("BANGLE " & Prefix, Pages(0))
-        Assert.Contains("CHAIN " & Prefix, Pages(1))
+        Assert.Contains("BANGLE", Pages(0))
+        Assert.Contains("CHAIN", Pages(1))
+    End Sub
+
+    <Fact>
+    Public Sub Set_BillPrintInfo_prints_the_drawn_layout_of_that_name()
+        TestDatabase.Ensure()
+        Dim Key As String = "B" & Now.ToString("HHmmssfff")
+        Sale(Key, Account("CLIENT " & Key), "BOWL", 88)
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        General_Class.Set_BillPrintInfo("SALES BILL A4", Key)
+        Dim Pages = Printed(Since, Key, 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains("CLIENT " & Key, Pages(0))
+        Assert.Contains("BOWL", Pages(0))
     End Sub
 
     <Fact>
     Public Sub Report_calls_give_the_text_and_the_preview_tab()
         TestDatabase.Ensure()
         Dim Key As String = "R" & Now.ToString("HHmmssfff")
-        Sale(Key, Account("GUEST " & Key), "CUP " & Key, 55)
+        Sale(Key, Account("GUEST " & Key), "CUP", 55)
         Dim Info As String = General_Class.Set_Print_CUIReportInfo("SALES BILL", Key, True)
         Assert.Contains("Customer    : GUEST " & Key, Info)
-        Assert.Contains("CUP " & Key, Info)
+        Assert.Contains("CUP", Info)
 
         General_Class.Set_Print_GUIReportInfo("SALES BILL A4", Key, True, "R1", "BILL " & Key)
         Assert.Contains(TestDatabase.Main.MDITAB.TabPages.Cast(Of TabPage), Function(t) t.Text = "BILL " & Key)
+    End Sub
+    <Fact>
+    Public Sub A_booking_prints_its_slip_from_the_hotel_form()
+        TestDatabase.Ready()
+        Dim Key As String = TestDatabase.Unique("P")
+        Dim Guest As Integer = Account("GUEST " & Key)
+        TestDatabase.Exec("INSERT INTO Master_Room (RoomNo, Type) VALUES ('R" & Key & "', '0')")
+        Dim Room As Integer = General_Class.SingleInteger("SELECT ID FROM Master_Room WHERE RoomNo='R" & Key & "'", False)
+        TestDatabase.Exec("INSERT INTO HotelBooking_Body (VNo, Date, AccountID, Adult, Child, Status, CheckINTime, CheckOutTime, RoomNo, Rooms, Advance) VALUES ('" & Key & "', '12/14/2026', " & Guest & ", 2, 0, 'BOOKING', '12/20/2026 12:00', '12/21/2026 12:00', 1, 1, 500)")
+        Dim ID As Integer = General_Class.SingleInteger("SELECT ID FROM HotelBooking_Body WHERE VNo='" & Key & "'", False)
+        TestDatabase.Exec("INSERT INTO HotelRoomBooking_Body (VNo, RoomNo, RoomQty, Days, Rate) VALUES (" & ID & ", " & Room & ", 1, 1, 1500)")
+        TestDatabase.Answer("frmSEARCH", Sub(F)
+                                             CType(F, frmSEARCH).QuotaID = ID : CType(F, frmSEARCH).Quota = Key
+                                             F.DialogResult = DialogResult.OK
+                                         End Sub)
+        TestDatabase.Answer("frmReservationform", Sub(F)
+                                                      CType(F, frmReservationform).BTN_Print.PerformClick()
+                                                      F.DialogResult = DialogResult.Cancel
+                                                  End Sub)
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
+        Dim Pages = Printed(Since, Key, 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains("HOTEL BOOKING", Pages(0))
+        Assert.Contains("GUEST " & Key, Pages(0))
+        Assert.Contains("R" & Key, Pages(0))
     End Sub
 End Class
