@@ -17,7 +17,7 @@ Partial Module General_Class
     End Sub
 
     ' Opens the editor of a master record found by name: "EditAccount" opens ACCOUNT_INFO for the
-    ' account called Name.
+    ' account called Name, "EditProduct" frmKotproduct for the product called Name.
     Public Sub Goto_Info(ByVal Kind As String, ByVal Name As String, ByVal UserID As Integer, ByVal N As Integer)
         Select Case Kind
             Case "EditAccount"
@@ -31,6 +31,19 @@ Partial Module General_Class
                     F.IDTxt.Text = Dt.Rows(0)("ID").ToString
                     F.PartyTypeTxt.Text = Dt.Rows(0)("PartyType").ToString
                     F.PartyTypeTxt.Tag = Val(Dt.Rows(0)("AccountType").ToString)
+                    F.ShowDialog()
+                End Using
+            Case "EditProduct"
+                Dim Dt As New DataTable
+                Using Cmd As New SqlCommand("Select ID,Root,Parent From Master_Product Where Name=@Name And IsGroup=0", Con_Open())
+                    Cmd.Parameters.AddWithValue("@Name", Name)
+                    Dt.Load(Cmd.ExecuteReader())
+                End Using
+                If Dt.Rows.Count = 0 Then Exit Sub
+                Using F As New frmKotproduct
+                    F.IDTxt.Text = Dt.Rows(0)("ID").ToString
+                    F.Root = Dt.Rows(0)("Root").ToString
+                    F.GroupNameTxt.Text = Dt.Rows(0)("Parent").ToString
                     F.ShowDialog()
                 End Using
         End Select
