@@ -6,8 +6,13 @@ Public Class frmSEARCH
     Public QuotaID As Integer = 0
 
     Private Sub LoadData()
-        DGV.DataSource = General_Class.Get_Datatable(Query.Replace("#values#", TSearch.Text.Replace("'", "''")))
+        DGV.DataSource = Search_Table(Query.Replace("#values#", TSearch.Text.Replace("'", "''")))
     End Sub
+
+    ' The rows of the search, from the program's database.
+    Protected Overridable Function Search_Table(ByVal Sql As String) As DataTable
+        Return General_Class.Get_Datatable(Sql)
+    End Function
 
     Private Sub frmSEARCH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadData()
