@@ -36,7 +36,7 @@ port=$MPORT
 bind-address=127.0.0.1
 lower_case_table_names=1
 character-set-server=utf8mb4
-collation-server=utf8mb4_unicode_ci
+collation-server=utf8mb4_general_ci
 skip-log-bin
 max_allowed_packet=256M
 innodb_strict_mode=0

@@ -72,13 +72,13 @@ Public Class Runner
     Public Sub New(db As String)
         Using c As New MySqlConnection(ConnString(""))
             c.Open()
-            Using cmd As New MySqlCommand("CREATE DATABASE IF NOT EXISTS " & Lex.QName(db), c)
+            Using cmd As New MySqlCommand("CREATE DATABASE IF NOT EXISTS " & Lex.QName(db) & " CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci", c)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
         Conn = New MySqlConnection(ConnString(db))
         Conn.Open()
-        Plain("SET SESSION sql_mode='NO_BACKSLASH_ESCAPES,NO_ENGINE_SUBSTITUTION,ALLOW_INVALID_DATES', collation_connection='utf8mb4_unicode_ci'")
+        Plain("SET SESSION sql_mode='NO_BACKSLASH_ESCAPES,NO_ENGINE_SUBSTITUTION,ALLOW_INVALID_DATES', collation_connection='utf8mb4_general_ci'")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -300,7 +300,17 @@ Public Class Runner
         Dim tr = Tree(s)
         Dim gi = tr.FindIndex(Function(t) t.Kind = K.G)
         Dim name = Emit(tr.Skip(2).Take(gi - 2))
-        Dim items = SplitComma(tr(gi).Kids)
+        Dim items As New List(Of List(Of Tk))
+        For Each it In SplitComma(tr(gi).Kids)
+            ' "col type NULL CONSTRAINT pk PRIMARY KEY (cols)" without a comma: a table constraint
+            Dim j = it.FindIndex(Function(t) t.IsW("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN"))
+            If j > 1 AndAlso it.Skip(j).Any(Function(t) t.Kind = K.G) AndAlso Not it(0).IsW("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN") AndAlso
+               it.Skip(j).TakeWhile(Function(t) t.Kind <> K.G).All(Function(t) t.Kind = K.Q OrElse t.IsW("CONSTRAINT", "PRIMARY", "KEY", "UNIQUE", "FOREIGN", "CLUSTERED", "NONCLUSTERED") OrElse t.IsName) Then
+                items.Add(it.Take(j).ToList()) : items.Add(it.Skip(j).ToList())
+            Else
+                items.Add(it)
+            End If
+        Next
         Dim rw = NewRw()
         Dim defs As New List(Of String)
         Dim computed As New List(Of Tuple(Of String, List(Of Tk), String))

@@ -304,7 +304,7 @@ Public Class Rw
                     Case "@@ERROR" : out.Add(X("0"))
                     Case Else : out.Add(If(InFunc, X("v_" & t.Text.TrimStart("@"c)), t))
                 End Select
-            ElseIf t.IsW("INFORMATION_SCHEMA", "sys") AndAlso nx IsNot Nothing AndAlso nx.IsP(".") AndAlso i + 2 < nodes.Count Then
+            ElseIf (t.Kind = K.W OrElse t.Kind = K.Q) AndAlso (t.Text.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) OrElse t.Text.Equals("sys", StringComparison.OrdinalIgnoreCase)) AndAlso nx IsNot Nothing AndAlso nx.IsP(".") AndAlso i + 2 < nodes.Count Then
                 Dim nm = nodes(i + 2).Text
                 out.Add(X(SysTable(t.Text, nm)))
                 i += 2
