@@ -16,6 +16,13 @@ SOCK="$DIR/mysqld.sock"
 mkdir -p "$DIR"
 
 port_open() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
+alive() { [ -f "$1" ] && kill -0 "$(cat "$1")" 2>/dev/null; }
+# running: ours (pid file alive and port open); a port held by anything else is an error
+running() {
+  if alive "$1" && port_open "$2"; then return 0; fi
+  if port_open "$2"; then echo "start.sh: port $2 is taken by another server (set $3)" >&2; exit 1; fi
+  return 1
+}
 wait_port() {
   for _ in $(seq 1 120); do port_open "$1" && return 0; sleep 0.5; done
   echo "start.sh: port $1 did not open ($2)" >&2; return 1
@@ -26,7 +33,7 @@ MARIADBD="$(command -v mariadbd || ls /usr/sbin/mariadbd 2>/dev/null || true)"
 USEROPT=()
 [ "$(id -u)" = 0 ] && USEROPT=(--user=root)
 
-if ! port_open "$MPORT"; then
+if ! running "$DIR/mariadbd.pid" "$MPORT" RENRIFEN_MARIADB_PORT; then
   cat > "$DIR/my.cnf" <<CNF
 [mysqld]
 datadir=$DIR/data
@@ -50,7 +57,7 @@ CNF
   wait_port "$MPORT" "MariaDB, see $DIR/mariadbd.err"
 fi
 
-if ! port_open "$TPORT"; then
+if ! running "$DIR/tds.pid" "$TPORT" RENRIFEN_TDS_PORT; then
   ( cd "$HERE/SqlServer" && dotnet build -c Release -nologo -v q -o "$DIR/tdsbin" > "$DIR/build.log" 2>&1 ) \
     || { tail -30 "$DIR/build.log" >&2; exit 1; }
   nohup dotnet "$DIR/tdsbin/SqlServerStub.dll" --port "$TPORT" --mysql-port "$MPORT" \
