@@ -475,23 +475,6 @@ Public Class ParamReader
             Case &H28
                 Dim n = B()
                 v = If(n = 0, Nul(), DateLit(New DateTime(1, 1, 1).AddDays(Day3(Raw(3)))))
-            Case &H29, &H2A, &H2B
-                Dim sc = B()
-                Dim n = B()
-                If n = 0 Then
-                    v = Nul()
-                Else
-                    Dim r = Raw(n)
-                    Dim tl = If(sc <= 2, 3, If(sc <= 4, 4, 5))
-                    Dim units As Long = 0
-                    For i = tl - 1 To 0 Step -1 : units = (units << 8) Or r(i) : Next
-                    Dim ts = TimeSpan.FromTicks(CLng(units * Math.Pow(10, 7 - sc)))
-                    If type = &H29 Then
-                        v = New Tk(K.S, ts.ToString("hh\:mm\:ss\.fffffff"), True)
-                    Else
-                        v = DateLit(New DateTime(1, 1, 1).AddDays(Day3(r.Skip(tl).Take(3).ToArray())).Add(ts))
-                    End If
-                End If
             Case Else
                 Throw New SqlError(8016, "Parameter type 0x" & type.ToString("X2") & " is not supported here.")
         End Select
