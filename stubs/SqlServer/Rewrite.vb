@@ -525,8 +525,8 @@ Public Class Rw
                 End Select
             Case "DATEADD"
                 Dim un = Unit(raw(0)(0))
-                If un = "MICROSECOND" Then Return X("TIMESTAMPADD(MICROSECOND, (" & A(1) & ")*1000, " & A(2) & ")")
-                Return X("TIMESTAMPADD(" & un & ", " & A(1) & ", " & A(2) & ")")
+                Dim n = If(un = "MICROSECOND", "(" & A(1) & ")*1000", A(1))
+                Return X("CAST(TIMESTAMPADD(" & un & ", " & n & ", " & A(2) & ") AS DATETIME(3))")
             Case "EOMONTH" : Return X("LAST_DAY(" & A(0) & ")")
             Case "IIF" : Return X("IF(" & All() & ")", SArg(1) OrElse SArg(2))
             Case "NEWID" : Return X("UUID()", True)
