@@ -304,7 +304,7 @@ Public Class Rw
                     Case "@@ERROR" : out.Add(X("0"))
                     Case Else : out.Add(If(InFunc, X("v_" & t.Text.TrimStart("@"c)), t))
                 End Select
-            ElseIf (t.IsW("INFORMATION_SCHEMA", "sys") OrElse (t.Kind = K.Q AndAlso {"INFORMATION_SCHEMA", "SYS"}.Contains(t.Text.ToUpperInvariant()))) AndAlso nx IsNot Nothing AndAlso nx.IsP(".") AndAlso i + 2 < nodes.Count Then
+            ElseIf (t.Kind = K.W OrElse t.Kind = K.Q) AndAlso (t.Text.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) OrElse t.Text.Equals("sys", StringComparison.OrdinalIgnoreCase)) AndAlso nx IsNot Nothing AndAlso nx.IsP(".") AndAlso i + 2 < nodes.Count Then
                 Dim nm = nodes(i + 2).Text
                 out.Add(X(SysTable(t.Text, nm)))
                 i += 2
@@ -437,7 +437,7 @@ Public Class Rw
             Return X("CAST(COALESCE(STR_TO_DATE(" & ve & ", '%m/%d/%Y %h:%i:%s %p'), STR_TO_DATE(" & ve & ", '%m/%d/%Y %h:%i %p'), STR_TO_DATE(" & ve & ", '%m/%d/%Y %H:%i:%s'), STR_TO_DATE(" & ve & ", '%m/%d/%Y'), " & ve & ") AS " & ty & ")")
         End If
         If tt(0).IsW("bit") Then Return X("(CAST(" & ve & " AS DECIMAL(38,10))<>0)")
-        Return X("CAST(" & ve & " AS " & ty & ")" & If(str, " COLLATE utf8mb4_unicode_ci", ""), str)
+        Return X("CAST(" & ve & " AS " & ty & ")", str)
     End Function
 
     Private Shared Function Unit(t As Tk) As String
@@ -525,36 +525,17 @@ Public Class Rw
                 End Select
             Case "DATEADD"
                 Dim un = Unit(raw(0)(0))
-                If un = "MICROSECOND" Then Return X("TIMESTAMPADD(MICROSECOND, (" & A(1) & ")*1000, " & A(2) & ")")
-                Return X("TIMESTAMPADD(" & un & ", " & A(1) & ", " & A(2) & ")")
-            Case "DATEPART"
-                Dim w = raw(0)(0).Text.ToLowerInvariant()
-                If w = "dw" OrElse w = "weekday" Then Return X("DAYOFWEEK(" & A(1) & ")")
-                If w = "dy" OrElse w = "dayofyear" OrElse w = "y" Then Return X("DAYOFYEAR(" & A(1) & ")")
-                If w = "wk" OrElse w = "ww" OrElse w = "week" Then Return X("(WEEK(" & A(1) & ")+1)")
-                Return X("EXTRACT(" & Unit(raw(0)(0)) & " FROM " & A(1) & ")")
-            Case "DATENAME"
-                Dim w = raw(0)(0).Text.ToLowerInvariant()
-                If w = "month" OrElse w = "mm" OrElse w = "m" Then Return X("MONTHNAME(" & A(1) & ")", True)
-                If w = "weekday" OrElse w = "dw" Then Return X("DAYNAME(" & A(1) & ")", True)
-                Return X("CAST(EXTRACT(" & Unit(raw(0)(0)) & " FROM " & A(1) & ") AS CHAR)", True)
+                Dim n = If(un = "MICROSECOND", "(" & A(1) & ")*1000", A(1))
+                Return X("CAST(TIMESTAMPADD(" & un & ", " & n & ", " & A(2) & ") AS DATETIME(3))")
             Case "EOMONTH" : Return X("LAST_DAY(" & A(0) & ")")
             Case "IIF" : Return X("IF(" & All() & ")", SArg(1) OrElse SArg(2))
             Case "NEWID" : Return X("UUID()", True)
             Case "SCOPE_IDENTITY", "IDENT_CURRENT" : Return X("LAST_INSERT_ID()")
             Case "DB_NAME" : Return X("DATABASE()", True)
-            Case "SUSER_SNAME", "USER_NAME", "SUSER_NAME", "SYSTEM_USER" : Return X("CURRENT_USER()", True)
             Case "ROUND"
                 If raw.Count > 2 AndAlso A(2) <> "0" Then Return X("TRUNCATE(" & A(0) & ", " & A(1) & ")")
                 Return X("ROUND(" & All() & ")")
-            Case "COUNT_BIG" : Return X("COUNT(" & All() & ")")
             Case "CHAR", "NCHAR" : Return X("CHAR(" & A(0) & " USING utf8mb4)", True)
-            Case "UNICODE" : Return X("ORD(" & A(0) & ")")
-            Case "SQUARE" : Return X("POW(" & A(0) & ", 2)")
-            Case "ATN2" : Return X("ATAN2(" & All() & ")")
-            Case "STR"
-                Dim ln = If(raw.Count > 1, A(1), "10"), dc = If(raw.Count > 2, A(2), "0")
-                Return X("LPAD(CAST(ROUND(" & A(0) & ", " & dc & ") AS CHAR), " & ln & ", ' ')", True)
             Case "OBJECT_ID"
                 Dim nm = If(raw(0).Count = 1 AndAlso raw(0)(0).Kind = K.S, raw(0)(0).Text, "")
                 nm = Regex.Replace(nm, "[\[\]]", "")
