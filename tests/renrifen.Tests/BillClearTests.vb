@@ -3,29 +3,6 @@ Imports System.Reflection
 ' opened as MAINFORM's menu entries open them.
 Public Class BillClearTests
 
-    ' A logged-in admin, with the main window shown so the forms in its tabs load.
-    Private Sub Ready()
-        TestDatabase.Ensure()
-        If Not Main.Visible Then
-            TestDatabase.Answer("LOGINFORM", Sub(F)
-                                                 Dim L As LOGINFORM = F
-                                                 L.TUserName.Text = "ADMIN" : L.TPassword.Text = "ADMIN"
-                                                 L.OK_Button.PerformClick()
-                                             End Sub)
-            Main.Show()
-        End If
-        Main.Username.Tag = 1
-        Main.Usertype.Text = "ADMIN"
-    End Sub
-
-    Private Shared Function Unique(ByVal Prefix As String) As String
-        Return Prefix & (DateTime.Now.Ticks Mod 10000000000L).ToString
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        Assert.True(General_Class.Cmd_Execute(Sql), Sql)
-    End Sub
-
     Private Shared Function Number(ByVal Sql As String) As Decimal
         Return General_Class.SingleDecimal(Sql)
     End Function
