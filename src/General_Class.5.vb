@@ -15,7 +15,7 @@ Partial Module General_Class
         ' of 1000 and a receipt of 400 towards it give InvoiceValue 1000, Paid 400, Balance 600.
         Make_View("Balancevoucher",
             "CREATE VIEW Balancevoucher AS " &
-            "SELECT CAST('DEBIT' AS NVarchar(20)) AS Mode,VNo,Account,Date,CAST(ISNULL(InvoiceValue,0) AS Decimal(18,3)) AS InvoiceValue,CAST(0 AS Decimal(18,3)) AS Paid,CAST(ISNULL(InvoiceValue,0) AS Decimal(18,3)) AS Balance FROM Sales_Header " &
+            "SELECT 'DEBIT' AS Mode,VNo,Account,Date,CAST(ISNULL(InvoiceValue,0) AS Decimal(18,3)) AS InvoiceValue,CAST(0 AS Decimal(18,3)) AS Paid,CAST(ISNULL(InvoiceValue,0) AS Decimal(18,3)) AS Balance FROM Sales_Header " &
             "UNION ALL SELECT 'CREDIT',VNo,Account,Date,ISNULL(InvoiceValue,0),0,ISNULL(InvoiceValue,0) FROM SalesReturn_Header " &
             "UNION ALL SELECT 'CREDIT',VNo,Account,Date,ISNULL(InvoiceValue,0),0,ISNULL(InvoiceValue,0) FROM Purchase_Header " &
             "UNION ALL SELECT 'DEBIT',VNo,Account,Date,ISNULL(InvoiceValue,0),0,ISNULL(InvoiceValue,0) FROM PurchaseReturn_Header " &

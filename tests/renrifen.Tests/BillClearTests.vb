@@ -234,12 +234,13 @@ Public Class BillClearTests
         AnswerMsg(Nothing, DialogResult.OK)
         Click(F.BTNSaveTemplate)
         Assert.Equal(10, Number("Select Count(*) From GridAdjustment Where GridName='CASH'"))
-        F.Close()
 
         Main.Open_SupplierBillClear(Nothing, EventArgs.Empty)
-        F = Opened(Of MASTER_BILLCLEAR)()
-        Assert.False(F.Discount.Visible)
-        Assert.True(F.Netamount.Visible)
+        Dim S As MASTER_BILLCLEAR = Opened(Of MASTER_BILLCLEAR)()
+        Assert.Equal("CREDITNOTE_BILLS", S.Text)
+        Assert.False(S.Discount.Visible)
+        Assert.True(S.Netamount.Visible)
+        S.Close()
         F.Close()
         Exec("Delete From GridAdjustment Where GridName='CASH'")
     End Sub
@@ -284,12 +285,14 @@ Public Class BillClearTests
         Main.Open_StockValue(Nothing, EventArgs.Empty)
         Dim F As LINECASH_POSTINGS = Opened(Of LINECASH_POSTINGS)()
         Assert.Equal("Total Stock", F.PGrid.Rows(0).Cells(0).Value)
+        F.PurchaseRate.Checked = True
+        Click(F.Label4)
         Assert.Equal(Total, CDec(F.PGrid.Rows(0).Cells(1).Value))
 
         F.AgencyToolStripMenuItem.PerformClick()
         F.Salesrate.Checked = True
         TestDatabase.Answer("frmSEARCH", Sub(S)
-                                             Dim Search As Object = S
+                                             Dim Search As frmSEARCH = S
                                              Search.TSearch.Text = Agency
                                              Search.DGV.CurrentCell = Search.DGV.Rows(0).Cells(1)
                                              Search.OK_Button.PerformClick()
