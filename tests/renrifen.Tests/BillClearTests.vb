@@ -118,6 +118,33 @@ Public Class BillClearTests
     End Sub
 
     <Fact>
+    Public Sub Supplier_payment_takes_the_cash_account_picked_and_clears_the_purchase_bill()
+        Ready()
+        Dim Supplier As String = Unique("BS"), Cash As String = Unique("CASHBS")
+        Dim ID As Integer = NewAccount(Supplier, 4)
+        NewAccount(Unique("CASHBT"), 1)
+        Dim CashID As Integer = NewAccount(Cash, 1)
+        Exec("Insert Into Purchase_Header(VNo,Date,Account,InvoiceValue) Values('" & Supplier & "-P','01/10/2024'," & ID & ",800)")
+        Main.Open_SupplierBillClear(Nothing, EventArgs.Empty)
+        Dim F As MASTER_BILLCLEAR = Opened(Of MASTER_BILLCLEAR)()
+        AnswerSearch(Supplier)
+        Click(F.TAccount)
+        Assert.Equal("CREDIT", F.PGrid.Rows(0).Cells("MODE").Value)
+        AnswerSearch(Cash)
+        Click(F.Accountxt)
+        Assert.Equal(CashID, CInt(F.Accountxt.Tag))
+        Assert.StartsWith(Cash, F.Accountxt.Text)
+        TypeAmount(F, 0, "300")
+        Dim VNo As String = F.TVNo.Text
+        Click(F.BTNSave)
+        Assert.Equal(CashID, Number("Select Contra From Cash_Header Where VNo='" & VNo & "'"))
+        Assert.Equal(CashID, Number("Select Account From Cash_Body Where VNo='" & VNo & "' And Comment3='CREDIT'"))
+        Assert.Equal(ID, Number("Select Contra From Cash_Body Where VNo='" & VNo & "'"))
+        Assert.Equal(500, Balance(Supplier & "-P"))
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub Amount_above_the_balance_or_below_zero_is_refused()
         Dim Party As String = Unique("BR")
         CustomerWithBills(Party, 1000)
