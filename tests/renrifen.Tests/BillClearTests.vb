@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 ' The bill clear voucher (MASTER_BILLCLEAR) and the stock value screen (LINECASH_POSTINGS),
 ' opened as MAINFORM's menu entries open them.
@@ -8,6 +9,7 @@ Public Class BillClearTests
     End Function
 
     Private Shared Function NewAccount(ByVal Name As String, ByVal Type As Integer) As Integer
+        Ready()
         Exec("Insert Into Master_Account(Name,FullName,City,ISGroup,AccountType) Values('" & Name & "','" & Name & " & Co','Madurai',0," & Type & ")")
         Return Number("Select ID From Master_Account Where Name='" & Name & "'")
     End Function
@@ -141,6 +143,53 @@ Public Class BillClearTests
         Assert.Equal(CashID, Number("Select Account From Cash_Body Where VNo='" & VNo & "' And Comment3='CREDIT'"))
         Assert.Equal(ID, Number("Select Contra From Cash_Body Where VNo='" & VNo & "'"))
         Assert.Equal(500, Balance(Supplier & "-P"))
+        F.Close()
+    End Sub
+
+    ' The texts of the PDFs printed since Since that hold Text, once Count of them are there.
+    Private Shared Function Printed(ByVal Since As DateTime, ByVal Text As String, ByVal Count As Integer) As List(Of String)
+        Dim Folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim Found As New List(Of String)
+        For Wait As Integer = 1 To 60
+            Threading.Thread.Sleep(500)
+            Found.Clear()
+            If Directory.Exists(Folder) Then
+                For Each F As FileInfo In New DirectoryInfo(Folder).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Since)
+                    Dim P As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & F.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim S As String = P.StandardOutput.ReadToEnd()
+                    P.WaitForExit()
+                    If S.Contains(Text) Then Found.Add(S)
+                Next
+            End If
+            If Found.Count >= Count Then Threading.Thread.Sleep(2000) : Wait = 60
+        Next
+        Return Found
+    End Function
+
+    <Fact>
+    Public Sub Print_saves_and_prints_the_voucher_and_reprint_prints_the_one_picked_once()
+        Dim Party As String = Unique("BP")
+        CustomerWithBills(Party, 900)
+        Exec("Update CUI_Page_Settings Set copy=2, Printer=N'Printer1' Where BillFor=N'CASH'")
+        Global.renrifen.My.MySettings.Default.PRINTER1 = "PDF"
+        Dim F As MASTER_BILLCLEAR = OpenWithParty(Party)
+        TypeAmount(F, 0, "350")
+        Dim VNo As String = F.TVNo.Text
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        Click(F.BTNPrint)
+        Assert.Equal(550, Balance(Party & "-0"))
+        Dim Pages = Printed(Since, Party, 2)
+        Assert.Equal(2, Pages.Count)
+        Assert.Contains("Voucher No : " & VNo & vbLf, Pages(0))
+        Assert.Contains("350.000", Pages(0))
+        Assert.NotEqual(VNo, F.TVNo.Text)
+
+        Since = Now.AddSeconds(-1)
+        AnswerSearch(VNo)
+        Click(F.BTNReprint)
+        Pages = Printed(Since, Party, 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains("Voucher No : " & VNo & vbLf, Pages(0))
         F.Close()
     End Sub
 
