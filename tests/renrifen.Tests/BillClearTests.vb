@@ -1,36 +1,15 @@
+Imports System.IO
 Imports System.Reflection
 ' The bill clear voucher (MASTER_BILLCLEAR) and the stock value screen (LINECASH_POSTINGS),
 ' opened as MAINFORM's menu entries open them.
 Public Class BillClearTests
-
-    ' A logged-in admin, with the main window shown so the forms in its tabs load.
-    Private Sub Ready()
-        TestDatabase.Ensure()
-        If Not Main.Visible Then
-            TestDatabase.Answer("LOGINFORM", Sub(F)
-                                                 Dim L As LOGINFORM = F
-                                                 L.TUserName.Text = "ADMIN" : L.TPassword.Text = "ADMIN"
-                                                 L.OK_Button.PerformClick()
-                                             End Sub)
-            Main.Show()
-        End If
-        Main.Username.Tag = 1
-        Main.Usertype.Text = "ADMIN"
-    End Sub
-
-    Private Shared Function Unique(ByVal Prefix As String) As String
-        Return Prefix & (DateTime.Now.Ticks Mod 10000000000L).ToString
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        Assert.True(General_Class.Cmd_Execute(Sql), Sql)
-    End Sub
 
     Private Shared Function Number(ByVal Sql As String) As Decimal
         Return General_Class.SingleDecimal(Sql)
     End Function
 
     Private Shared Function NewAccount(ByVal Name As String, ByVal Type As Integer) As Integer
+        Ready()
         Exec("Insert Into Master_Account(Name,FullName,City,ISGroup,AccountType) Values('" & Name & "','" & Name & " & Co','Madurai',0," & Type & ")")
         Return Number("Select ID From Master_Account Where Name='" & Name & "'")
     End Function
@@ -137,6 +116,80 @@ Public Class BillClearTests
         Assert.Equal(400, Number("Select NetAmount From Cash_Header Where VNo='" & VNo & "' And Type='CASH' And Account=" & ID))
         Assert.Equal(ID, Number("Select Account From Cash_Body Where VNo='" & VNo & "' And TowardsVNo='" & Party & "-0'"))
         Assert.Equal(0, F.PGrid.Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Supplier_payment_takes_the_cash_account_picked_and_clears_the_purchase_bill()
+        Ready()
+        Dim Supplier As String = Unique("BS"), Cash As String = Unique("CASHBS")
+        Dim ID As Integer = NewAccount(Supplier, 4)
+        NewAccount(Unique("CASHBT"), 1)
+        Dim CashID As Integer = NewAccount(Cash, 1)
+        Exec("Insert Into Purchase_Header(VNo,Date,Account,InvoiceValue) Values('" & Supplier & "-P','01/10/2024'," & ID & ",800)")
+        Main.Open_SupplierBillClear(Nothing, EventArgs.Empty)
+        Dim F As MASTER_BILLCLEAR = Opened(Of MASTER_BILLCLEAR)()
+        AnswerSearch(Supplier)
+        Click(F.TAccount)
+        Assert.Equal("CREDIT", F.PGrid.Rows(0).Cells("MODE").Value)
+        AnswerSearch(Cash)
+        Click(F.Accountxt)
+        Assert.Equal(CashID, CInt(F.Accountxt.Tag))
+        Assert.StartsWith(Cash, F.Accountxt.Text)
+        TypeAmount(F, 0, "300")
+        Dim VNo As String = F.TVNo.Text
+        Click(F.BTNSave)
+        Assert.Equal(CashID, Number("Select Contra From Cash_Header Where VNo='" & VNo & "'"))
+        Assert.Equal(CashID, Number("Select Account From Cash_Body Where VNo='" & VNo & "' And Comment3='CREDIT'"))
+        Assert.Equal(ID, Number("Select Contra From Cash_Body Where VNo='" & VNo & "'"))
+        Assert.Equal(500, Balance(Supplier & "-P"))
+        F.Close()
+    End Sub
+
+    ' The texts of the PDFs printed since Since that hold Text, once Count of them are there.
+    Private Shared Function Printed(ByVal Since As DateTime, ByVal Text As String, ByVal Count As Integer) As List(Of String)
+        Dim Folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim Found As New List(Of String)
+        For Wait As Integer = 1 To 60
+            Threading.Thread.Sleep(500)
+            Found.Clear()
+            If Directory.Exists(Folder) Then
+                For Each F As FileInfo In New DirectoryInfo(Folder).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= Since)
+                    Dim P As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & F.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim S As String = P.StandardOutput.ReadToEnd()
+                    P.WaitForExit()
+                    If S.Contains(Text) Then Found.Add(S)
+                Next
+            End If
+            If Found.Count >= Count Then Threading.Thread.Sleep(2000) : Wait = 60
+        Next
+        Return Found
+    End Function
+
+    <Fact>
+    Public Sub Print_saves_and_prints_the_voucher_and_reprint_prints_the_one_picked_once()
+        Dim Party As String = Unique("BP")
+        CustomerWithBills(Party, 900)
+        Exec("Update CUI_Page_Settings Set copy=2, Printer=N'Printer1' Where BillFor=N'CASH'")
+        Global.renrifen.My.MySettings.Default.PRINTER1 = "PDF"
+        Dim F As MASTER_BILLCLEAR = OpenWithParty(Party)
+        TypeAmount(F, 0, "350")
+        Dim VNo As String = F.TVNo.Text
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        Click(F.BTNPrint)
+        Assert.Equal(550, Balance(Party & "-0"))
+        Dim Pages = Printed(Since, Party, 2)
+        Assert.Equal(2, Pages.Count)
+        Assert.Contains("Voucher No : " & VNo & vbLf, Pages(0))
+        Assert.Contains("350.000", Pages(0))
+        Assert.NotEqual(VNo, F.TVNo.Text)
+
+        Since = Now.AddSeconds(-1)
+        AnswerSearch(VNo)
+        Click(F.BTNReprint)
+        Pages = Printed(Since, Party, 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains("Voucher No : " & VNo & vbLf, Pages(0))
         F.Close()
     End Sub
 
@@ -257,12 +310,13 @@ Public Class BillClearTests
         AnswerMsg(Nothing, DialogResult.OK)
         Click(F.BTNSaveTemplate)
         Assert.Equal(10, Number("Select Count(*) From GridAdjustment Where GridName='CASH'"))
-        F.Close()
 
         Main.Open_SupplierBillClear(Nothing, EventArgs.Empty)
-        F = Opened(Of MASTER_BILLCLEAR)()
-        Assert.False(F.Discount.Visible)
-        Assert.True(F.Netamount.Visible)
+        Dim S As MASTER_BILLCLEAR = Opened(Of MASTER_BILLCLEAR)()
+        Assert.Equal("CREDITNOTE_BILLS", S.Text)
+        Assert.False(S.Discount.Visible)
+        Assert.True(S.Netamount.Visible)
+        S.Close()
         F.Close()
         Exec("Delete From GridAdjustment Where GridName='CASH'")
     End Sub
@@ -307,12 +361,14 @@ Public Class BillClearTests
         Main.Open_StockValue(Nothing, EventArgs.Empty)
         Dim F As LINECASH_POSTINGS = Opened(Of LINECASH_POSTINGS)()
         Assert.Equal("Total Stock", F.PGrid.Rows(0).Cells(0).Value)
+        F.PurchaseRate.Checked = True
+        Click(F.Label4)
         Assert.Equal(Total, CDec(F.PGrid.Rows(0).Cells(1).Value))
 
         F.AgencyToolStripMenuItem.PerformClick()
         F.Salesrate.Checked = True
         TestDatabase.Answer("frmSEARCH", Sub(S)
-                                             Dim Search As Object = S
+                                             Dim Search As frmSEARCH = S
                                              Search.TSearch.Text = Agency
                                              Search.DGV.CurrentCell = Search.DGV.Rows(0).Cells(1)
                                              Search.OK_Button.PerformClick()
