@@ -63,15 +63,6 @@ Public Class AccountTests
         Pump()
     End Sub
 
-    ' Answers the coming message boxes in turn with Replies, keeping their texts in Seen.
-    Private Shared Sub AnswerMsg(ByVal Seen As List(Of String), ByVal ParamArray Replies() As DialogResult)
-        TestDatabase.Answer("MessageBoxForm", Sub(F)
-                                                  If Seen IsNot Nothing Then Seen.Add(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                                  If Replies.Length > 1 Then AnswerMsg(Seen, Replies.Skip(1).ToArray)
-                                                  F.DialogResult = Replies(0)
-                                              End Sub)
-    End Sub
-
     Private Shared Function AllControls(ByVal C As Control) As IEnumerable(Of Control)
         Return C.Controls.Cast(Of Control).SelectMany(Function(X) (New Control() {X}).Concat(AllControls(X)))
     End Function

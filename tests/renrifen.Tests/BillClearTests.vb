@@ -23,10 +23,6 @@ Public Class BillClearTests
         Return ID
     End Function
 
-    Private Shared Function Opened(Of T As Form)() As T
-        Return Main.MDITAB.SelectedTab.Controls.OfType(Of T)().First()
-    End Function
-
     ' A click on one of the form's labels that act as buttons.
     Private Shared Sub Click(ByVal C As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, New Object() {EventArgs.Empty})
@@ -34,15 +30,6 @@ Public Class BillClearTests
 
     Private Shared Sub Press(ByVal F As Form, ByVal Key As Keys)
         GetType(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, New Object() {New KeyEventArgs(Key)})
-    End Sub
-
-    ' Answers the coming message boxes in turn with Replies, keeping their texts in Seen.
-    Private Shared Sub AnswerMsg(ByVal Seen As List(Of String), ByVal ParamArray Replies() As DialogResult)
-        TestDatabase.Answer("MessageBoxForm", Sub(F)
-                                                  If Seen IsNot Nothing Then Seen.Add(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                                  If Replies.Length > 1 Then AnswerMsg(Seen, Replies.Skip(1).ToArray)
-                                                  F.DialogResult = Replies(0)
-                                              End Sub)
     End Sub
 
     ' Answers the next InputBox with Text.

@@ -18,20 +18,6 @@ Public Class ChitTests
         Return Number("Select ID from Master_Account Where Name='" & Name & "'")
     End Function
 
-    ' The form a menu entry has just put into the main window's tabs.
-    Private Shared Function Opened(Of T As Form)() As T
-        Return Main.MDITAB.SelectedTab.Controls.OfType(Of T)().First()
-    End Function
-
-    ' Answers the coming message boxes in turn with Replies, keeping their texts in Seen.
-    Private Shared Sub AnswerMsg(ByVal Seen As List(Of String), ByVal ParamArray Replies() As DialogResult)
-        TestDatabase.Answer("MessageBoxForm", Sub(F)
-                                                  If Seen IsNot Nothing Then Seen.Add(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                                  If Replies.Length > 1 Then AnswerMsg(Seen, Replies.Skip(1).ToArray)
-                                                  F.DialogResult = Replies(0)
-                                              End Sub)
-    End Sub
-
     ' Answers the next frmSEARCH: types Typed and takes the first row found.
     Private Shared Sub AnswerSearch(ByVal Typed As String)
         TestDatabase.Answer("frmSEARCH", Sub(F)
@@ -51,24 +37,6 @@ Public Class ChitTests
         If Seen Is Nothing Then AnswerMsg(Nothing, DialogResult.Yes) Else AnswerMsg(Seen, DialogResult.Yes, DialogResult.OK)
         G.BTNSave.PerformClick()
         If G.DialogResult = DialogResult.None Then G.BTN_New.PerformClick()
-    End Sub
-
-    Private Shared Function Column(ByVal Grid As DataGridView, ByVal Name As String) As List(Of String)
-        Return Grid.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(Name).Value & "")).ToList
-    End Function
-
-    ' Clicks a grid cell the way a mouse click reaches the form's CellClick handler.
-    Private Shared Sub ClickCell(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer)
-        Grid.CurrentCell = Grid.Rows(Row).Cells(Col)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns(Col).Index, Row)})
-    End Sub
-
-    ' Types Text into a grid cell and leaves it, which ends the edit.
-    Private Shared Sub TypeCell(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer, ByVal Text As String)
-        Grid.CurrentCell = Grid.Rows(Row).Cells(Col)
-        Assert.True(Grid.BeginEdit(True))
-        Grid.EditingControl.Text = Text
-        Assert.True(Grid.EndEdit())
     End Sub
 
     <Fact>

@@ -49,10 +49,10 @@ Public Class GoldTests
                                                      Dim O As OLD_GOLD_PURCHASE = F
                                                      Dim Row As Integer = O.DGV.Rows.Add()
                                                      O.DGV.Rows(Row).Cells("Type").Value = "LESS"
-                                                     TypeCell(O.DGV, "Weight", Row, "10")
-                                                     TypeCell(O.DGV, "Waste", Row, "0.5")
-                                                     TypeCell(O.DGV, "Rate", Row, "5000")
-                                                     TypeCell(O.DGV, "Round", Row, "500")
+                                                     EndEditCell(O.DGV, "Weight", Row, "10")
+                                                     EndEditCell(O.DGV, "Waste", Row, "0.5")
+                                                     EndEditCell(O.DGV, "Rate", Row, "5000")
+                                                     EndEditCell(O.DGV, "Round", Row, "500")
                                                      Assert.Equal(47000D, CDec(O.DGV.Rows(Row).Cells("Amount").Value))
                                                      Net = O.NetchargeLBL.Text
                                                      O.OK_Button.PerformClick()
@@ -62,7 +62,7 @@ Public Class GoldTests
     End Sub
 
     ' Types Text into a grid cell and ends the edit, the way the form's CellEndEdit handler sees it.
-    Private Shared Sub TypeCell(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer, ByVal Text As String)
+    Private Shared Sub EndEditCell(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer, ByVal Text As String)
         Grid.CurrentCell = Grid.Rows(Row).Cells(Col)
         Grid.CurrentCell.Value = Text
         GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns(Col).Index, Row)})

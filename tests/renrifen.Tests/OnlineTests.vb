@@ -46,24 +46,8 @@ Public Class OnlineTests
         Assert.Equal(Text, Status.Text)
     End Sub
 
-    Private Shared Function Opened(Of T As Form)() As T
-        Return Main.MDITAB.SelectedTab.Controls.OfType(Of T)().First()
-    End Function
-
     Private Shared Sub CellClick(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer)
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns(Col).Index, Row)})
-    End Sub
-
-    Private Shared Function Column(ByVal Grid As DataGridView, ByVal Name As String) As List(Of String)
-        Return Grid.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(Name).Value & "")).ToList
-    End Function
-
-    ' Answers the next message box with OK, keeping its text in Seen.
-    Private Shared Sub AnswerMsg(ByVal Seen As List(Of String))
-        TestDatabase.Answer("MessageBoxForm", Sub(F)
-                                                  Seen.Add(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                                  F.DialogResult = DialogResult.OK
-                                              End Sub)
     End Sub
 
     ' Answers the next frmSEARCH_ONLINE: types Typed and takes the first row found.

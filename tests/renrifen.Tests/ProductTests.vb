@@ -5,28 +5,6 @@ Imports System.Reflection
 ' open them.
 Public Class ProductTests
 
-    Private Sub Ready()
-        TestDatabase.Ensure()
-        If Not Main.Visible Then
-            TestDatabase.Answer("LOGINFORM", Sub(F)
-                                                 Dim L As LOGINFORM = F
-                                                 L.TUserName.Text = "ADMIN" : L.TPassword.Text = "ADMIN"
-                                                 L.OK_Button.PerformClick()
-                                             End Sub)
-            Main.Show()
-        End If
-        Main.Username.Tag = 1
-        Main.Usertype.Text = "ADMIN"
-    End Sub
-
-    Private Shared Function Unique(ByVal Prefix As String) As String
-        Return Prefix & (DateTime.Now.Ticks Mod 10000000000L).ToString
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        Assert.True(General_Class.Cmd_Execute(Sql), Sql)
-    End Sub
-
     Private Shared Function Number(ByVal Sql As String) As Decimal
         Return General_Class.SingleDecimal(Sql)
     End Function
@@ -45,21 +23,9 @@ Public Class ProductTests
         Return ID
     End Function
 
-    Private Shared Function Opened(Of T As Form)() As T
-        Return Main.MDITAB.SelectedTab.Controls.OfType(Of T)().First()
-    End Function
-
     ' A click on one of the form's labels that act as buttons.
     Private Shared Sub Click(ByVal C As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, New Object() {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub AnswerMsg(ByVal Seen As List(Of String), ByVal ParamArray Replies() As DialogResult)
-        TestDatabase.Answer("MessageBoxForm", Sub(F)
-                                                  If Seen IsNot Nothing Then Seen.Add(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                                  If Replies.Length > 1 Then AnswerMsg(Seen, Replies.Skip(1).ToArray)
-                                                  F.DialogResult = Replies(0)
-                                              End Sub)
     End Sub
 
     ' Answers the next SEARCHDIALOG: types Typed and picks the first row with Enter.

@@ -56,6 +56,40 @@ Public Module TestDatabase
         Menu.DropDownItems.Cast(Of ToolStripItem).First(Function(I) I.Text = Item).PerformClick()
     End Sub
 
+    ' The form a menu entry has just put into the main window's tabs.
+    Public Function Opened(Of T As Form)() As T
+        Return Main.MDITAB.SelectedTab.Controls.OfType(Of T)().First()
+    End Function
+
+    ' Answers the coming message boxes in turn with Replies (OK where none is given), keeping
+    ' their texts in Seen.
+    Public Sub AnswerMsg(ByVal Seen As List(Of String), ByVal ParamArray Replies() As DialogResult)
+        Answer("MessageBoxForm", Sub(F)
+                                     If Seen IsNot Nothing Then Seen.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+                                     If Replies.Length > 1 Then AnswerMsg(Seen, Replies.Skip(1).ToArray)
+                                     F.DialogResult = If(Replies.Length = 0, DialogResult.OK, Replies(0))
+                                 End Sub)
+    End Sub
+
+    ' The texts of a grid column.
+    Public Function Column(ByVal Grid As DataGridView, ByVal Name As String) As List(Of String)
+        Return Grid.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(Name).Value & "")).ToList
+    End Function
+
+    ' Clicks a grid cell the way a mouse click reaches the form's CellClick handler.
+    Public Sub ClickCell(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Col)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(Grid.Columns(Col).Index, Row)})
+    End Sub
+
+    ' Types Text into a grid cell and leaves it, which ends the edit.
+    Public Sub TypeCell(ByVal Grid As DataGridView, ByVal Col As String, ByVal Row As Integer, ByVal Text As String)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Col)
+        Assert.True(Grid.BeginEdit(True))
+        Grid.EditingControl.Text = Text
+        Assert.True(Grid.EndEdit())
+    End Sub
+
     ' Answers the next modal dialog or message box: finds the open form whose type name is
     ' FormName (or any form but MAINFORM when it is "") and hands it to Answer on the UI thread.
     Public Sub Answer(ByVal FormName As String, ByVal AnswerIt As Action(Of Form))
