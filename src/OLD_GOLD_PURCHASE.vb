@@ -195,6 +195,7 @@ Public Class OLD_GOLD_PURCHASE
             ' with quotes doubled.
             Dim s As String = Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).ToolTipText.Replace("#values#", TXT.Replace("'", "''"))
             tbl = General_Class.Get_Datatable(s)
+            dgvsearch.Tag = Me.DGV.CurrentCell.ColumnIndex & "," & Me.DGV.CurrentCell.RowIndex
             dgvsearch.DataSource = tbl
             Dim X As Integer = 0
             Dim Y As Integer = 0
@@ -239,8 +240,7 @@ Public Class OLD_GOLD_PURCHASE
                 Dim x As Integer = 0
                 Dim y As Integer = 0
                 Try
-                    ' Expects Tag as "column,row". If it does not parse, x and y stay 0 and the
-                    ' pick lands in the first cell.
+                    ' Tag is "column,row" of the cell being looked up, set by Search.
                     Dim l() As String = dgvsearch.Tag.ToString.Split(",")
                     x = l(0)
                     y = l(1)

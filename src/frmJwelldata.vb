@@ -52,7 +52,7 @@ Public Class frmJwelldata
 
     Private Sub TTaxrate_Leave(sender As System.Object, e As System.EventArgs) Handles TTaxrate.Leave
         TTaxrate.Tag = General_Class.SingleInteger("Select ID from Master_Account Where TaxRate='" & Val(TTaxrate.Text) & "' And AccountType=50", False)
-        If Val(TTaxrate.Tag) = 0 Then TTaxrate.Tag = General_Class.SingleString("Select TaxRate from Master_Account Where TaxRate=0.00 And AccountType=50")
+        If Val(TTaxrate.Tag) = 0 Then TTaxrate.Tag = General_Class.SingleString("Select ID from Master_Account Where TaxRate=0.00 And AccountType=50")
         ' Replaces the typed rate with the rate stored on the matched account, then recomputes the
         ' totals.
         TTaxrate.Text = General_Class.SingleDecimal("Select TaxRate from Master_Account Where ID='" & Val(TTaxrate.Tag) & "'")
