@@ -12,6 +12,8 @@ db=renrifen_test
 export RENRIFEN_TEST_CONNECTION="${RENRIFEN_TEST_CONNECTION:-Data Source=127.0.0.1,${RENRIFEN_TDS_PORT:-1433};Initial Catalog=$db;User ID=sa;Password=renrifen}"
 db=$(sed -E 's/.*Initial Catalog=([^;]*).*/\1/' <<<"$RENRIFEN_TEST_CONNECTION")
 mariadb --socket="${RENRIFEN_MARIADB_DIR:-/tmp/renrifen-mariadb}/mysqld.sock" -u root -e "DROP DATABASE IF EXISTS \`$db\`"
+# Mono's file dialogs open in ~/Desktop and warn with a message box where it is missing.
+mkdir -p "$HOME/Desktop"
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
 out=$(mktemp)
 set +e
