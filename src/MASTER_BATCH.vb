@@ -29,7 +29,12 @@ Public Class MASTER_BATCH
         DGV.ReadOnly = Not Editing
         DGV.AllowUserToAddRows = Editing
         BTN_Save.Enabled = Editing
-        For Each R As DataRow In General_Class.Get_Datatable("Select Field,Width,LabelName,IsNull(Visiblity,'True') as Visiblity From GridAdjustment Where GridName='" & GridName.Replace("'", "''") & "'").Rows
+        Dim Template As New DataTable
+        Using Cmd As New SqlCommand("Select Field,Width,LabelName,IsNull(Visiblity,'True') as Visiblity From GridAdjustment Where GridName=@GridName", General_Class.Con_Open())
+            Cmd.Parameters.AddWithValue("@GridName", GridName)
+            Template.Load(Cmd.ExecuteReader())
+        End Using
+        For Each R As DataRow In Template.Rows
             If Not DGV.Columns.Contains(R("Field").ToString) Then Continue For
             With DGV.Columns(R("Field").ToString)
                 If Val(R("Width").ToString) > 0 Then .Width = Val(R("Width").ToString)
