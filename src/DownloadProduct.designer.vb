@@ -165,7 +165,7 @@ Partial Class DownloadProduct
         Me.dgv.Name = "dgv"
         Me.dgv.ReadOnly = True
         Me.dgv.RowHeadersWidth = 80
-        Me.dgv.RowTemplate.Height = 17
+        Me.dgv.RowTemplate.Height = 18
         Me.dgv.Size = New System.Drawing.Size(845, 433)
         Me.dgv.TabIndex = 24
         '

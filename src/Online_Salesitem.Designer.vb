@@ -120,7 +120,7 @@ Partial Class Online_Salesitem
         Me.REPORTGRID.Name = "REPORTGRID"
         Me.REPORTGRID.ReadOnly = True
         Me.REPORTGRID.RowHeadersWidth = 80
-        Me.REPORTGRID.RowTemplate.Height = 17
+        Me.REPORTGRID.RowTemplate.Height = 18
         Me.REPORTGRID.Size = New System.Drawing.Size(845, 433)
         Me.REPORTGRID.TabIndex = 24
         '

@@ -62,7 +62,7 @@ Partial Class frmAndroidImage
         Me.LStatus.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LStatus.Location = New System.Drawing.Point(75, 0)
         Me.LStatus.Name = "LStatus"
-        Me.LStatus.Size = New System.Drawing.Size(600, 16)
+        Me.LStatus.Size = New System.Drawing.Size(600, 18)
         Me.LStatus.TabIndex = 2
         Me.LStatus.Text = "Status"
         Me.LStatus.TextAlign = System.Drawing.ContentAlignment.TopCenter
