@@ -898,22 +898,24 @@ CREATE TABLE dbo.Master_Company(
 )
 GO
 
--- ===== Print layouts (issue 11, branch print) =====
+-- ===== Print layouts =====
 -- A layout row says what its voucher prints: HeaderQuery (one "name : value" line per column)
 -- and BodyQuery (a table of its rows), both taking the voucher number as @VNo. Printer is a
 -- printer name or Printer1-5 (General_Class.Get_Printer); NULL prints on the default printer.
 -- Width is the line width in characters of a text (CUI) layout.
 -- One default layout for each BillFor the program prints.
+-- The hotel slips print the room type's name (Master_Room.Type is its Master_Product ID); the
+-- bill prints the rate a line's Amount is computed on: GRate on a GST bill, else Rate.
 INSERT INTO dbo.GUI_Page_Settings (BillName, BillFor, SetDefault, copy, printtype, Status, HeaderQuery, BodyQuery) VALUES
 (N'HOTEL BOOKING', N'HOTELBOOK', 1, 1, N'print', 1,
  N'SELECT H.VNo AS [Booking No], CONVERT(nvarchar(10), H.Date, 103) AS [Date], A.Name AS Guest, A.Phone1 AS Phone, H.Adult AS Adults, H.Child AS Children, H.Advance FROM HotelBooking_Body H LEFT JOIN Master_Account A ON A.ID = H.AccountID WHERE H.ID = @VNo',
- N'SELECT M.RoomNo AS Room, M.Type, R.Days, R.Rate FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo WHERE R.VNo = @VNo'),
+ N'SELECT M.RoomNo AS Room, P.Name AS Type, R.Days, R.Rate FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo LEFT JOIN Master_Product P ON P.ID = M.Type WHERE R.VNo = @VNo'),
 (N'HOTEL CHECK IN', N'HOTELCHECKIN', 1, 1, N'print', 1,
  N'SELECT H.VNo AS [Booking No], A.Name AS Guest, A.Phone1 AS Phone, CONVERT(nvarchar(20), H.CheckInTime, 120) AS [Check In], H.Adult AS Adults, H.Child AS Children, H.Advance FROM HotelBooking_Body H LEFT JOIN Master_Account A ON A.ID = H.AccountID WHERE H.ID = @VNo',
- N'SELECT M.RoomNo AS Room, M.Type, R.Days, R.Rate FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo WHERE R.VNo = @VNo'),
+ N'SELECT M.RoomNo AS Room, P.Name AS Type, R.Days, R.Rate FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo LEFT JOIN Master_Product P ON P.ID = M.Type WHERE R.VNo = @VNo'),
 (N'HOTEL BILL', N'HOTELCHECKOUT', 1, 1, N'print', 1,
  N'SELECT H.G_VNo AS [Invoice No], H.VNo AS [Booking No], A.Name AS Guest, CONVERT(nvarchar(20), H.CheckInTime, 120) AS [Check In], CONVERT(nvarchar(20), H.CheckoutTime, 120) AS [Check Out], H.Expenses, H.Advance, H.NetAmount AS [Net Amount], H.Balance FROM HotelBooking_Body H LEFT JOIN Master_Account A ON A.ID = H.AccountID WHERE H.ID = @VNo',
- N'SELECT M.RoomNo AS Room, R.Days, R.Rate, R.Gst, R.Amount FROM HotelRoomBooking_Body R LEFT JOIN Master_Room M ON M.ID = R.RoomNo WHERE R.VNo = @VNo'),
+ N'SELECT M.RoomNo AS Room, R.Days, CASE WHEN H.GSTBill = 1 THEN R.Grate ELSE R.Rate END AS Rate, R.Gst, R.Amount FROM HotelRoomBooking_Body R JOIN HotelBooking_Body H ON H.ID = R.VNo LEFT JOIN Master_Room M ON M.ID = R.RoomNo WHERE R.VNo = @VNo'),
 (N'SALES BILL A4', N'SALES', 0, 1, N'print', 1,
  N'SELECT H.VNo AS [Bill No], CONVERT(nvarchar(10), H.Date, 103) AS [Date], A.Name AS Customer, H.InvoiceValue AS [Bill Amount] FROM Sales_Header H LEFT JOIN Master_Account A ON A.ID = H.Account WHERE H.VNo = @VNo',
  N'SELECT P.Name AS Item, B.Quantity AS Qty, B.TaxAmount AS Tax, B.NetAmount AS Amount FROM Sales_Body B LEFT JOIN Master_Product P ON P.ID = B.Product WHERE B.VNo = @VNo ORDER BY B.ID')

@@ -142,7 +142,8 @@ Public Class PrintTests
         TestDatabase.Ready()
         Dim Key As String = TestDatabase.Unique("P")
         Dim Guest As Integer = Account("GUEST " & Key)
-        TestDatabase.Exec("INSERT INTO Master_Room (RoomNo, Type) VALUES ('R" & Key & "', '0')")
+        TestDatabase.Exec("INSERT INTO Master_Product (Name, IsGroup) VALUES ('DLX" & Right(Key, 4) & "', 0)")
+        TestDatabase.Exec("INSERT INTO Master_Room (RoomNo, Type) VALUES ('R" & Key & "', (SELECT ID FROM Master_Product WHERE Name='DLX" & Right(Key, 4) & "'))")
         Dim Room As Integer = General_Class.SingleInteger("SELECT ID FROM Master_Room WHERE RoomNo='R" & Key & "'", False)
         TestDatabase.Exec("INSERT INTO HotelBooking_Body (VNo, Date, AccountID, Adult, Child, Status, CheckINTime, CheckOutTime, RoomNo, Rooms, Advance) VALUES ('" & Key & "', '12/14/2026', " & Guest & ", 2, 0, 'BOOKING', '12/20/2026 12:00', '12/21/2026 12:00', 1, 1, 500)")
         Dim ID As Integer = General_Class.SingleInteger("SELECT ID FROM HotelBooking_Body WHERE VNo='" & Key & "'", False)
@@ -162,5 +163,25 @@ Public Class PrintTests
         Assert.Contains("HOTEL BOOKING", Pages(0))
         Assert.Contains("GUEST " & Key, Pages(0))
         Assert.Contains("R" & Key, Pages(0))
+        Assert.Contains("DLX" & Right(Key, 4), Pages(0))
+    End Sub
+
+    ' Two days of a GST bill at the GST rate 1200 and 12 %: the bill's line reads Days 2, Rate
+    ' 1200, GST 12 and Amount 2688, not the room rate 1500.
+    <Fact>
+    Public Sub The_hotel_bill_prints_the_rate_its_amount_is_computed_on()
+        TestDatabase.Ensure()
+        Dim Key As String = TestDatabase.Unique("Q")
+        TestDatabase.Exec("INSERT INTO Master_Room (RoomNo, Type) VALUES ('R" & Right(Key, 4) & "', '0')")
+        Dim Room As Integer = General_Class.SingleInteger("SELECT ID FROM Master_Room WHERE RoomNo='R" & Right(Key, 4) & "'", False)
+        TestDatabase.Exec("INSERT INTO HotelBooking_Body (VNo, Date, AccountID, Status, RoomNo, Rooms, GSTBill) VALUES ('" & Key & "', '12/14/2026', " & Account("GUEST " & Key) & ", 'CHECKOUT', 1, 1, 1)")
+        Dim ID As Integer = General_Class.SingleInteger("SELECT ID FROM HotelBooking_Body WHERE VNo='" & Key & "'", False)
+        TestDatabase.Exec("INSERT INTO HotelRoomBooking_Body (VNo, RoomNo, RoomQty, Days, Rate, GRate, Gst, Amount) VALUES (" & ID & ", " & Room & ", 1, 2, 1500, 1200, 12, 2688)")
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        General_Class.Set_PrintInfo("HOTELCHECKOUT", ID, False)
+        Dim Pages = Printed(Since, Key, 1)
+        Assert.Equal(1, Pages.Count)
+        Dim Line As String() = Pages(0).Split({vbLf}, StringSplitOptions.None).First(Function(L) L.Trim.StartsWith("R" & Right(Key, 4))).Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal(CDec(Line(4)), CDec(Line(1)) * CDec(Line(2)) * (1 + CDec(Line(3)) / 100))
     End Sub
 End Class
