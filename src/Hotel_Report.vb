@@ -104,19 +104,17 @@ Public Class Hotel_Report
                     r = s.Table.Rows.Add()
                     For III As Integer = 0 To My.Settings.Super_DGV.ColumnCount - 1 Step 1
                         If My.Settings.Super_DGV.Columns(III).Visible = False Then Continue For
-                        If IsDBNull(My.Settings.Super_DGV.Rows(II).Cells(III).Value) Then
-                            ' This writes the empty string back into the shared grid itself, so
-                            ' the DBNull values stay replaced after the export.
-                            My.Settings.Super_DGV.Rows(II).Cells(III).Value = ""
-                        End If
+                        ' An empty value goes into the export as "", the grid keeps it.
+                        Dim CellValue As Object = My.Settings.Super_DGV.Rows(II).Cells(III).Value
+                        If IsDBNull(CellValue) Then CellValue = ""
                         Dim cell As CarlosAg.ExcelXmlWriter.WorksheetCell
                         ' Every column's Tag must be set, because ToString on a missing Tag throws
                         ' and the export stops with no message. A tag containing "num", in any
                         ' case, writes the cell as a Number.
                         If My.Settings.Super_DGV.Columns(III).Tag.ToString.ToLower.Contains("num") = True Then
-                            cell = New CarlosAg.ExcelXmlWriter.WorksheetCell(My.Settings.Super_DGV.Rows(II).Cells(III).Value, CarlosAg.ExcelXmlWriter.DataType.Number)
+                            cell = New CarlosAg.ExcelXmlWriter.WorksheetCell(CellValue, CarlosAg.ExcelXmlWriter.DataType.Number)
                         Else
-                            cell = New CarlosAg.ExcelXmlWriter.WorksheetCell(My.Settings.Super_DGV.Rows(II).Cells(III).Value)
+                            cell = New CarlosAg.ExcelXmlWriter.WorksheetCell(CellValue)
                         End If
                         r.Cells.Add(cell)
                     Next

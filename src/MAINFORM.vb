@@ -13,6 +13,7 @@ Public Class MAINFORM
             MsgBox("Cannot connect to the database")
             Close() : Exit Sub
         End If
+        Reports_Menus()
         If Not General_Class.CheckSecurity() AndAlso Not General_Class.Find_TrialExpired() Then
             MsgBox("The trial limit is reached. Please register the software.")
             Close() : Exit Sub

@@ -20,6 +20,8 @@ Public Class PRINT_Preview_Control
         If mode = "PREVIEW" Then
             PPC.InvalidatePreview()
         Else
+            ' The preview leaves its own controller on PDoc; a print goes to the printer.
+            PDoc.PrintController = New StandardPrintController
             PDoc.Print()
         End If
     End Sub
@@ -34,7 +36,10 @@ Public Class PRINT_Preview_Control
 
     Private Sub PDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PDoc.PrintPage
         Dim Cols As List(Of DataGridViewColumn) = DGV.Columns.Cast(Of DataGridViewColumn).Where(Function(C) C.Visible).OrderBy(Function(C) C.DisplayIndex).ToList
-        Dim Page As Rectangle = e.MarginBounds
+        ' Mono keeps the cells' text in its place on a printer when drawn in points (as the
+        ' vouchers are), and in its preview when drawn in the default unit.
+        Dim Page As RectangleF = e.MarginBounds
+        If Not PDoc.PrintController.IsPreview Then Page = CUI_Voucher.Margins_In_Points(e)
         Dim Scale As Single = Page.Width / Math.Max(1, Cols.Sum(Function(C) C.Width))
         Using Body As New Font("Arial", 8), Head As New Font("Arial", 8, FontStyle.Bold), TitleFont As New Font("Arial", 12, FontStyle.Bold)
             Dim Y As Single = Page.Top

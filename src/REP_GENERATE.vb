@@ -343,20 +343,20 @@ Public Class REP_GENERATE
                     For j As Integer = 0 To M_DGV.ColumnCount - 1
                         Try
                             If M_DGV.Columns(j).Visible = True Then
-                                ' This writes "" back into the grid itself, not just into the
-                                ' export.
-                                If IsDBNull(M_DGV.Rows(i).Cells(j).Value) Then M_DGV.Rows(i).Cells(j).Value = ""
+                                ' An empty value goes into the export as "", the grid keeps it.
+                                Dim CellValue As Object = M_DGV.Rows(i).Cells(j).Value
+                                If IsDBNull(CellValue) Then CellValue = ""
 
                                 Dim setcell As CarlosAg.ExcelXmlWriter.WorksheetCell
                                 ' Number columns are marked by a Tag containing "num". Val reads
                                 ' the leading number, so "12.50" becomes 12.5 and plain text
                                 ' becomes 0.
                                 If M_DGV.Columns(j).Tag.ToString.ToLower.Contains("num") Then
-                                    Dim numstr As String = Val(M_DGV.Rows(i).Cells(j).Value)
+                                    Dim numstr As String = Val(CellValue)
                                     setcell = New CarlosAg.ExcelXmlWriter.WorksheetCell(numstr, CarlosAg.ExcelXmlWriter.DataType.Number)
                                 Else
                                     ' Other values go in through the cell's value constructor.
-                                    setcell = New CarlosAg.ExcelXmlWriter.WorksheetCell(M_DGV.Rows(i).Cells(j).Value)
+                                    setcell = New CarlosAg.ExcelXmlWriter.WorksheetCell(CellValue)
 
                                 End If
 

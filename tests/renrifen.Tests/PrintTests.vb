@@ -6,7 +6,7 @@ Public Class PrintTests
 
     ' Waits for Count new PDFs that hold Text (a few seconds more for any extra one) and returns
     ' their text in print order.
-    Private Function Printed(ByVal Since As DateTime, ByVal Text As String, ByVal Count As Integer) As List(Of String)
+    Friend Shared Function Printed(ByVal Since As DateTime, ByVal Text As String, ByVal Count As Integer) As List(Of String)
         Dim Found As New List(Of String)
         Dim Until As DateTime = Now.AddSeconds(60)
         While Now < Until

@@ -93,6 +93,12 @@ Public Class ReportTests
             Table.Rows.Add("X" & i, Today, i, i)
         Next
         Assert.InRange(PageCount(P), 3, 10)
+        ' Print, after the preview has drawn, goes to the (default) printer.
+        Dim Since As DateTime = Now.AddSeconds(-1)
+        P.Print_BTN.PerformClick()
+        Dim Pages = PrintTests.Printed(Since, "X200", 1)
+        Assert.Equal(1, Pages.Count)
+        Assert.Contains(V.SubTitle, Pages(0).Replace(ChrW(&HFB01), "fi"))
     End Sub
 
     Private Shared Function PageCount(ByVal P As PRINT_Preview_Control) As Integer
@@ -134,6 +140,38 @@ Public Class ReportTests
         Assert.Equal("Booking No", Rows(0)(0))
         Assert.Contains(Rows, Function(R) R(0) = Seeded("Booking1") AndAlso R(2) = Seeded("Room1"))
     End Sub
+
+    ' A stay still checked in has no check-out time, and a room not yet cleaned no finish time:
+    ' both exports leave those cells empty under their headers, and the grids as they were.
+    <Fact>
+    Public Sub Excel_exports_keep_an_empty_date_cell_under_its_header()
+        Seed()
+        Dim Key As String = TestDatabase.Unique("RTOpen")
+        TestDatabase.Exec("Insert Into HotelBooking_Body(VNo,Date,CheckInTime,Status,Rooms) Values('" & Key & "',Convert(Date,Getdate()),Getdate(),'CHECKIN',1)")
+        Dim F As REP_GENERATE = Report("HOTEL")
+        Dim Target As String = Path.Combine(Path.GetTempPath(), Key & ".xls")
+        SaveAs(Target)
+        F.Excel_BTN.PerformClick()
+        Dim Rows = Exported(Target)
+        Dim Stay = Rows.Single(Function(R) R(0) = Key)
+        Assert.Equal(Rows(0).Count, Stay.Count)
+        Assert.Equal({"", "CHECKIN"}, {Stay(Rows(0).IndexOf("Check Out")), Stay(Rows(0).IndexOf("Status"))})
+        Assert.True(CType(F.CPanel.Controls("REPHotel_Module"), REP_Module).DGV.Rows.Cast(Of DataGridViewRow).Any(Function(R) IsDBNull(R.Cells("Check Out").Value)))
+
+        Dim H As Hotel_Report = HotelReport()
+        H.BTN_CleaningSummary.PerformClick()
+        Target = Path.Combine(Path.GetTempPath(), Key & "-clean.xls")
+        SaveAs(Target)
+        H.Excel_BTN.PerformClick()
+        Rows = Exported(Target)
+        Dim Cleaning = Rows.Single(Function(R) R(0) = Seeded("Room1"))
+        Assert.Equal({"", Seeded("Party")}, {Cleaning(Rows(0).IndexOf("Finish")), Cleaning(Rows(0).IndexOf("Service Man"))})
+    End Sub
+
+    Private Shared Function Exported(ByVal Target As String) As List(Of List(Of String))
+        Dim SS As XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
+        Return XDocument.Load(Target).Descendants(SS + "Row").Select(Function(R) R.Descendants(SS + "Data").Select(Function(D) D.Value).ToList).ToList
+    End Function
 
     Private Shared Function HotelReport() As Hotel_Report
         TestDatabase.MenuClick("Reports", "Hotel Reports")

@@ -50,7 +50,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub The_trial_lets_the_program_start_under_its_limit_and_stops_it_past_it()
+    Public Sub The_trial_lets_the_program_start_with_its_report_entries_under_its_limit_and_stops_it_past_it()
         OnDatabase("rt_trial_" & DateTime.Now.Ticks Mod 100000000, Sub()
             ' Under the limit: the log-in comes and the main window stays.
             Dim F As New MAINFORM
@@ -62,6 +62,9 @@ Public Class StartTests
             F.Show()
             Assert.True(F.Visible)
             Assert.Equal("ADMIN", F.Usertype.Text)
+            ' The report entries of the new database, those with a view only.
+            Dim Reports = F.MenuStrip1.Items.Cast(Of ToolStripMenuItem).First(Function(M) M.Text = "Reports").DropDownItems.Cast(Of ToolStripItem).Select(Function(I) I.Text).ToList
+            Assert.Equal({"SALES", "PURCHASE", "PRODUCT", "ACCOUNT", "FINAL ACCOUNTS", "PROFIT", "HOTEL"}.OrderBy(Function(T) T), Reports.Intersect({"SALES", "PURCHASE", "PRODUCT", "ACCOUNT", "FINANCE", "FINAL ACCOUNTS", "TAX GENERATE", "SECONDARY ACCOUNT", "PROFIT", "HOTEL"}).OrderBy(Function(T) T))
             F.Dispose()
             ' Past it (the highest voucher ID is 500 or more): a message, and the window closes.
             Assert.True(General_Class.Cmd_Execute("Insert Into Cash_Header(ID,VNo,Type,Date) Values(600,'T600','CASH','01/15/2024')"))
