@@ -39,8 +39,14 @@ Public Class SEARCHDIALOG
         If DGV.Columns.Contains("ID") Then DGV.Columns("ID").Visible = False
     End Sub
 
+    ' With no row found, a typed text is handed back as it is, with Tag 0 (a name not there yet).
     Private Sub Choose()
-        If DGV.CurrentRow Is Nothing Then Exit Sub
+        If DGV.CurrentRow Is Nothing Then
+            If SEARCHTXT.Text.Trim = "" Then Exit Sub
+            SEARCHTXT.Tag = 0
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Exit Sub
+        End If
         Dim Row As DataRowView = DGV.CurrentRow.DataBoundItem
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Select Case Convert.ToString(Me.Tag)

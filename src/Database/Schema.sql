@@ -890,6 +890,10 @@ GO
 INSERT INTO dbo.Master_User (UserName, Password, UserType, Status) VALUES (N'ADMIN', N'ADMIN', N'ADMIN', 1)
 GO
 
+-- Points customers are numbered (Accounts > Points customer locks the name, their number).
+INSERT INTO dbo.General_Settings (Description, Value1) VALUES (N'AUTO_POINTS_CUSTOMERID', N'1')
+GO
+
 -- Master_Company comes last: the start takes a database that has it as already set up.
 CREATE TABLE dbo.Master_Company(
     ID int NOT NULL PRIMARY KEY,

@@ -249,33 +249,29 @@ Public Class AccountTests
 
     <Fact>
     Public Sub Points_customer_is_numbered_and_its_ID_changed_only_to_a_free_number_up_to_the_next()
+        ' The option that numbers them is on in a new database.
         Ready()
-        Main.GENERAL_OPTIONS_1("AUTO_POINTS_CUSTOMERID") = 1
-        Try
-            Dim Top As Integer = Val(Value("Select Max(CONVERT(BigInt,Name)) From Master_Account Where isNumeric(Name)=1 And AccountType=14"))
-            Dim F As ACCOUNT_INFO = OpenFromMenu("Points customer", 0)
-            Dim Number As String = (Top + 1).ToString.PadLeft(4, "0"c)
-            Assert.Equal(Number, F.NameTxt.Text)
-            Assert.True(F.NameTxt.ReadOnly)
-            F.Phone1Txt.Text = Unique("9")
-            F.BTNSave.PerformClick()
-            Dim ID As Integer = Val(F.IDTxt.Text)
-            Assert.Equal(Number, Value("Select Name From Master_Account Where ID=" & ID))
+        Dim Top As Integer = Val(Value("Select Max(CONVERT(BigInt,Name)) From Master_Account Where isNumeric(Name)=1 And AccountType=14"))
+        Dim F As ACCOUNT_INFO = OpenFromMenu("Points customer", 0)
+        Dim Number As String = (Top + 1).ToString.PadLeft(4, "0"c)
+        Assert.Equal(Number, F.NameTxt.Text)
+        Assert.True(F.NameTxt.ReadOnly)
+        F.Phone1Txt.Text = Unique("9")
+        F.BTNSave.PerformClick()
+        Dim ID As Integer = Val(F.IDTxt.Text)
+        Assert.Equal(Number, Value("Select Name From Master_Account Where ID=" & ID))
 
-            Dim Seen As New List(Of String)
-            AnswerInput(Number) : AnswerMsg(Seen, DialogResult.OK)
-            F.BTN_Change_PointsID.PerformClick()
-            AnswerInput((Top + 5).ToString) : AnswerMsg(Seen, DialogResult.OK)
-            F.BTN_Change_PointsID.PerformClick()
-            Assert.Equal({"Your ID Already Exist", "Your ID Should Not Exceed , New ID"}, Seen.ToArray)
-            Assert.Equal(Number, Value("Select Name From Master_Account Where ID=" & ID))
-            AnswerInput((Top + 2).ToString)
-            F.BTN_Change_PointsID.PerformClick()
-            Assert.Equal((Top + 2).ToString & "|" & (Top + 2).ToString, Row(ID)("Name") & "|" & Row(ID)("Child"))
-            Assert.Equal(DialogResult.OK, F.DialogResult)
-        Finally
-            Main.GENERAL_OPTIONS_1.Remove("AUTO_POINTS_CUSTOMERID")
-        End Try
+        Dim Seen As New List(Of String)
+        AnswerInput(Number) : AnswerMsg(Seen, DialogResult.OK)
+        F.BTN_Change_PointsID.PerformClick()
+        AnswerInput((Top + 5).ToString) : AnswerMsg(Seen, DialogResult.OK)
+        F.BTN_Change_PointsID.PerformClick()
+        Assert.Equal({"Your ID Already Exist", "Your ID Should Not Exceed , New ID"}, Seen.ToArray)
+        Assert.Equal(Number, Value("Select Name From Master_Account Where ID=" & ID))
+        AnswerInput((Top + 2).ToString)
+        F.BTN_Change_PointsID.PerformClick()
+        Assert.Equal((Top + 2).ToString & "|" & (Top + 2).ToString, Row(ID)("Name") & "|" & Row(ID)("Child"))
+        Assert.Equal(DialogResult.OK, F.DialogResult)
     End Sub
 
     <Fact>

@@ -81,6 +81,30 @@ Public Class HotelTests
         Assert.Equal({"Guest " & S.Key, "2", "BOOKING", S.RoomNo, VNo}, Shown.ToArray)
     End Sub
 
+    ' A guest name not in the accounts, typed in the guest search with Enter, opens the account
+    ' editor with that name; the customer saved there comes back to the booking.
+    <Fact>
+    Public Sub An_unknown_guest_name_is_made_a_customer_and_comes_back()
+        Dim S As Setup = Seed()
+        Dim Name As String = "New " & S.Key, Shown As String = "", Guest As Object() = Nothing
+        Pick(S.Room, S.RoomNo) : Reply(DialogResult.No)
+        OnForm(Sub(F)
+                   TestDatabase.Answer("SEARCHDIALOG", Sub(D)
+                                                           CType(D, SEARCHDIALOG).SEARCHTXT.Text = Name
+                                                           TestDatabase.Answer("ACCOUNT_INFO", Sub(A)
+                                                                                                   Shown = CType(A, ACCOUNT_INFO).NameTxt.Text
+                                                                                                   CType(A, ACCOUNT_INFO).BTNSave.PerformClick()
+                                                                                               End Sub)
+                                                           GetType(SEARCHDIALOG).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D, {New Message, Keys.Enter})
+                                                       End Sub)
+                   Press(F.BTNSearchpatient)
+                   Guest = {F.PName.Text, Val(F.PName.Tag)}
+               End Sub)
+        TestDatabase.MenuClick("Hotel Booking", "New Booking")
+        Assert.Equal(Name, Shown)
+        Assert.Equal({Name, CObj(CDbl(General_Class.SingleInteger("Select ID from Master_Account Where AccountType=3 And Name='" & Name & "'", False)))}, Guest)
+    End Sub
+
     <Fact>
     Public Sub A_booking_is_checked_in_keeping_its_booked_checkout()
         Dim S As Setup = Seed()
