@@ -64,7 +64,7 @@ Public Class CUI_Voucher
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim M As RectangleF = Margins_In_Points(e)
+        Dim M As RectangleF = Page_Margins(PrintDocument1, e)
         Using F As New Font(FontFamily.GenericMonospace, 9)
             Dim Y As Single = M.Top
             While LineNo < Lines.Count AndAlso Y + F.GetHeight(e.Graphics) <= M.Bottom
@@ -76,9 +76,12 @@ Public Class CUI_Voucher
         e.HasMorePages = LineNo < Lines.Count
     End Sub
 
-    ' Pages are drawn in points (the margins come in hundredths of an inch), the unit in which
-    ' text and lines also keep their places on Mono's printing.
-    Friend Shared Function Margins_In_Points(ByVal e As PrintPageEventArgs) As RectangleF
+    ' The page's margins in the unit Doc draws in. On a printer that is points (the margins come
+    ' in hundredths of an inch), the unit in which Mono's printing keeps text and lines in their
+    ' places; a preview keeps the default unit, in which Mono's preview keeps the text drawn in a
+    ' layout rectangle.
+    Friend Shared Function Page_Margins(ByVal Doc As PrintDocument, ByVal e As PrintPageEventArgs) As RectangleF
+        If Doc.PrintController.IsPreview Then Return e.MarginBounds
         e.Graphics.PageUnit = GraphicsUnit.Point
         Return New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
     End Function

@@ -34,7 +34,7 @@ Public Class GUI_Voucher
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim G As Graphics = e.Graphics
-        Dim M As RectangleF = CUI_Voucher.Margins_In_Points(e)
+        Dim M As RectangleF = CUI_Voucher.Page_Margins(PrintDocument1, e)
         Dim One As New StringFormat(StringFormatFlags.NoWrap)
         Using F As New Font(FontFamily.GenericSansSerif, 9), B As New Font(FontFamily.GenericSansSerif, 9, FontStyle.Bold), T As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)
             Dim H As Single = F.GetHeight(G) + 2

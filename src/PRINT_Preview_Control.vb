@@ -36,10 +36,7 @@ Public Class PRINT_Preview_Control
 
     Private Sub PDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PDoc.PrintPage
         Dim Cols As List(Of DataGridViewColumn) = DGV.Columns.Cast(Of DataGridViewColumn).Where(Function(C) C.Visible).OrderBy(Function(C) C.DisplayIndex).ToList
-        ' Mono keeps the cells' text in its place on a printer when drawn in points (as the
-        ' vouchers are), and in its preview when drawn in the default unit.
-        Dim Page As RectangleF = e.MarginBounds
-        If Not PDoc.PrintController.IsPreview Then Page = CUI_Voucher.Margins_In_Points(e)
+        Dim Page As RectangleF = CUI_Voucher.Page_Margins(PDoc, e)
         Dim Scale As Single = Page.Width / Math.Max(1, Cols.Sum(Function(C) C.Width))
         Using Body As New Font("Arial", 8), Head As New Font("Arial", 8, FontStyle.Bold), TitleFont As New Font("Arial", 12, FontStyle.Bold)
             Dim Y As Single = Page.Top

@@ -135,8 +135,7 @@ Public Class ReportTests
         Dim Target As String = Path.Combine(Path.GetTempPath(), TestDatabase.Unique("rt_hotel") & ".xls")
         SaveAs(Target)
         H.Excel_BTN.PerformClick()
-        Dim SS As XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
-        Dim Rows = XDocument.Load(Target).Descendants(SS + "Row").Select(Function(R) R.Descendants(SS + "Data").Select(Function(D) D.Value).ToList).ToList
+        Dim Rows = Exported(Target)
         Assert.Equal("Booking No", Rows(0)(0))
         Assert.Contains(Rows, Function(R) R(0) = Seeded("Booking1") AndAlso R(2) = Seeded("Room1"))
     End Sub
