@@ -57,7 +57,7 @@ Partial Public Class ACCOUNT_INFO
             If PartyTypeTxt.Text.ToLower = "pointscustomer" Then
                 ' Phone numbers are compared with spaces removed. The found name also has its
                 ' spaces stripped, so a duplicate is reported only when that text is non-empty.
-                Dim PName As String = SingleString("SELECT Name+','+Fullname FROM Master_Account WHERE ID<>'" & SqlQuote(IDTxt.Text) & "' AND Phone1=N'" & SqlQuote(Phone1Txt.Text.Replace(" ", "")) & "'").Replace(" ", "")
+                Dim PName As String = SingleString("SELECT Name+','+Fullname FROM Master_Account WHERE ID<>'" & SqlQuote(IDTxt.Text) & "' AND REPLACE(Phone1,' ','')=N'" & SqlQuote(Phone1Txt.Text.Replace(" ", "")) & "'").Replace(" ", "")
                 If PName <> "" Then
                     MsgBox("Phone Number Already Exist to " & PName & ",Change Name", MsgBoxStyle.Exclamation)
                     Return False
