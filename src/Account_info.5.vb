@@ -288,10 +288,11 @@ Partial Public Class ACCOUNT_INFO
                 Dim bytes As Byte() = CType(dt.Rows(0)(0), Byte())
                 Dim str2 As String = ""
                 Try
-                    ' The extension is the second dot-separated part of the stored name.
-                    ' "photo.png" gives "png", but "a.b.png" gives "b". A name with no dot, or a
+                    ' The extension is the last dot-separated part of the stored name.
+                    ' "photo.png" gives "png", and "a.b.png" gives "png". A name with no dot, or a
                     ' null name, throws here and falls back to "jpg".
-                    str2 = dt.Rows(0)(1).ToString.Split(".")(1)
+                    Dim parts As String() = dt.Rows(0)(1).ToString.Split(".")
+                    str2 = parts(Math.Max(1, parts.Length - 1))
                 Catch ex As Exception
                     str2 = "jpg"
                 End Try
@@ -300,11 +301,12 @@ Partial Public Class ACCOUNT_INFO
                     ' The stored extension is always appended to whatever the user typed. Typing
                     ' "scan.pdf" for a stored "pdf" writes "scan.pdf.pdf".
                     Dim tr As String = s.FileName & "." & str2
-                    Dim objfilestream As New  _
+                    Using objfilestream As New  _
                         System.IO.FileStream(tr, _
                         IO.FileMode.Create)
-                    objfilestream.Write(bytes, 0, bytes.Length)
-                    objfilestream.Close()
+                        objfilestream.Write(bytes, 0, bytes.Length)
+                        objfilestream.Close()
+                    End Using
                 End If
             End If
         End If
@@ -394,7 +396,7 @@ Partial Public Class ACCOUNT_INFO
                 Exit Sub
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -412,7 +414,7 @@ Partial Public Class ACCOUNT_INFO
                 Exit Sub
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
