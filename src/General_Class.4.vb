@@ -33,8 +33,6 @@ Public Class ManualDGV
         ' as Enter.
         Dim keyCode As Keys = msg.WParam.ToInt32() And Keys.KeyCode
         If msg.Msg = WM_KEYDOWN AndAlso keyCode = Keys.Enter Then
-            Dim r As Integer = Me.CurrentCell.RowIndex
-            Dim c As Integer = Me.CurrentCell.ColumnIndex
             Dim form As Form = Me.FindForm()
             ' Enter moves focus to the next tab-stop control, wrapping after the last. Returning
             ' True stops the grid from handling the key.
