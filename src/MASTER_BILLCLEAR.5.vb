@@ -47,7 +47,7 @@ Partial Public Class MASTER_BILLCLEAR
             Dim FRM As New frmDAMAGECLEAR
             Try
                 FRM.TITLELabel.Text = Me.TAccount.Text
-                ' A Tag of Nothing becomes 0. A non-numeric Tag throws and is swallowed by the
+                ' A Tag of Nothing becomes 0. A non-numeric Tag throws and is reported by the
                 ' outer Catch.
                 FRM.TITLELabel.Tag = CInt(Me.TAccount.Tag)
                 If FRM.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -56,16 +56,21 @@ Partial Public Class MASTER_BILLCLEAR
                 If Not FRM Is Nothing Then FRM.Dispose()
             End Try
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
     Private Sub BTNPostDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNPostDate.Click, LPostcheckdate.Click
         Dim frm As New DATESEARCH
-        If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' The label shows dd/MM/yyyy text, and PostDateValue keeps the date itself. Cancelling
-            ' leaves both unchanged.
-            Me.BTNPostDate.Text = Format(frm.MCalender.SelectionStart.Date, "dd/MM/yyyy")
-            PostDateValue = frm.MCalender.SelectionStart.Date
-        End If
+        Try
+            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ' The label shows dd/MM/yyyy text, and PostDateValue keeps the date itself. Cancelling
+                ' leaves both unchanged.
+                Me.BTNPostDate.Text = Format(frm.MCalender.SelectionStart.Date, "dd/MM/yyyy")
+                PostDateValue = frm.MCalender.SelectionStart.Date
+            End If
+        Finally
+            If Not frm Is Nothing Then frm.Dispose()
+        End Try
     End Sub
 End Class
