@@ -15,22 +15,22 @@ Public Class OLD_GOLD_PURCHASE
     End Sub
 
     Private Sub Btn_updatetemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_updatetemplate.Click
-        Dim result As Boolean = False
+        Dim result As Boolean = True
         ' For example, Processtype "Oldgold" gives "OLDGOLD_NETCHARGES".
         Dim GridName As String = Processtype.ToString.ToUpper + "_NETCHARGES"
 
         For i As Integer = 0 To Me.DGV.ColumnCount - 1
 
             If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where Field='" & Me.DGV.Columns(i).Name & "' And GridName='" & GridName & "'", False) = 0 Then
-                result = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName & "','" & Me.DGV.Columns(i).Name & "','" & Me.DGV.Columns(i).Width & "','" & Me.DGV.Columns(i).HeaderText & "','" & Me.DGV.Columns(i).Visible & "','" & Me.DGV.Columns(i).DisplayIndex & "')")
+                result = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName & "','" & Me.DGV.Columns(i).Name & "','" & Me.DGV.Columns(i).Width & "','" & Me.DGV.Columns(i).HeaderText & "','" & Me.DGV.Columns(i).Visible & "','" & Me.DGV.Columns(i).DisplayIndex & "')") And result
             Else
                 ' Existing entries get only their Width updated; visibility, caption and order are
                 ' written only on first insert.
-                result = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & Me.DGV.Columns(i).Width & "' Where Field='" & Me.DGV.Columns(i).Name & "' And GridName='" & GridName & "'")
+                result = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & Me.DGV.Columns(i).Width & "' Where Field='" & Me.DGV.Columns(i).Name & "' And GridName='" & GridName & "'") And result
             End If
 
         Next
-        ' result holds only the last column's outcome.
+        ' result is True only if every column's insert or update succeeded.
         If result = True Then
             MsgBox("Stored successfully")
         Else
@@ -67,9 +67,9 @@ Public Class OLD_GOLD_PURCHASE
         CS.AccessibleDescription = " and AccountType between 9 and 16 "
         Dim OLDID As Object
         Dim OldTxt As Object
-        Me.DGV.Rows(I).Cells(J).Value = ""
         OLDID = Me.DGV.Rows(I).Cells(J).Tag
         OldTxt = Me.DGV.Rows(I).Cells(J).Value
+        Me.DGV.Rows(I).Cells(J).Value = ""
         If CS.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.DGV.Rows(I).Cells(J).Tag = CS.SEARCHTXT.Tag
             Me.DGV.Rows(I).Cells(J).Value = CS.SEARCHTXT.Text
@@ -82,11 +82,10 @@ Public Class OLD_GOLD_PURCHASE
         Try
             Dim net As Decimal = 0
             ' RowCount - 2 skips the new-row placeholder, which exists because Load turns
-            ' AllowUserToAddRows on. A blank Type throws here, and the label keeps its previous
-            ' total.
+            ' AllowUserToAddRows on. A blank Type is read as an empty string.
             For i As Integer = 0 To Me.DGV.RowCount - 2
                 ' Any Type other than "add", including an empty string, is subtracted.
-                If Me.DGV.Rows(i).Cells("type").Value.ToString.ToLower = "add" Then
+                If Convert.ToString(Me.DGV.Rows(i).Cells("type").Value).ToLower = "add" Then
                     net = net + Val(Me.DGV.Rows(i).Cells("amount").Value)
                 Else
                     net = net - Val(Me.DGV.Rows(i).Cells("amount").Value)
@@ -137,10 +136,10 @@ Public Class OLD_GOLD_PURCHASE
         Try
             ' With this on, the grid always ends in an empty placeholder row.
             Me.DGV.AllowUserToAddRows = True
-            alLoad()
             dgvsearch.Visible = False
             AssignQuery()
             Template()
+            alLoad()
             Sub_total()
         Catch ex As Exception
         Finally
@@ -206,9 +205,9 @@ Public Class OLD_GOLD_PURCHASE
                 If Me.DGV.CurrentCell.ColumnIndex = 0 Then
                     Y = Me.DGV.RowHeadersWidth
                 Else
-                    ' al(i) is the right edge of column i, so al(i - 1) is the left edge of the
-                    ' current column.
-                    Y = Me.DGV.RowHeadersWidth + Val(al.Item(Me.DGV.CurrentCell.ColumnIndex - 1))
+                    ' al(i) is the right edge of column i, so al(i) minus its width is the left
+                    ' edge of the current column.
+                    Y = Me.DGV.RowHeadersWidth + Val(al.Item(Me.DGV.CurrentCell.ColumnIndex)) - Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).Width
                 End If
                 dgvsearch.Columns("ID").Visible = False
             Catch ex As Exception
@@ -219,11 +218,14 @@ Public Class OLD_GOLD_PURCHASE
         End Try
     End Sub
     Sub alLoad()
-        ' al(i) is the running sum of widths up to column i, e.g. widths 100, 100, 80 give 100,
-        ' 200, 280.
+        ' al(i) is the running sum of visible widths in display order up to column i, e.g.
+        ' widths 100, 100, 80 give 100, 200, 280.
         h = 0
         For i As Integer = 0 To Me.DGV.Columns.Count - 1
-            h += ((Me.DGV.Columns(i).Width))
+            h = 0
+            For Each c As DataGridViewColumn In Me.DGV.Columns
+                If c.Visible AndAlso c.DisplayIndex <= Me.DGV.Columns(i).DisplayIndex Then h += c.Width
+            Next
             al.Add(h)
         Next
     End Sub
@@ -325,7 +327,9 @@ Public Class OLD_GOLD_PURCHASE
                 If e.ColumnIndex = 4 Then
                     ' The inverse of the step above: editing Waste writes back the percentage,
                     ' e.g. (10 - 0.84) / 10 * 100 = 91.6.
-                    Me.DGV.Rows(e.RowIndex).Cells(7).Value = (Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) - Val(Me.DGV.Rows(e.RowIndex).Cells(Waste.Name).Value)) / Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) * 100
+                    If Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) <> 0 Then
+                        Me.DGV.Rows(e.RowIndex).Cells(7).Value = (Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) - Val(Me.DGV.Rows(e.RowIndex).Cells(Waste.Name).Value)) / Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) * 100
+                    End If
                 End If
             End If
 
