@@ -55,6 +55,7 @@ Public Class Online_Salesitem
             REPORTGRID.Rows.Add()
             REPORTGRID.Rows(REPORTGRID.Rows.Count - 1).Cells(Amount.Name).Value = Val(Total)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
