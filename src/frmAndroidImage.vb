@@ -64,6 +64,7 @@ Public Class frmAndroidImage
             Load_Dt = Dt
         Catch ex As Exception
             IP_Con.Close()
+            Throw
         End Try
     End Sub
 
@@ -77,6 +78,7 @@ Public Class frmAndroidImage
             End Using
         Catch ex As Exception
             IP_Con.Close()
+            Throw
         End Try
     End Sub
 
@@ -92,6 +94,7 @@ Public Class frmAndroidImage
             End Using
         Catch ex As Exception
             IP_Con.Close()
+            Throw
         End Try
     End Sub
 
@@ -125,23 +128,29 @@ Public Class frmAndroidImage
             If LStatus.Tag = "Image" And I_ID <> 0 Then SQL_IMG_Update(I_ID, P_ID)
             If LStatus.Tag = "Product" And U_ID <> 0 Then SQL_Update(U_ID)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
 
     Private Sub BW1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BW1.RunWorkerCompleted
-        If LStatus.Tag = "Load" Then Call LoadData()
-        If LStatus.Tag = "Image" Then DGV.Rows(R_ID).Cells(Images.Name).Value = Img_Text
+        If e.Error Is Nothing Then
+            If LStatus.Tag = "Load" Then Call LoadData()
+            If LStatus.Tag = "Image" Then DGV.Rows(R_ID).Cells(Images.Name).Value = Img_Text
+        End If
         Timer1.Enabled = False
         I = 0
-        LStatus.Text = "Done"
+        LStatus.Text = If(e.Error Is Nothing, "Done", e.Error.Message)
         I_ID = 0
         U_ID = 0
     End Sub
 
     Private Sub dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellClick
         Try
+            If BW1.IsBusy Then
+                MessageBox.Show("Please Wait, Data In Processing..")
+                Exit Sub
+            End If
             U_ID = 0
             I_ID = 0
             P_ID = 0
@@ -170,6 +179,10 @@ Public Class frmAndroidImage
 
     Private Sub BTN_AddITEMS_Click(sender As Object, e As EventArgs) Handles BTN_AddITEMS.Click
         Try
+            If BW1.IsBusy Then
+                MessageBox.Show("Please Wait, Data In Processing..")
+                Exit Sub
+            End If
             U_ID = 0
             I_ID = 0
             Dim SQ As New frmSEARCH_ONLINE
@@ -191,6 +204,10 @@ Public Class frmAndroidImage
 
     Private Sub BTN_LoadItems_Click(sender As Object, e As EventArgs) Handles BTN_LoadItems.Click
         Try
+            If BW1.IsBusy Then
+                MessageBox.Show("Please Wait, Data In Processing..")
+                Exit Sub
+            End If
             I = 1
             LStatus.Tag = "Load"
             Timer1.Enabled = True
