@@ -68,6 +68,7 @@ Public Class frmBarcodeWeighingSticker
             MAINFORM.GENERAL_OPTIONS_3("Barcode_Weighing_Sticker") = Values3
             MAINFORM.GENERAL_OPTIONS_4("Barcode_Weighing_Sticker") = Values4
         End If
+        Dim FirstWriteOK As Boolean = ISUPDATE
 
         If General_Class.SingleInteger("Select Count(*) From General_Settings WHERE DESCRIPTION='Wei_Sep_Scan_Sticker'", False) = 0 Then
             ' This row uses only Value1; the other columns are always written as 0.
@@ -78,8 +79,8 @@ Public Class frmBarcodeWeighingSticker
         If ISUPDATE Then
             MAINFORM.GENERAL_OPTIONS_1("Wei_Sep_Scan_Sticker") = Wei_Sep_Scan_Sticker
         End If
-        ' ISUPDATE now holds only the second write's result, so "Stored" reports that write.
-        If ISUPDATE Then
+        ' "Stored" is shown only when both writes succeeded.
+        If FirstWriteOK AndAlso ISUPDATE Then
             MsgBox("Stored")
         End If
 
