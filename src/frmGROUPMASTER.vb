@@ -31,6 +31,7 @@ Public Class frmGROUPMASTER
                 DGV.Rows(i).Cells(Edit.Name).Value = "Edit"
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
