@@ -24,6 +24,10 @@ Public Class DownloadProduct
     End Sub
     Private Sub BTN_Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Upload.Click
         Try
+            If BW1.IsBusy Then
+                MessageBox.Show("Please Wait, Data In Processing..")
+                Exit Sub
+            End If
             U_Entry = 0
             L_Entry = 0
 
@@ -69,6 +73,7 @@ Public Class DownloadProduct
 
         Catch ex As Exception
             IP_Con.Close()
+            Throw
         End Try
     End Sub
     Public Sub SQL_Update()
@@ -167,7 +172,7 @@ Public Class DownloadProduct
             Next
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -190,7 +195,7 @@ Public Class DownloadProduct
             AccountUpdate()
             Order_Update()
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -199,7 +204,7 @@ Public Class DownloadProduct
         Try
             Timer1.Enabled = False
             LoadData()
-            LStatus.Text = "100% Finished"
+            LStatus.Text = If(e.Error Is Nothing, "100% Finished", e.Error.Message)
         Catch ex As Exception
 
         End Try
