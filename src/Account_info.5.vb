@@ -363,14 +363,15 @@ Partial Public Class ACCOUNT_INFO
         DOBTxt.Tag = If(Date.TryParseExact(DOBTxt.Text, "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, D), Format(D, "MM/dd/yyyy"), "")
     End Sub
     Private Sub DateSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
-        Dim f As New DATESEARCH()
-        If f.ShowDialog = DialogResult.OK Then
-            ' Tag keeps the date as MM/dd/yyyy, while Text shows dd/MM/yyyy. For 5 March 2001, Tag
-            ' is "03/05/2001" and Text is "05/03/2001". Keep both in step when changing either
-            ' format.
-            DOBTxt.Tag = Format(f.MCalender.SelectionStart.Date, "MM/dd/yyyy")
-            DOBTxt.Text = Format(f.MCalender.SelectionStart.Date, "dd/MM/yyyy")
-        End If
+        Using f As New DATESEARCH()
+            If f.ShowDialog = DialogResult.OK Then
+                ' Tag keeps the date as MM/dd/yyyy, while Text shows dd/MM/yyyy. For 5 March 2001, Tag
+                ' is "03/05/2001" and Text is "05/03/2001". Keep both in step when changing either
+                ' format.
+                DOBTxt.Tag = Format(f.MCalender.SelectionStart.Date, "MM/dd/yyyy")
+                DOBTxt.Text = Format(f.MCalender.SelectionStart.Date, "dd/MM/yyyy")
+            End If
+        End Using
     End Sub
 
     Private Sub BTN_Change_PointsID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Change_PointsID.Click

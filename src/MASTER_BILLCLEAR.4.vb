@@ -180,8 +180,9 @@ End Sub
         If MAINFORM.Usertype.Text <> "ADMIN" Then
             If MAINFORM.GENERAL_OPTIONS_1("SET_DISABLE_USERDATE_CHANGE_ONLY_CASHIER") = 1 Then Exit Sub
         End If
-        Dim d1 As New DATESEARCH
-        If d1.ShowDialog = Windows.Forms.DialogResult.OK Then TDate.Text = Format(d1.MCalender.SelectionStart.Date, "dd/MM/yyyy") : DateValue = d1.MCalender.SelectionStart.Date()
+        Using d1 As New DATESEARCH
+            If d1.ShowDialog = Windows.Forms.DialogResult.OK Then TDate.Text = Format(d1.MCalender.SelectionStart.Date, "dd/MM/yyyy") : DateValue = d1.MCalender.SelectionStart.Date()
+        End Using
     End Sub
 
     Private Sub MASTER_BILLCLEAR_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
