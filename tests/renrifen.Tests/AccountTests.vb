@@ -217,7 +217,7 @@ Public Class AccountTests
     Public Sub Photo_and_documents_of_a_new_account_are_stored_and_exported()
         Dim Dir As String = Path.Combine(Path.GetTempPath, Unique("acc"))
         Directory.CreateDirectory(Dir)
-        Dim Photo As String = Path.Combine(Dir, "face.png")
+        Dim Photo As String = Path.Combine(Dir, "my.face.png")
         Using B As New Bitmap(4, 3)
             B.SetPixel(1, 1, Color.Red)
             B.Save(Photo, Imaging.ImageFormat.Png)
@@ -233,7 +233,7 @@ Public Class AccountTests
         Assert.Equal("cv.pdf", F.ResumeNameTxt.Text)
         F.BTNSave.PerformClick()
         Dim ID As Integer = Val(F.IDTxt.Text)
-        Assert.Equal("face.png|cv.pdf", Row(ID)("ImageName") & "|" & Row(ID)("ResumeName"))
+        Assert.Equal("my.face.png|cv.pdf", Row(ID)("ImageName") & "|" & Row(ID)("ResumeName"))
 
         AnswerFile(Path.Combine(Dir, "out"))
         F.BTNRESUMEEXPORT.PerformClick()
@@ -256,7 +256,8 @@ Public Class AccountTests
         Dim Number As String = (Top + 1).ToString.PadLeft(4, "0"c)
         Assert.Equal(Number, F.NameTxt.Text)
         Assert.True(F.NameTxt.ReadOnly)
-        F.Phone1Txt.Text = Unique("9")
+        Dim Phone As String = Unique("9").Insert(5, " ")
+        F.Phone1Txt.Text = Phone
         F.BTNSave.PerformClick()
         Dim ID As Integer = Val(F.IDTxt.Text)
         Assert.Equal(Number, Value("Select Name From Master_Account Where ID=" & ID))
@@ -272,6 +273,14 @@ Public Class AccountTests
         F.BTN_Change_PointsID.PerformClick()
         Assert.Equal((Top + 2).ToString & "|" & (Top + 2).ToString, Row(ID)("Name") & "|" & Row(ID)("Child"))
         Assert.Equal(DialogResult.OK, F.DialogResult)
+
+        ' The saved phone, typed again without its space, is taken.
+        Dim Other As ACCOUNT_INFO = OpenFromMenu("Points customer", 0)
+        Other.Phone1Txt.Text = Phone.Replace(" ", "")
+        AnswerMsg(Seen, DialogResult.OK)
+        Other.BTNSave.PerformClick()
+        Assert.StartsWith("Phone Number Already Exist to " & (Top + 2).ToString & ",", Seen.Last)
+        Assert.Equal("0", Other.IDTxt.Text)
     End Sub
 
     <Fact>
