@@ -23,7 +23,7 @@ Partial Module General_Class
             "WHERE ISNULL(TowardsVNo,'')<>'' AND Comment3 IN ('DEBIT','CREDIT')")
 
         ' Nigol_Sys: the log-in names, which an account may not take as its name
-        ' (Account_Info.2.vb).
+        ' (ACCOUNT_INFO.Save.vb).
         Make_View("Nigol_Sys", "CREATE VIEW Nigol_Sys AS SELECT ID,UserName,UserType FROM Master_User")
     End Sub
 
