@@ -1,6 +1,6 @@
 -- The database the program expects, in its plainest working form. MAINFORM runs this script
 -- once, on an empty database, split into batches on the lines that say just GO; then it runs
--- Update_Database (General_Class.3.vb), which adds the rest of the columns and tables.
+-- Update_Database (General_Class.UpdateDatabase.vb), which adds the rest of the columns and tables.
 --
 -- Each Update_Database step first tests one marker column (or row) and runs only when it is
 -- absent. The tables below therefore hold the columns that existed before those steps, so that
