@@ -154,7 +154,7 @@ Partial Public Class ACCOUNT_INFO
         BTNPHOTOEXPORT.Enabled = True
     End Sub
 
-    Private Sub NEWPRODUCT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNNEW.Click
+    Private Sub BTNNEW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNNEW.Click
         Clear(NameData)
         ENABLE()
         NewMode()
@@ -183,7 +183,7 @@ Partial Public Class ACCOUNT_INFO
             DISABLE()
         End If
     End Sub
-    Private Sub Master_Account_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub ACCOUNT_INFO_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         WEditMode = False
         ' While FormKeyDown is False, every shortcut, Escape included, is ignored.
         If FormKeyDown = False Then Exit Sub
@@ -194,7 +194,7 @@ Partial Public Class ACCOUNT_INFO
                 ShortNameTxt.Focus()
             End If
             If e.KeyCode = Keys.S Then Save_Click(sender, e)
-            If e.KeyCode = Keys.N Then NEWPRODUCT_Click(sender, e) : NameTxt.Focus()
+            If e.KeyCode = Keys.N Then BTNNEW_Click(sender, e) : NameTxt.Focus()
             If e.KeyCode = Keys.D Then BTNDELETE_Click(sender, e)
             If e.KeyCode = Keys.E Then BTNEDIT_Click(sender, e)
             If e.KeyCode = Keys.G Then GroupNameTxt_Click(sender, e)
@@ -312,8 +312,7 @@ Partial Public Class ACCOUNT_INFO
         End If
 
     End Sub
-    'Foprm
-    Private Sub PRODUCT_INFO_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ACCOUNT_INFO_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         NameTxt.Focus()
     End Sub
 
@@ -326,7 +325,7 @@ Partial Public Class ACCOUNT_INFO
     Private Sub BTNSendSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Send_sms("MASTER_ACCOUNT", "None", IDTxt.Text)
     End Sub
-    Private Sub NameTxt_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EmailID2Txt.KeyDown, Phone2Txt.KeyDown, DuedaysTxt.KeyDown, CommissionTxt.KeyDown, PointsIDTxt.KeyDown, CreditLimitTxt.KeyDown, DebitlimitTxt.KeyDown, CSTTxt.KeyDown, DrugLicenceNOTxt.KeyDown, RegisterNOTxt.KeyDown, TINTxt.KeyDown, ReligionTxt.KeyDown, CountryTxt.KeyDown, StateTxt.KeyDown, CityTxt.KeyDown, Address2Txt.KeyDown, Address1Txt.KeyDown, Streettxt.KeyDown, Phone1Txt.KeyDown, FullNameTxt.KeyDown, NameTxt.KeyDown, DateOfJoinTxt.KeyDown, PriceListTxt.KeyDown, DiscountTxt.KeyDown, DateofreleaveTxt.KeyDown, GroupNameTxt.KeyDown, EmployeeIDTxt.KeyDown, BasicSalaryTxt.KeyDown, EmailID1Txt.KeyDown, DOBTxt.KeyDown, ShortNameTxt.KeyDown, TPin.KeyDown, Districttxt.KeyDown
+    Private Sub Field_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EmailID2Txt.KeyDown, Phone2Txt.KeyDown, DuedaysTxt.KeyDown, CommissionTxt.KeyDown, PointsIDTxt.KeyDown, CreditLimitTxt.KeyDown, DebitlimitTxt.KeyDown, CSTTxt.KeyDown, DrugLicenceNOTxt.KeyDown, RegisterNOTxt.KeyDown, TINTxt.KeyDown, ReligionTxt.KeyDown, CountryTxt.KeyDown, StateTxt.KeyDown, CityTxt.KeyDown, Address2Txt.KeyDown, Address1Txt.KeyDown, Streettxt.KeyDown, Phone1Txt.KeyDown, FullNameTxt.KeyDown, NameTxt.KeyDown, DateOfJoinTxt.KeyDown, PriceListTxt.KeyDown, DiscountTxt.KeyDown, DateofreleaveTxt.KeyDown, GroupNameTxt.KeyDown, EmployeeIDTxt.KeyDown, BasicSalaryTxt.KeyDown, EmailID1Txt.KeyDown, DOBTxt.KeyDown, ShortNameTxt.KeyDown, TPin.KeyDown, Districttxt.KeyDown
         Dim str As String = sender.Name.ToString
         If e.KeyCode = Keys.Enter Then
             ' Enter moves to the next control by sending a Tab key.

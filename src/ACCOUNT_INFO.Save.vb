@@ -11,7 +11,7 @@ Partial Public Class ACCOUNT_INFO
         Return Convert.ToString(value).Replace("'", "''")
     End Function
 
-    Private Sub Master_Purchase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ACCOUNT_INFO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Normalises the tag to a whole number; a missing or non-numeric tag becomes 0. This
         ' number is later written as AccountType.
         PartyTypeTxt.Tag = CInt(Val(PartyTypeTxt.Tag))
@@ -26,7 +26,7 @@ Partial Public Class ACCOUNT_INFO
         ' Val gives 0 for an empty or non-numeric ID, and 0 equals Nothing, so such an ID starts a
         ' new account; any other ID loads that account.
         If Val(IDTxt.Text) = Nothing Then
-            NEWPRODUCT_Click(Nothing, Nothing)
+            BTNNEW_Click(Nothing, Nothing)
         Else
             SupplierView(Val(IDTxt.Text))
         End If

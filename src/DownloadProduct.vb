@@ -19,7 +19,7 @@ Public Class DownloadProduct
     Dim C_Row As Integer = 0
     Dim L_VNo As Integer = 0
 
-    Private Sub UploadCustomers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DownloadProduct_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         L_VNo = General_Class.SingleInteger("select IsNull(Max(VNo),0) from OnlineSales_order", False)
     End Sub
     Private Sub BTN_Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Upload.Click

@@ -149,12 +149,12 @@ Public Class Hotel_Report
     End Sub
 
 
-    Private Sub REP_GENERATE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Hotel_Report_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub
 
-    Private Sub REP_GENERATE_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Hotel_Report_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Call Roundshapemod.RoundShape(CPanel, 48)
 
     End Sub

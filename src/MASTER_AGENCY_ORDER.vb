@@ -242,7 +242,7 @@ Public Class MASTER_AGENCY_ORDER
         OLDCellRIndex = PGrid.CurrentCell.RowIndex
     End Sub
 
-    Private Sub MASTER_GROUP_CREATION_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub MASTER_AGENCY_ORDER_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Quantity.DefaultCellStyle.Font = New Font(PGrid.Font, FontStyle.Bold)
             OrderQty.DefaultCellStyle.Font = New Font(PGrid.Font, FontStyle.Bold)
@@ -390,7 +390,7 @@ Public Class MASTER_AGENCY_ORDER
         End Try
     End Sub
 
-    Private Sub LableSelectToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LabelPrint.Click
+    Private Sub LabelPrint_Click(sender As System.Object, e As System.EventArgs) Handles LabelPrint.Click
         Try
             Cmd_Execute("Update Master_Product Set PrintLabel=1 Where ID='" & Val(PGrid.CurrentRow.Tag) & "'")
             Dim COCOUNT As Integer = SingleInteger("Select Count(*) from Master_Batchlist M Where IsNull(StopSales,0)=0 And Product In (Select IsNull(ID,0) From Master_Product Where M.Product=ID And ISNULL(PrintLabel,0)=1)", False)

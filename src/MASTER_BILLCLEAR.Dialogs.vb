@@ -42,7 +42,7 @@ Partial Public Class MASTER_BILLCLEAR
         End Try
     End Sub
 
-    Private Sub LDamagereturn_Click_1(sender As System.Object, e As System.EventArgs) Handles Label13.Click, LDamagereturn.Click
+    Private Sub LDamagereturn_Click(sender As System.Object, e As System.EventArgs) Handles Label13.Click, LDamagereturn.Click
         Try
             Dim FRM As New frmDAMAGECLEAR
             Try

@@ -53,10 +53,10 @@ Public Class MASTER_Kotproduct
             End If
         End If
     End Sub
-    Private Sub MASTER_PRODUCT_II_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub MASTER_Kotproduct_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         DGV.DataSource = Nothing
     End Sub
-    Private Sub Me_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MASTER_Kotproduct_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Order By Parent is what keeps GridSettings from repeating headings. Quotes in Root are
         ' doubled so it stays one SQL literal. Non-numeric barcodes show and sort as code 1.
         QUERY = "Select ID,1 as Order_ID,Name,ShortName,Parent,Case When IsNumeric(BarCode)=1 Then Convert(Decimal(15,0),Barcode) Else 1 End as Code,(Select Name from master_account where m.tax=id) as Tax,(Select Convert(Decimal(15,2),Max(Salesrate)) from Master_Pricelist Where ID=m.defaultunit) as Salesrate,(Select Convert(Decimal(15,2),Max(Salesrate1)) from Master_Pricelist Where ID=m.defaultunit) as Salesrate1,(Select Convert(Decimal(15,2),Max(Salesrate2)) from Master_Pricelist Where ID=m.defaultunit) as Salesrate2,(Select Convert(Decimal(15,2),Max(Salesrate3)) from Master_Pricelist Where ID=m.defaultunit) as Salesrate3,(Select Convert(Decimal(15,2),Max(Purchaserate)) from Master_Pricelist Where ID=m.defaultunit) as Purchaserate,Convert(Decimal(15,2),MRP) as MRP from Master_Product m Where IsGroup=0 And Root='" & Replace(Root, "'", "''") & "' Order By Order_ID,Parent,Code,Name"
@@ -122,8 +122,8 @@ Public Class MASTER_Kotproduct
             C.Close()
         End Using
     End Sub
-    Private Sub BTN_REFRESH_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_REFRESH.Click
+    Private Sub BTN_REFRESH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_REFRESH.Click
         ' Refresh reruns the whole Load path, rebuilding the query and the grid.
-        Me_Load(sender, e)
+        MASTER_Kotproduct_Load(sender, e)
     End Sub
 End Class

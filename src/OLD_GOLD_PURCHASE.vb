@@ -125,14 +125,14 @@ Public Class OLD_GOLD_PURCHASE
         Next
     End Sub
 
-    Private Sub MASTER_NETCHARGES_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub OLD_GOLD_PURCHASE_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
             Me.Close()
         End If
     End Sub
 
-    Private Sub MASTER_NETCHARGES_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OLD_GOLD_PURCHASE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' With this on, the grid always ends in an empty placeholder row.
             Me.DGV.AllowUserToAddRows = True
@@ -170,7 +170,7 @@ Public Class OLD_GOLD_PURCHASE
         RoundShapeMod.RoundShape(Me.bpanel, 48)
     End Sub
 
-    Private Sub MASTER_NETCHARGES_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub OLD_GOLD_PURCHASE_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.DGV.Focus()
     End Sub
     Sub AssignQuery()
@@ -229,7 +229,7 @@ Public Class OLD_GOLD_PURCHASE
             al.Add(h)
         Next
     End Sub
-    Private Sub dgvInvoice_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGV.CellBeginEdit
+    Private Sub DGV_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGV.CellBeginEdit
         ' A non-empty ToolTipText marks a lookup column; this rule is shared by every handler
         ' below.
         If Not Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).ToolTipText = "" Then
@@ -289,7 +289,7 @@ Public Class OLD_GOLD_PURCHASE
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub dgvInvoice_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellEndEdit
+    Private Sub DGV_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellEndEdit
         Try
             If Not Me.DGV.Columns(e.ColumnIndex).ToolTipText = "" Then
                 If Not dgvsearch.RowCount = 0 Then
@@ -351,12 +351,12 @@ Public Class OLD_GOLD_PURCHASE
 
         End Try
     End Sub
-    Private Sub dgvInvoice_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellEnter
+    Private Sub DGV_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellEnter
         If Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).ToolTipText = "" Then
             dgvsearch.Visible = False
         End If
     End Sub
-    Private Sub dgvInvoice_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DGV.EditingControlShowing
+    Private Sub DGV_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DGV.EditingControlShowing
         Try
             If Not Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).ToolTipText = "" Then
                 If TypeOf e.Control Is TextBox Then
@@ -368,7 +368,7 @@ Public Class OLD_GOLD_PURCHASE
         End Try
 
     End Sub
-    Sub txt1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTXT.TextChanged
+    Sub SearchTXT_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTXT.TextChanged
         Try
             If Not Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).ToolTipText = "" Then
                 Search(Me.SearchTXT.Text)

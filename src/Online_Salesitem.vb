@@ -10,7 +10,7 @@ Public Class Online_Salesitem
     Dim Dt As New DataTable
     Dim A_Dt As New DataTable
 
-    Private Sub UploadCustomers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Online_Salesitem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadData()
     End Sub
     Sub LoadData()

@@ -70,7 +70,7 @@ Public Class frmGROUPMEMBER
         End If
     End Sub
 
-    Private Sub frmGROUPMASTER_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGROUPMEMBER_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form opens straight into group search; cancelling leaves the grid empty.
         BTN_Groupname_Click(sender, e)
     End Sub

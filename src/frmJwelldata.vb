@@ -4,7 +4,7 @@ Public Class frmJwelldata
         If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
     End Sub
 
-    Private Sub frmSALES_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmJwelldata_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If My.Computer.Keyboard.CtrlKeyDown Then
             If e.KeyCode = Keys.S Then
                 Call Ok_Click(sender, e)
@@ -41,7 +41,7 @@ Public Class frmJwelldata
         End Try
     End Sub
 
-    Private Sub frmSALES_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmJwelldata_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Works out totals for any values set before the form is shown.
         Call Txt_Textchanged(sender, e)
     End Sub

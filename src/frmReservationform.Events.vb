@@ -125,7 +125,7 @@ Partial Public Class frmReservationform
         If ID <> 0 Then Cmd_Execute("Update HotelBooking_Body SET Commision='" & Val(Comission) & "' Where ID='" & ID & "'")
     End Sub
 
-    Private Sub LCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label41.Click, LCredit.Click
+    Private Sub LCredit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label41.Click, LCredit.Click
         Dim Credit As Integer = Val(InputBox("Enter Credit?", "Credit", Val(LCredit.Text)))
         LCredit.Text = Credit
         summ()
