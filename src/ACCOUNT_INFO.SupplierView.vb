@@ -10,16 +10,15 @@ Partial Public Class ACCOUNT_INFO
     ''' Clears first so fields the row leaves null or unread stay empty rather than keeping the
     ''' previous account's values.
     ''' </summary>
-    Sub SupplierView(ByVal ProductName As String)
+    Sub SupplierView(ByVal AccountID As String)
         Clear("")
 
         Try
             LoadMode()
 
-            Dim Str As String = ""
             Dim Dt As Object
             ' Single quotes are doubled so the ID stays inside the N'...' literal.
-            Dt = General_Class.Get_Datatable("Select * From Master_Account Where ID=N'" & Replace(ProductName, "'", "''") & "'")
+            Dt = General_Class.Get_Datatable("Select * From Master_Account Where ID=N'" & Replace(AccountID, "'", "''") & "'")
             ''''''''''''''''''''Table Account''''''''''''''''''''''''''''''''''''''
             Try
                 ' IdStatus is False only while IDTxt is set; the outer Catch also sets it back to
@@ -66,9 +65,9 @@ Partial Public Class ACCOUNT_INFO
                 End Try
 
                 If IsDBNull(Dt.Rows(0).Item("MaritalStatus")) Then
-                    MaritalStatusTxt = ""
+                    MaritalStatus = ""
                 Else
-                    MaritalStatusTxt = Dt.Rows(0).Item("MaritalStatus")
+                    MaritalStatus = Dt.Rows(0).Item("MaritalStatus")
                 End If
                 Phone1Txt.Text = Dt.Rows(0).Item("Phone1")
                 If Not IsDBNull(Dt.Rows(0).Item("Phone2")) Then

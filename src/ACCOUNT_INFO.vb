@@ -58,7 +58,7 @@ Partial Public Class ACCOUNT_INFO
     ''' </summary>
     Public Read As Boolean = False
     Dim TREEAFTER As Boolean = False
-    Dim MaritalStatusTxt As String = ""
+    Dim MaritalStatus As String = ""
     Dim COPYText As String = ""
     Public NameData As String = ""
     Dim WEditMode As Boolean = False

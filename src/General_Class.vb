@@ -422,18 +422,18 @@ Partial Module General_Class
     Public Function Set_Print_CUIReportInfo(ByVal BillName As String, ByVal VNo As String, Optional ByVal ReportGen As Boolean = False) As String
 
         Dim DTVOUID As New DataTable
-        Dim OBJGVOU As CUI_Voucher
+        Dim OBJCVOU As CUI_Voucher
         Dim Info As String = ""
         DTVOUID = Get_Datatable("SELECT ID FROM CUI_Page_Settings " & _
                           " where  BillName='" & Replace(BillName, "'", "''") & "'")
 
         For i As Integer = 0 To DTVOUID.Rows.Count - 1
-            OBJGVOU = New CUI_Voucher
-            OBJGVOU.ReportGen = ReportGen
-            OBJGVOU.PRINT(VNo, DTVOUID.Rows(i).Item(0), "PRINT", "DEFAULT")
-            Info = OBJGVOU.ReportInfo
-            OBJGVOU.Close()
-            OBJGVOU = Nothing
+            OBJCVOU = New CUI_Voucher
+            OBJCVOU.ReportGen = ReportGen
+            OBJCVOU.PRINT(VNo, DTVOUID.Rows(i).Item(0), "PRINT", "DEFAULT")
+            Info = OBJCVOU.ReportInfo
+            OBJCVOU.Close()
+            OBJCVOU = Nothing
             ' Only the first matching layout is printed and its ReportInfo returned. With no match
             ' the result is "".
             Return Info

@@ -66,10 +66,10 @@ Partial Public Class MASTER_BILLCLEAR
 
     Public Sub Rowsummary(ByVal Index As Integer, Optional ByVal VA As String = "")
         If VA <> "NO" Then
-            Dim Col18 As Decimal
+            Dim Balance As Decimal
             ' Balance is invoice minus net minus paid, e.g. 1000 - 200 - 300 = 500.
-            Col18 = Val(PGrid.Rows(Index).Cells("AMOUNT").Value) - Val(PGrid.Rows(Index).Cells("Netamount").Value) - Val(PGrid.Rows(Index).Cells("PAID").Value)
-            PGrid.Rows(Index).Cells("BALANCE").Value = Col18
+            Balance = Val(PGrid.Rows(Index).Cells("AMOUNT").Value) - Val(PGrid.Rows(Index).Cells("Netamount").Value) - Val(PGrid.Rows(Index).Cells("PAID").Value)
+            PGrid.Rows(Index).Cells("BALANCE").Value = Balance
         Else
             PGrid.Rows(Index).Cells("BALANCE").Value = PGrid.Rows(Index).Cells("BALANCE").Tag
         End If
@@ -81,14 +81,14 @@ Partial Public Class MASTER_BILLCLEAR
         Dim Bank As Decimal = 0
         Dim CreditTOT As Decimal = 0
         Dim DebitTOT As Decimal = 0
-        Dim ChequeStatus As Decimal = 0
+        Dim PaidTOT As Decimal = 0
         Dim NetTOT, BalanceTOT As Decimal
         BalanceTOT = 0
         NetTOT = 0
         For i As Integer = 0 To PGrid.Rows.Count - 1
             NetTOT += Val(PGrid.Rows(i).Cells("NETAMOUNT").Value)
             BalanceTOT += Val(PGrid.Rows(i).Cells("BALANCE").Value)
-            ChequeStatus += Val(PGrid.Rows(i).Cells("PAID").Value)
+            PaidTOT += Val(PGrid.Rows(i).Cells("PAID").Value)
             ' The mode check ignores case; every mode other than credit adds to the debit total.
             If PGrid.Rows(i).Cells("MODE").Value.ToString.ToLower = "credit" Then
                 CreditTOT += Val(PGrid.Rows(i).Cells("NETAMOUNT").Value)
@@ -104,7 +104,7 @@ Partial Public Class MASTER_BILLCLEAR
         LCredit.Text = CreditTOT
         LDebit.Text = DebitTOT
         LBalance.Text = BalanceTOT
-        LPaid.Text = ChequeStatus
+        LPaid.Text = PaidTOT
     End Sub
     Public Sub SetBalanceInfo()
 

@@ -1,12 +1,12 @@
 Public Class OLD_GOLD_PURCHASE
 
-    Public Const WM_LBLKeyDown As Integer = &HA1 'Note (&HA1 = 161) 
+    Public Const WM_NCLBUTTONDOWN As Integer = &HA1 'Note (&HA1 = 161) 
     Public Const HTCaption As Integer = 2
 
     Public S_Account As Integer = 0
     Public Processtype As String = ""
 
-    Private al As New ArrayList
+    Private ColumnEdges As New ArrayList
     Private h As Integer = 0
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
@@ -47,7 +47,7 @@ Public Class OLD_GOLD_PURCHASE
             'Create object memmers of Public class Message
             With Setwindowsmess
                 .HWnd = Me.Handle
-                .Msg = WM_LBLKeyDown
+                .Msg = WM_NCLBUTTONDOWN
                 .WParam = New System.IntPtr(HTCaption)
                 .LParam = IntPtr.Zero
                 'Initialize memembers to null since not in use.
@@ -139,7 +139,7 @@ Public Class OLD_GOLD_PURCHASE
             dgvsearch.Visible = False
             AssignQuery()
             Template()
-            alLoad()
+            LoadColumnEdges()
             Sub_total()
         Catch ex As Exception
         Finally
@@ -196,37 +196,37 @@ Public Class OLD_GOLD_PURCHASE
             tbl = General_Class.Get_Datatable(s)
             dgvsearch.Tag = Me.DGV.CurrentCell.ColumnIndex & "," & Me.DGV.CurrentCell.RowIndex
             dgvsearch.DataSource = tbl
-            Dim X As Integer = 0
-            Dim Y As Integer = 0
+            Dim OffsetY As Integer = 0
+            Dim OffsetX As Integer = 0
             Try
-                ' X holds the vertical offset and Y the horizontal one. This assumes every row is
-                ' at template height, which holds because rows are not resizable.
-                X = Me.DGV.ColumnHeadersHeight + ((Me.DGV.CurrentCell.RowIndex + 1) * Me.DGV.RowTemplate.Height)
-                If Me.DGV.CurrentCell.ColumnIndex = 0 Then
-                    Y = Me.DGV.RowHeadersWidth
+                ' This assumes every row is at template height, which holds because rows are not
+                ' resizable.
+                OffsetY = Me.DGV.ColumnHeadersHeight + ((Me.DGV.CurrentCell.RowIndex + 1) * Me.DGV.RowTemplate.Height)
+                If Me.DGV.CurrentCell.ColumnIndex = Type.Index Then
+                    OffsetX = Me.DGV.RowHeadersWidth
                 Else
-                    ' al(i) is the right edge of column i, so al(i) minus its width is the left
-                    ' edge of the current column.
-                    Y = Me.DGV.RowHeadersWidth + Val(al.Item(Me.DGV.CurrentCell.ColumnIndex)) - Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).Width
+                    ' ColumnEdges(i) is the right edge of column i, so ColumnEdges(i) minus its
+                    ' width is the left edge of the current column.
+                    OffsetX = Me.DGV.RowHeadersWidth + Val(ColumnEdges.Item(Me.DGV.CurrentCell.ColumnIndex)) - Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).Width
                 End If
                 dgvsearch.Columns("ID").Visible = False
             Catch ex As Exception
             End Try
-            dgvsearch.Location = New Point(Me.DGV.Location.X + Y, Me.DGV.Location.Y + X)
+            dgvsearch.Location = New Point(Me.DGV.Location.X + OffsetX, Me.DGV.Location.Y + OffsetY)
             dgvsearch.Width = Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).Width
         Catch ex As Exception
         End Try
     End Sub
-    Sub alLoad()
-        ' al(i) is the running sum of visible widths in display order up to column i, e.g.
-        ' widths 100, 100, 80 give 100, 200, 280.
+    Sub LoadColumnEdges()
+        ' ColumnEdges(i) is the running sum of visible widths in display order up to column i,
+        ' e.g. widths 100, 100, 80 give 100, 200, 280.
         h = 0
         For i As Integer = 0 To Me.DGV.Columns.Count - 1
             h = 0
             For Each c As DataGridViewColumn In Me.DGV.Columns
                 If c.Visible AndAlso c.DisplayIndex <= Me.DGV.Columns(i).DisplayIndex Then h += c.Width
             Next
-            al.Add(h)
+            ColumnEdges.Add(h)
         Next
     End Sub
     Private Sub DGV_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGV.CellBeginEdit
@@ -276,14 +276,14 @@ Public Class OLD_GOLD_PURCHASE
     Sub Loadchit(ByVal i As Integer)
         Try
             Dim Wt As Decimal = 0
-            Dim Mt As Decimal = 0
+            Dim GoldRate As Decimal = 0
 
             Wt = General_Class.SingleDecimal("select  (Select Sum(GoldGain) from Chitreceipt where chitmembers.ID=ChitMemberID ) from chitmembers Where ID='" & Val(Me.DGV.Rows(i).Cells(Account.Name).Tag) & "'")
-            Mt = General_Class.SingleDecimal("Select Value1 From General_Settings Where DESCRIPTION='GOLD'")
+            GoldRate = General_Class.SingleDecimal("Select Value1 From General_Settings Where DESCRIPTION='GOLD'")
             Me.DGV.Rows(i).Cells(Weight.Name).Value = Wt
-            Me.DGV.Rows(i).Cells(Rate.Name).Value = Mt
+            Me.DGV.Rows(i).Cells(Rate.Name).Value = GoldRate
             ' Amount = gold rate × total GoldGain, e.g. 5000 * 8 = 40000.
-            Me.DGV.Rows(i).Cells(Amount.Name).Value = Mt * Wt
+            Me.DGV.Rows(i).Cells(Amount.Name).Value = GoldRate * Wt
             Sub_total()
 
         Catch ex As Exception
@@ -306,7 +306,7 @@ Public Class OLD_GOLD_PURCHASE
                     End If
                 End If
             End If
-            If e.ColumnIndex = 0 Then
+            If e.ColumnIndex = Type.Index Then
                 ' Anything starting with "a" becomes ADD and everything else LESS. An empty cell
                 ' throws, and the rest of this handler is skipped.
                 If Me.DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.ToLower.StartsWith("a") Then
@@ -317,25 +317,23 @@ Public Class OLD_GOLD_PURCHASE
             End If
             If Processtype = "Oldgold" Then
 
-                If e.ColumnIndex = 7 Then
-                    ' Column index 7 is fixed by designer order (Remarks5); Template changes
-                    ' DisplayIndex only, so index 7 stays the same column. Entering a percentage
-                    ' there sets Waste to the remainder, e.g. Weight 10, 91.6 gives Waste 10 -
-                    ' 9.16 = 0.84.
-                    Me.DGV.Rows(e.RowIndex).Cells(Waste.Name).Value = Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) - Val(Me.DGV.Rows(e.RowIndex).Cells(7).Value) * Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) * 0.01
+                If e.ColumnIndex = Remarks5.Index Then
+                    ' Entering a percentage in Remarks5 sets Waste to the remainder, e.g. Weight
+                    ' 10, 91.6 gives Waste 10 - 9.16 = 0.84.
+                    Me.DGV.Rows(e.RowIndex).Cells(Waste.Name).Value = Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) - Val(Me.DGV.Rows(e.RowIndex).Cells(Remarks5.Name).Value) * Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) * 0.01
                 End If
-                If e.ColumnIndex = 4 Then
+                If e.ColumnIndex = Waste.Index Then
                     ' The inverse of the step above: editing Waste writes back the percentage,
                     ' e.g. (10 - 0.84) / 10 * 100 = 91.6.
                     If Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) <> 0 Then
-                        Me.DGV.Rows(e.RowIndex).Cells(7).Value = (Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) - Val(Me.DGV.Rows(e.RowIndex).Cells(Waste.Name).Value)) / Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) * 100
+                        Me.DGV.Rows(e.RowIndex).Cells(Remarks5.Name).Value = (Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) - Val(Me.DGV.Rows(e.RowIndex).Cells(Waste.Name).Value)) / Val(Me.DGV.Rows(e.RowIndex).Cells(Weight.Name).Value) * 100
                     End If
                 End If
             End If
 
             ' Any edit from the Amount column rightwards recalculates Amount, so a typed Amount is
             ' replaced by the formula result.
-            If e.ColumnIndex >= 2 Then
+            If e.ColumnIndex >= Amount.Index Then
                 Summations(e.RowIndex)
                 Sub_total()
             End If

@@ -40,7 +40,7 @@ Partial Class frmGROUPMASTER
         Me.DGV = New System.Windows.Forms.DataGridView
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.Button2 = New System.Windows.Forms.Button
-        Me.BTN_Finished = New System.Windows.Forms.Button
+        Me.BTN_Active = New System.Windows.Forms.Button
         Me.BTN_New = New System.Windows.Forms.Button
         Me.Label3 = New System.Windows.Forms.Label
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -122,7 +122,7 @@ Partial Class frmGROUPMASTER
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.Button2)
-        Me.Panel1.Controls.Add(Me.BTN_Finished)
+        Me.Panel1.Controls.Add(Me.BTN_Active)
         Me.Panel1.Controls.Add(Me.BTN_New)
         Me.Panel1.Controls.Add(Me.Label3)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
@@ -146,20 +146,20 @@ Partial Class frmGROUPMASTER
         Me.Button2.Text = "Finished"
         Me.Button2.UseVisualStyleBackColor = False
         '
-        'BTN_Finished
+        'BTN_Active
         '
-        Me.BTN_Finished.BackColor = System.Drawing.Color.Blue
-        Me.BTN_Finished.Dock = System.Windows.Forms.DockStyle.Right
-        Me.BTN_Finished.FlatAppearance.BorderSize = 0
-        Me.BTN_Finished.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.BTN_Finished.Font = New System.Drawing.Font("Arial Rounded MT Bold", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BTN_Finished.ForeColor = System.Drawing.Color.White
-        Me.BTN_Finished.Location = New System.Drawing.Point(621, 0)
-        Me.BTN_Finished.Name = "BTN_Finished"
-        Me.BTN_Finished.Size = New System.Drawing.Size(76, 24)
-        Me.BTN_Finished.TabIndex = 22
-        Me.BTN_Finished.Text = "Active"
-        Me.BTN_Finished.UseVisualStyleBackColor = False
+        Me.BTN_Active.BackColor = System.Drawing.Color.Blue
+        Me.BTN_Active.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BTN_Active.FlatAppearance.BorderSize = 0
+        Me.BTN_Active.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BTN_Active.Font = New System.Drawing.Font("Arial Rounded MT Bold", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BTN_Active.ForeColor = System.Drawing.Color.White
+        Me.BTN_Active.Location = New System.Drawing.Point(621, 0)
+        Me.BTN_Active.Name = "BTN_Active"
+        Me.BTN_Active.Size = New System.Drawing.Size(76, 24)
+        Me.BTN_Active.TabIndex = 22
+        Me.BTN_Active.Text = "Active"
+        Me.BTN_Active.UseVisualStyleBackColor = False
         '
         'BTN_New
         '
@@ -341,7 +341,7 @@ Partial Class frmGROUPMASTER
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents BTN_New As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents BTN_Finished As System.Windows.Forms.Button
+    Friend WithEvents BTN_Active As System.Windows.Forms.Button
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
     Public WithEvents DGV As System.Windows.Forms.DataGridView
     Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -48,9 +48,9 @@ Public Class frmGROUPMASTER
     End Sub
 
     ''' <summary>
-    ''' This button is labelled Active and lists Status 1 groups. Button2 lists the finished ones.
+    ''' Lists the active groups (Status 1). Button2 lists the finished ones.
     ''' </summary>
-    Private Sub BTN_Finished_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTN_Finished.Click
+    Private Sub BTN_Active_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTN_Active.Click
         GetData(1)
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

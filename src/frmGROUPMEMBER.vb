@@ -17,12 +17,12 @@ Public Class frmGROUPMEMBER
         End If
     End Sub
 
-    Sub GetData(Optional ByVal st As Integer = 0)
+    Sub GetData(Optional ByVal GroupID As Integer = 0)
         Try
             DGV.Rows.Clear()
             Dim dt As New DataTable
             ' A null status shows as ACTIVE and a null cashback as 0.
-            dt = Get_Datatable("Select ID,SNo,ISNULL(STATUS,'ACTIVE') As Status,Isnull(Cashback,0) as Cashback,(Select ID  from Master_Account Where M.AccountID =ID) as AccountID,(Select Phone1  from Master_Account Where M.AccountID =ID) as Phone,(Select Name from Master_Account Where M.AccountID=ID) as Name,(Select Address1+','+Address2  from Master_Account Where M.AccountID=ID) as Address1,(Select City   from Master_Account Where M.AccountID=ID) as City  from Chitmembers M Where ChitGroup=" & st & "")
+            dt = Get_Datatable("Select ID,SNo,ISNULL(STATUS,'ACTIVE') As Status,Isnull(Cashback,0) as Cashback,(Select ID  from Master_Account Where M.AccountID =ID) as AccountID,(Select Phone1  from Master_Account Where M.AccountID =ID) as Phone,(Select Name from Master_Account Where M.AccountID=ID) as Name,(Select Address1+','+Address2  from Master_Account Where M.AccountID=ID) as Address1,(Select City   from Master_Account Where M.AccountID=ID) as City  from Chitmembers M Where ChitGroup=" & GroupID & "")
             For i As Integer = 0 To dt.Rows.Count - 1
                 DGV.Rows.Add()
                 DGV.Rows(i).Cells(Print.Name).Value = "Print"

@@ -5,33 +5,33 @@ Imports System.Math
 Partial Public Class frmReservationform
     Inherits System.Windows.Forms.Form
 
-    Sub LoadAmount(Optional ByVal IDVS As String = "")
+    Sub LoadAmount(Optional ByVal Mode As String = "")
         TabPage1.Focus()
         Try
-            ' Despite its name, Hrs holds a day count: the stay in whole hours less LGraceHrs,
-            ' divided by 24 and rounded up, as the table's TDays. For example, 50 hours with grace 0
+            ' Days is the stay in whole hours less LGraceHrs, divided by 24 and rounded up, as the
+            ' table's TDays. For example, 50 hours with grace 0
             ' gives 3. DateDiff truncates partial hours first.
-            Dim Hrs As Decimal = Math.Ceiling((DateDiff(DateInterval.Hour, Check_In_Time, Check_OUT_Time) - Val(LGraceHrs.Text)) / 24)
+            Dim Days As Decimal = Math.Ceiling((DateDiff(DateInterval.Hour, Check_In_Time, Check_OUT_Time) - Val(LGraceHrs.Text)) / 24)
             LStayedHours.Text = DateDiff(DateInterval.Hour, Check_In_Time, Check_OUT_Time)
             ' A stay under one hour, or one that grace reduces to zero, is billed in minutes
             ' rounded up to a day. For example, 30 minutes gives 1. This fallback ignores grace.
-            If Hrs = 0 Then Hrs = (Math.Ceiling(DateDiff(DateInterval.Minute, Check_In_Time, Check_OUT_Time) / 1440))
+            If Days = 0 Then Days = (Math.Ceiling(DateDiff(DateInterval.Minute, Check_In_Time, Check_OUT_Time) / 1440))
 
             ' In BASIC mode the existing rows are kept and written by index, so RGrid must already
             ' have one row per room. A missing row throws, and the outer Catch abandons the
             ' remaining rooms.
-            If IDVS <> "BASIC" Then RGrid.Rows.Clear()
+            If Mode <> "BASIC" Then RGrid.Rows.Clear()
             ' The online cost is split evenly across rooms, for example 3000 over 3 rooms gives
             ' 1000.00. With an empty room list the division fails and the room loop is skipped.
             Dim SRate As Decimal = Math.Round(Val(LOnlineCost.Text) / (RoomID_List.Count * 1), 2)
             For i As Integer = 0 To RoomID_List.Count - 1
-                If IDVS <> "BASIC" Then RGrid.Rows.Add()
+                If Mode <> "BASIC" Then RGrid.Rows.Add()
                 RGrid.Rows.Item(i).Tag = SingleInteger("Select ID from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ", False)
                 RGrid.Rows.Item(i).Cells(ExAmt.Name).Value = SingleDecimal("Select eXAMT from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ")
                 RGrid.Rows.Item(i).Cells(ExPer.Name).Value = SingleInteger("Select EXPER from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ", False)
                 RGrid.Rows.Item(i).Cells(Disc.Name).Value = SingleDecimal("Select Discount from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ")
-                If IDVS <> "BASIC" Then RGrid.Rows.Item(i).Cells(TAmount.Name).Tag = SingleInteger("Select BasicRoom from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ", False)
-                RGrid.Rows.Item(i).Cells(TDays.Name).Value = Hrs
+                If Mode <> "BASIC" Then RGrid.Rows.Item(i).Cells(TAmount.Name).Tag = SingleInteger("Select BasicRoom from HotelRoomBooking_Body Where RoomNo='" & RoomID_List(i) & "' And VNo='" & ID & "' ", False)
+                RGrid.Rows.Item(i).Cells(TDays.Name).Value = Days
                 RGrid.Rows.Item(i).Cells(RoomNo.Name).Value = RoomNo_List(i)
                 RGrid.Rows.Item(i).Cells(RoomNo.Name).Tag = RoomID_List(i)
                 RGrid.Rows.Item(i).Cells(RM_Delete_BTN.Name).Value = "DELETE"

@@ -132,15 +132,15 @@ Partial Public Class frmReservationform
     End Sub
 
     Private Sub LAdvance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LAdvance.Click
-        Dim Rate As Integer = Val(InputBox("Enter Advance?", "Advance", Val(LAdvance.Text)))
-        LAdvance.Text = Rate
+        Dim Advance As Integer = Val(InputBox("Enter Advance?", "Advance", Val(LAdvance.Text)))
+        LAdvance.Text = Advance
         If ID <> 0 Then Cmd_Execute("Update HotelBooking_Body SET Advance='" & Val(LAdvance.Text) & "' Where ID='" & ID & "'")
         summ()
     End Sub
     Private Sub LOnlineCost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LOnlineCost.Click
-        Dim Rate As Integer = Val(InputBox("Enter Online Cost?", "Cost", Val(LOnlineCost.Text)))
-        LOnlineCost.Text = Rate
-        If Val(Rate) <> 0 Then BTN_GST_Bill_Issued.CheckState = CheckState.Checked : LoadAmount("")
+        Dim OnlineCost As Integer = Val(InputBox("Enter Online Cost?", "Cost", Val(LOnlineCost.Text)))
+        LOnlineCost.Text = OnlineCost
+        If Val(OnlineCost) <> 0 Then BTN_GST_Bill_Issued.CheckState = CheckState.Checked : LoadAmount("")
         summ()
     End Sub
 

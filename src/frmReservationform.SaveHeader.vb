@@ -63,12 +63,12 @@ Partial Public Class frmReservationform
         End If
         ' Keeps the number shown before it can be replaced by the booking number below.
         VNo.AccessibleDescription = VNo.Text
-        Dim TNoofPerson As Decimal = 0
+        Dim TotalDays As Decimal = 0
         Dim TRate1 As Decimal = 0
         Dim TAmount1 As Decimal = 0
         For i As Integer = 0 To RGrid.Rows.Count - 1
-            ' This adds up the days column, not a person count, and is saved as Days.
-            TNoofPerson += Val(RGrid.Rows(i).Cells(TDays.Name).Value)
+            ' The days column's total is saved as Days.
+            TotalDays += Val(RGrid.Rows(i).Cells(TDays.Name).Value)
             TRate1 += Val(RGrid.Rows(i).Cells(TRate.Name).Value)
             TAmount1 += Val(RGrid.Rows(i).Cells(TAmount.Name).Value)
         Next
@@ -111,13 +111,13 @@ Partial Public Class frmReservationform
         End If
         ' During check-in, the actual checkout time is saved in place of the planned one. The
         ' planned time is put back only after a save succeeds.
-        Dim CacheInTimeAutomatic As String = PCheckoutDate.Tag
+        Dim PlannedCheckout As String = PCheckoutDate.Tag
         If LStatus.Text = "CHECKIN" Then PCheckoutDate.Tag = PActualoutDate.Tag
         If Print_ASK = "Yes" And VarVNo = "VNO" Then
             VNo.Text = LBookingVNo.Text
         End If
         If ID <> 0 Then
-            If Cmd_Execute("Update HotelBooking_Body Set " & VarVNo & "='" & VNo.Text.Replace("'", "''") & "',ShiftVNo='" & Val(LShiftingVNo.Tag) & "',FoodPlan='" & Plantxt.Text.Replace("'", "''") & "',ShiftAmount='" & Val(LShiftpayment.Text) & "',Symptoms='" & PRemarks.Text.Replace("'", "''") & "',OnlineCost='" & Val(LOnlineCost.Text) & "',Credit='" & Val(LCredit.Text) & "',Advance='" & Val(LAdvance.Text) & "',Card='" & Val(LCard.Text) & "',Cash='" & Val(LCash.Text) & "',Balance='" & Val(CBalance) & "',Refund='" & Val(CRefund) & "',Commision='" & Val(LComission.Text) & "',AccountID='" & Val(PName.Tag) & "',StaffID='" & Val(StaffID) & "',Adult='" & Val(PAdult.Text) & "',Child='" & Val(PChild.Text) & "',Members='" & Members.Replace("'", "''") & "',RoomNo='" & Val(RGrid.Rows.Count) & "',CheckINTime='" & PCheckInDate.Tag & "',CheckOutTime='" & PCheckoutDate.Tag & "'," & CheckInOutUp & " Days='" & TNoofPerson & "',Rate='" & TRate1 & "',Amount='" & TAmount1 & "',Rooms='" & TroomQty & "',Expenses='" & Val(LExpense.Text) & "',Restaurent='" & Val(LRestaurent.Text) & "',Netamount='" & Val(LNetamount.Text) & "',BookingNo='" & LBookNo.Text.Replace("'", "''") & "',BookingType='" & LBookingType.Text.Replace("'", "''") & "',BookingRef=" & BookingReferrence & ",GraceHours='" & Val(LGraceHrs.Text) & "',GSTBill='" & VarGSTBill & "' Where ID='" & ID & "' ") Then
+            If Cmd_Execute("Update HotelBooking_Body Set " & VarVNo & "='" & VNo.Text.Replace("'", "''") & "',ShiftVNo='" & Val(LShiftingVNo.Tag) & "',FoodPlan='" & Plantxt.Text.Replace("'", "''") & "',ShiftAmount='" & Val(LShiftpayment.Text) & "',Symptoms='" & PRemarks.Text.Replace("'", "''") & "',OnlineCost='" & Val(LOnlineCost.Text) & "',Credit='" & Val(LCredit.Text) & "',Advance='" & Val(LAdvance.Text) & "',Card='" & Val(LCard.Text) & "',Cash='" & Val(LCash.Text) & "',Balance='" & Val(CBalance) & "',Refund='" & Val(CRefund) & "',Commision='" & Val(LComission.Text) & "',AccountID='" & Val(PName.Tag) & "',StaffID='" & Val(StaffID) & "',Adult='" & Val(PAdult.Text) & "',Child='" & Val(PChild.Text) & "',Members='" & Members.Replace("'", "''") & "',RoomNo='" & Val(RGrid.Rows.Count) & "',CheckINTime='" & PCheckInDate.Tag & "',CheckOutTime='" & PCheckoutDate.Tag & "'," & CheckInOutUp & " Days='" & TotalDays & "',Rate='" & TRate1 & "',Amount='" & TAmount1 & "',Rooms='" & TroomQty & "',Expenses='" & Val(LExpense.Text) & "',Restaurent='" & Val(LRestaurent.Text) & "',Netamount='" & Val(LNetamount.Text) & "',BookingNo='" & LBookNo.Text.Replace("'", "''") & "',BookingType='" & LBookingType.Text.Replace("'", "''") & "',BookingRef=" & BookingReferrence & ",GraceHours='" & Val(LGraceHrs.Text) & "',GSTBill='" & VarGSTBill & "' Where ID='" & ID & "' ") Then
 
                 ' Room lines are linked to the booking's ID through their VNo column.
                 Dim VarID As Integer = ID
@@ -140,7 +140,7 @@ Partial Public Class frmReservationform
 
                 Delete_Rooms()
                 SaveExpReceipt(VarID)
-                If LStatus.Text = "CHECKIN" Then PCheckoutDate.Tag = CacheInTimeAutomatic
+                If LStatus.Text = "CHECKIN" Then PCheckoutDate.Tag = PlannedCheckout
                 ' Printing is offered only from the save button, not from update.
                 If LStatus.Text = "CHECKOUT" And SenderInfo = BTNSave.Name Then
                     If MsgBox("Press Yes To Print?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -162,7 +162,7 @@ Partial Public Class frmReservationform
                     ' the form closes.
                     If Cmd_Execute("Insert Into HotelRoomBooking_Body(VNo,RoomNo,Days,Rate,GRate,GST,Amount,ExPer,ExAmt,Discount,Roomqty,ExpRate,BasicRoom)Values('" & VarID & "','" & Val(RGrid.Rows(i1).Cells(RoomNo.Name).Tag) & "','" & Val(RGrid.Rows(i1).Cells(TDays.Name).Value) & "' ,'" & Val(RGrid.Rows(i1).Cells(TRate.Name).Value) & "' ,'" & Val(RGrid.Rows(i1).Cells(GRate.Name).Value) & "','" & Val(RGrid.Rows(i1).Cells(GST.Name).Value) & "'  ,'" & Val(RGrid.Rows(i1).Cells(TAmount.Name).Value) & "' ,'" & Val(RGrid.Rows(i1).Cells(ExPer.Name).Value) & "' ,'" & Val(RGrid.Rows(i1).Cells(ExAmt.Name).Value) & "','" & Val(RGrid.Rows(i1).Cells(Disc.Name).Value) & "','" & Val(RGrid.Rows(i1).Cells(RoomQty.Name).Value) & "','" & Val(RGrid.Rows(i1).Cells(ExpRate.Name).Value) & "','" & Val(RGrid.Rows(i1).Cells(TAmount.Name).Tag) & "') ") Then Dd = True Else Dd = False
                 Next
-                If LStatus.Text = "CHECKIN" Then PCheckoutDate.Tag = CacheInTimeAutomatic
+                If LStatus.Text = "CHECKIN" Then PCheckoutDate.Tag = PlannedCheckout
                 If Dd Then
                     SaveExpReceipt(VarID)
                     Clear()
