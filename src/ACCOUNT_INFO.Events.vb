@@ -326,7 +326,7 @@ Partial Public Class ACCOUNT_INFO
         Send_sms("MASTER_ACCOUNT", "None", IDTxt.Text)
     End Sub
     Private Sub Field_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EmailID2Txt.KeyDown, Phone2Txt.KeyDown, DuedaysTxt.KeyDown, CommissionTxt.KeyDown, PointsIDTxt.KeyDown, CreditLimitTxt.KeyDown, DebitlimitTxt.KeyDown, CSTTxt.KeyDown, DrugLicenceNOTxt.KeyDown, RegisterNOTxt.KeyDown, TINTxt.KeyDown, ReligionTxt.KeyDown, CountryTxt.KeyDown, StateTxt.KeyDown, CityTxt.KeyDown, Address2Txt.KeyDown, Address1Txt.KeyDown, Streettxt.KeyDown, Phone1Txt.KeyDown, FullNameTxt.KeyDown, NameTxt.KeyDown, DateOfJoinTxt.KeyDown, PriceListTxt.KeyDown, DiscountTxt.KeyDown, DateofreleaveTxt.KeyDown, GroupNameTxt.KeyDown, EmployeeIDTxt.KeyDown, BasicSalaryTxt.KeyDown, EmailID1Txt.KeyDown, DOBTxt.KeyDown, ShortNameTxt.KeyDown, TPin.KeyDown, Districttxt.KeyDown
-        Dim str As String = sender.Name.ToString
+        Dim str As String = sender.Name
         If e.KeyCode = Keys.Enter Then
             ' Enter moves to the next control by sending a Tab key.
             SendKeys.Send("{TAB}")

@@ -99,7 +99,7 @@ Partial Public Class ACCOUNT_INFO
         End If
         ' Spaces are removed and the text upper-cased before matching, so " price 1" becomes
         ' "PRICE1". An empty entry becomes STANDARD.
-        PriceListTxt.Text = PriceListTxt.Text.ToString.Replace(" ", "").ToUpper
+        PriceListTxt.Text = PriceListTxt.Text.Replace(" ", "").ToUpper
         If PriceListTxt.Text <> "" Then
             Select Case PriceListTxt.Text
                 Case "STANDARD", "PRICE1", "PRICE2", "PRICE3"

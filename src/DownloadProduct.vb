@@ -155,7 +155,6 @@ Public Class DownloadProduct
         Try
             dgv.Rows.Clear()
             Dim Dt As New DataTable
-            Dim Amt As Decimal = 0
             Dt = General_Class.Get_Datatable("Select AccountID,VNo as OrderID,(Select Name from master_account where id=s.AccountID) as Name,(Select Phone1 from master_account where id=s.AccountID) as Phone,(Select City from master_account where id=s.AccountID) as City,Count(*) as Items,Convert(Decimal(15,2),Sum(Quantity )) as Qty,Convert(Decimal(15,2),Sum(Quantity*Rate)) as Amount from OnlineSales_Order s group by VNo,AccountID ")
             For i As Integer = 0 To Dt.Rows.Count - 1
                 dgv.Rows.Add()
@@ -167,7 +166,6 @@ Public Class DownloadProduct
                 dgv.Rows(i).Cells(Items.Name).Value = Dt.Rows(i).Item("Items")
                 dgv.Rows(i).Cells(Qty.Name).Value = Dt.Rows(i).Item("Qty")
                 dgv.Rows(i).Cells(Amount.Name).Value = Dt.Rows(i).Item("Amount")
-                Amt += Val(Dt.Rows(i).Item("Amount"))
                 dgv.Rows(i).Cells(And_Status.Name).Value = "Click"
             Next
 

@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
 Partial Module General_Class
     Public Function Set_Print_Dialog_Multiprint_Info(ByVal BillName As String, ByVal TYPE As String) As Boolean
-        Dim TempDo As New DataTable
         Dim v = New MASTER_ACCOUNT_TYPES
         v.TITLELabel.Text = "PRINT"
         v.TITLELabel.Tag = "SELECT ID,'CUI_'+BillName AS TYPE FROM CUI_Page_Settings  where BillFor='" & BillName.Replace("'", "''") & "' and Status=1 UNION ALL SELECT ID,'GUI_'+BillName FROM GUI_Page_Settings  where  BillFor='" & BillName.Replace("'", "''") & "'  and Status=1"

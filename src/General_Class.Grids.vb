@@ -25,8 +25,6 @@ Public Class ManualDGV
     Inherits DataGridView
 
     Const WM_KEYDOWN As Integer = &H100
-    Const WM_KEYUP As Integer = &H101
-    Const WM_CHAR As Integer = &H102
 
     Public Overrides Function PreProcessMessage(ByRef msg As System.Windows.Forms.Message) As Boolean
         ' Masking with Keys.KeyCode drops modifier bits, so Shift+Enter and Ctrl+Enter also count
@@ -42,11 +40,6 @@ Public Class ManualDGV
             Return MyBase.PreProcessMessage(msg)
         End If
     End Function
-    Private Sub ManualDGV_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Down Then
-            Dim placeholder As Object = 0
-        End If
-    End Sub
 End Class
 Public Class MyDataGridView
     Inherits DataGridView

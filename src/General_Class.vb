@@ -219,8 +219,6 @@ Partial Module General_Class
         Dim cnn As MySql.Data.MySqlClient.MySqlConnection
         Dim cmd As MySql.Data.MySqlClient.MySqlCommand
         connetionString = My.Settings.MySQLConnectionString
-        Dim con As New MySql.Data.MySqlClient.MySqlConnection
-        Dim tab As New DataTable
         cnn = New MySql.Data.MySqlClient.MySqlConnection(connetionString)
 
         Try
@@ -241,7 +239,7 @@ Partial Module General_Class
                 cmd.ExecuteNonQuery()
                 Return True
             Catch myerror As MySql.Data.MySqlClient.MySqlException
-                MsgBox(myerror.Message.ToString)
+                MsgBox(myerror.Message)
                 Return False
             Finally
                 cnn.Close()
@@ -321,7 +319,7 @@ Partial Module General_Class
         Try
 
 
-            For i As Integer = 0 To str.ToString.Length - 1
+            For i As Integer = 0 To str.Length - 1
                 ' Keeps ASCII letters and digits only, e.g. "A-12 b" becomes "A12b". A Nothing
                 ' input is caught and yields "".
                 If IsNumeric(str.Chars(i)) Or (Asc(str.Chars(i)) >= 65 And Asc(str.Chars(i)) <= 90) Or (Asc(str.Chars(i)) >= 97 And Asc(str.Chars(i)) <= 122) Then
@@ -336,7 +334,7 @@ Partial Module General_Class
     End Function
     Public Function Set_BillPrintInfo(ByVal BillName As String, ByVal VNo As String, Optional ByVal reprint As Boolean = False) As String
         Try
-            Dim VID, VINFO As Integer
+            Dim VID As Integer
             Dim OBJGVOU As GUI_Voucher
             OBJGVOU = New GUI_Voucher
             ' Matches on BillName and prints one copy, ignoring the copy count and the reprint
@@ -352,7 +350,7 @@ Partial Module General_Class
         End Try
     End Function
     Public Function Set_PrintInfo(ByVal BillName As String, ByVal VNo As String, Optional ByVal reprint As Boolean = False) As String
-        Dim VID, VINFO As Integer
+        Dim VINFO As Integer
         Dim DTVOUID As New DataTable
         VINFO = 1
         Dim printtype As String = "print"
@@ -460,8 +458,7 @@ Partial Module General_Class
     End Function
     Public Function Set_Print_Dialog_Info(ByVal BillName As String, ByVal VNo As String) As Boolean
         Dim Ok As Boolean
-        Dim VID, VINFO As Integer
-        Dim DTVOUID As New DataTable
+        Dim VINFO As Integer
         Dim ListAccounts As New MASTER_ACCOUNT_TYPES
         VINFO = 1
         Dim printtype As String = "print"
@@ -475,7 +472,6 @@ Partial Module General_Class
                 " SELECT ID,'GUI_'+BillName,SetDefault FROM GUI_Page_Settings " & _
                 " where  BillFor='" & Replace(BillName, "'", "''") & "' " & _
                 " and Status=1"
-            Dim DialogNo As String = ""
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Ok = True
                 ' The branch relies on the dialog setting AccessibleDescription to "CUI" for CUI

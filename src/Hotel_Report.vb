@@ -29,7 +29,6 @@ Public Class Hotel_Report
             For i As Integer = 0 To CPanel.Controls.Count - 1 Step 1
                 CPanel.Controls(i).Hide()
                 If CPanel.Controls(i).Name = "HotelCheckout_Summary" Then
-                    Dim Form1 = CPanel.Controls(i)
                     CPanel.Controls(i).Show()
                     ContainsTF = 1
                 End If
@@ -176,7 +175,6 @@ Public Class Hotel_Report
                 CPanel.Controls(i).Hide()
                 If CPanel.Controls(i).Name = "HotelGST_Summary" Then
 
-                    Dim Form1 = CPanel.Controls(i)
                     CPanel.Controls(i).Show()
                     ContainsTF = 1
                 End If
@@ -208,7 +206,6 @@ Public Class Hotel_Report
                 CPanel.Controls(i).Hide()
                 If CPanel.Controls(i).Name = "HotelRoom_Summary" Then
 
-                    Dim Form1 = CPanel.Controls(i)
                     CPanel.Controls(i).Show()
                     ContainsTF = 1
                 End If
@@ -238,7 +235,6 @@ Public Class Hotel_Report
             For i As Integer = 0 To CPanel.Controls.Count - 1 Step 1
                 CPanel.Controls(i).Hide()
                 If CPanel.Controls(i).Name = "CleaningSummary" Then
-                    Dim Form1 = CPanel.Controls(i)
                     CPanel.Controls(i).Show()
                     ContainsTF = 1
                 End If
@@ -268,7 +264,6 @@ Public Class Hotel_Report
             For i As Integer = 0 To CPanel.Controls.Count - 1 Step 1
                 CPanel.Controls(i).Hide()
                 If CPanel.Controls(i).Name = "Occupied_Rooms" Then
-                    Dim Form1 = CPanel.Controls(i)
                     CPanel.Controls(i).Show()
                     ContainsTF = 1
                 End If
@@ -298,7 +293,6 @@ Public Class Hotel_Report
             For i As Integer = 0 To CPanel.Controls.Count - 1 Step 1
                 CPanel.Controls(i).Hide()
                 If CPanel.Controls(i).Name = "Reserved_Rooms" Then
-                    Dim Form1 = CPanel.Controls(i)
                     CPanel.Controls(i).Show()
                     ContainsTF = 1
                 End If
@@ -331,7 +325,6 @@ Public Class Hotel_Report
                 CPanel.Controls(i).Hide()
                 If CPanel.Controls(i).Name = "HotelReceipt" Then
 
-                    Dim Form1 = CPanel.Controls(i)
                     CPanel.Controls(i).Show()
                     ContainsTF = 1
                 End If

@@ -224,7 +224,6 @@ Public Class MASTER_AGENCY_ORDER
     Private Sub PGrid_CellEndEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEndEdit
         Try
             PGrid.Rows(e.RowIndex).Cells(Req.Name).Value = Val(PGrid.Rows(e.RowIndex).Cells(Max.Name).Value) - Val(PGrid.Rows(e.RowIndex).Cells(Quantity.Name).Value)
-            Dim T As New Decimal(Val(PGrid.Rows(e.RowIndex).Cells(Req.Name).Value))
             If Val(PGrid.Rows(e.RowIndex).Cells(Min.Name).Value) < Val(PGrid.Rows(e.RowIndex).Cells(Quantity.Name).Value) Then PGrid.Rows(e.RowIndex).Cells(Req.Name).Value = 0
         Catch ex As Exception
 
@@ -376,7 +375,6 @@ Public Class MASTER_AGENCY_ORDER
         Try
             ' Any answer other than 4, 5 or 8 prints nothing.
             Dim Size As String = InputBox("Enter 4 Or 5 Or 8 Inch?", "Size")
-            Dim DT As New DataTable
             If Val(Size) = 4 Then
                 Call Set_PrintInfo("LABEL4INCH", 0, False)
             ElseIf Val(Size) = 8 Then

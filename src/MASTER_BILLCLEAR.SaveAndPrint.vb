@@ -110,7 +110,7 @@ Sub Template()
         If HasTemplate Then PGrid.Columns(c).Visible = False
 
     Next
-    Dim dt_grid, st_grid As New DataTable
+    Dim st_grid As New DataTable
 
 
     PGrid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill

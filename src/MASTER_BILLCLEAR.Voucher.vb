@@ -115,7 +115,6 @@ Partial Public Class MASTER_BILLCLEAR
 
 
     Private Sub PGrid_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEndEdit
-        Dim earlierval As Object = PGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
         If PGrid.Columns(e.ColumnIndex).Name.ToLower = "netamount" Then
             Dim PFAmt As New Decimal(Val(PGrid.Rows(e.RowIndex).Cells("Netamount").Value) + Val(PGrid.Rows(e.RowIndex).Cells("Paid").Value))
             Dim BAmt As New Decimal(Val(PGrid.Rows(e.RowIndex).Cells("amount").Value))

@@ -17,7 +17,7 @@ Public Class OLD_GOLD_PURCHASE
     Private Sub Btn_updatetemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_updatetemplate.Click
         Dim result As Boolean = True
         ' For example, Processtype "Oldgold" gives "OLDGOLD_NETCHARGES".
-        Dim GridName As String = Processtype.ToString.ToUpper + "_NETCHARGES"
+        Dim GridName As String = Processtype.ToUpper + "_NETCHARGES"
 
         For i As Integer = 0 To Me.DGV.ColumnCount - 1
 

@@ -17,29 +17,22 @@ Public Class Online_Salesitem
         Try
 
 
-            Dim Vdate As Date = Nothing
-            Dim Vtype As String = Nothing
             Dim Total As Double = 0
-            Dim Vo_Amount As Double = Nothing
-            Dim Total_Qty As Decimal = Nothing
-            Dim Total_QtyWeight As Decimal = Nothing
             Dim Dt As New DataTable
 
 
             Total = Nothing
-            Dim S_No As Integer = 0
             ' Tag holds the order number, and doubling single quotes keeps it inside the SQL
             ' string literal. Amount is Quantity*Rate rounded to two places, e.g. 3 × 12.50 =
             ' 37.50.
             Dt = General_Class.Get_Datatable("select VNo as Vno,(Select Name from Master_Product Where ID=s.ProductID) as Name,Convert(Decimal(15,2),Quantity) as Qty,Convert(Decimal(15,2),Rate) as Rate,Convert(Decimal(15,2),Quantity*Rate) as Amount from Onlinesales_order s Where VNo='" & Replace(CStr(Tag), "'", "''") & "'  ")
             REPORTGRID.Rows.Clear()
-            Dim counter As Integer = 0
             Dim R As Integer = 0
             ' R always equals m here, since the grid was just cleared and users cannot add rows.
             For m As Integer = 0 To Dt.Rows.Count - 1
                 REPORTGRID.Rows.Add()
                 REPORTGRID.Rows(R).Cells(Ref_ID.Name).Value = Dt.Rows(m)(0)
-                REPORTGRID.Rows(R).HeaderCell.Value = CStr(m + 1).ToString()
+                REPORTGRID.Rows(R).HeaderCell.Value = CStr(m + 1)
                 REPORTGRID.Rows(R).Cells(Product.Name).Value = Dt.Rows(m).Item("Name")
                 REPORTGRID.Rows(R).Cells(Rate.Name).Value = Dt.Rows(m).Item("Rate")
                 REPORTGRID.Rows(R).Cells(Quantity.Name).Value = Dt.Rows(m).Item("Qty")

@@ -410,7 +410,7 @@ Public Class REP_GENERATE
 
                             ' Excel cells are 1-based, so grid column i goes to sheet column i + 1
                             ' on row 1.
-                            xlWorkSheet.Cells(1, i + 1) = DGV.Columns(i).HeaderText.ToString
+                            xlWorkSheet.Cells(1, i + 1) = DGV.Columns(i).HeaderText
                         Catch ex As Exception
 
                         End Try

@@ -102,7 +102,6 @@ Public Class frmAndroidImage
     Sub LoadData()
         Try
             DGV.Rows.Clear()
-            Dim Total As Decimal = 0D
             For Row As Integer = 0 To Load_Dt.Rows.Count - 1 Step 1
                 DGV.Rows.Add()
                 DGV.Rows(Row).Cells(Category.Name).Value = Load_Dt.Rows(Row).Item(0)

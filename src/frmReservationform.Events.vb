@@ -4,7 +4,7 @@ Partial Public Class frmReservationform
     Inherits System.Windows.Forms.Form
 
     Private Function QuoteSqlText(ByVal value As Object) As String
-        Return CStr("" & value).Replace("'", "''")
+        Return ("" & value).Replace("'", "''")
     End Function
 
     Private Sub BTNIncludeBoth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNIncludeBoth.Click
