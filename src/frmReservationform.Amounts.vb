@@ -276,14 +276,12 @@ Partial Public Class frmReservationform
     End Sub
 
     Private Sub BTN_Print_Click(sender As Object, e As EventArgs) Handles BTN_Print.Click
-        ' VNo here is the numeric booking ID passed to the print setup.
-        Dim VNo As Integer = ID
         Try
             If ID <> 0 Then
                 If LStatus.Text = "BOOKING" Then
-                    Set_PrintInfo("HOTELBOOK", VNo, False)
+                    Set_PrintInfo("HOTELBOOK", ID, False)
                 ElseIf LStatus.Text = "CHECKIN" Then
-                    Set_PrintInfo("HOTELCHECKIN", VNo, False)
+                    Set_PrintInfo("HOTELCHECKIN", ID, False)
                 ElseIf LStatus.Text = "CHECKOUT" Or LStatus.Text = "CHECKOUTED" Then
                     ' At CHECKOUT the PRINT button saves the header with the status temporarily set
                     ' to CHECKIN and Print_ASK set to "Yes"; a finished stay only prints. If
@@ -295,7 +293,7 @@ Partial Public Class frmReservationform
                         LStatus.Text = "CHECKOUT"
                         Print_ASK = ""
                     End If
-                    Set_PrintInfo("HOTELCHECKOUT", VNo, False)
+                    Set_PrintInfo("HOTELCHECKOUT", ID, False)
                 End If
 
             End If
