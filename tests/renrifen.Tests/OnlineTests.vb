@@ -104,6 +104,17 @@ Public Class OnlineTests
         Assert.Equal({Ref(0).ToString, Ref(1).ToString}, Column(D.dgv, "OrderID"))
         Assert.Equal({"Asha", "Ravi"}, Column(D.dgv, "AccountID"))
         Assert.Equal({"100.00", "120.00"}, Column(D.dgv, "Amount"))
+
+        ' Out of the store's reach, the status shows the error instead of a finished download.
+        Settings.OnlineStoreServer = "127.0.0.1,1"
+        D.BTN_Upload.PerformClick()
+        Do While D.BW1.IsBusy
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+        Assert.NotEqual("100% Finished", D.LStatus.Text)
+        Assert.NotEqual("No DATA's Found", D.LStatus.Text)
     End Sub
 
     <Fact>
