@@ -78,12 +78,12 @@ Partial Module General_Class
     End Function
     Public Sub Grid_Template_Update(ByVal PGrid As DataGridView, ByVal GridName As String)
         Dim F, x As Integer
-        Dim Res As Boolean = False
+        Dim Res As Boolean = True
         For x = 0 To PGrid.ColumnCount - 1
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & PGrid.Columns(x).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'", False) = 0 Then
-                Res = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName.Replace("'", "''") & "','" & PGrid.Columns(x).Name.Replace("'", "''") & "','" & PGrid.Columns(x).Width & "','" & PGrid.Columns(x).HeaderText.Replace("'", "''") & "','" & PGrid.Columns(x).Visible & "','" & PGrid.Columns(x).DisplayIndex & "')")
+                Res = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName.Replace("'", "''") & "','" & PGrid.Columns(x).Name.Replace("'", "''") & "','" & PGrid.Columns(x).Width & "','" & PGrid.Columns(x).HeaderText.Replace("'", "''") & "','" & PGrid.Columns(x).Visible & "','" & PGrid.Columns(x).DisplayIndex & "')") And Res
             Else
-                Res = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(x).Width & "',LabelName='" & PGrid.Columns(x).HeaderText.Replace("'", "''") & "' Where Field='" & PGrid.Columns(x).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'")
+                Res = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(x).Width & "',LabelName='" & PGrid.Columns(x).HeaderText.Replace("'", "''") & "' Where Field='" & PGrid.Columns(x).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'") And Res
             End If
         Next
         F = 0

@@ -84,12 +84,12 @@ Partial Public Class MASTER_BILLCLEAR
     End Sub
 #Region "Template"
 Private Sub BTNSaveTemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNSaveTemplate.Click
-    Dim FLAG As Boolean = False
+    Dim FLAG As Boolean = True
     For i As Integer = 0 To PGrid.ColumnCount - 1
         If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & PGrid.Columns(i).Name & "' And GridName='" & SalesType.Text & "'", False) = 0 Then
-            FLAG = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & SalesType.Text & "','" & PGrid.Columns(i).Name & "','" & PGrid.Columns(i).Width & "','" & SqlText(PGrid.Columns(i).HeaderText) & "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')")
+            FLAG = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & SalesType.Text & "','" & PGrid.Columns(i).Name & "','" & PGrid.Columns(i).Width & "','" & SqlText(PGrid.Columns(i).HeaderText) & "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')") And FLAG
         Else
-            FLAG = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" & PGrid.Columns(i).Name & "' And GridName='" & SalesType.Text & "'")
+            FLAG = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" & PGrid.Columns(i).Name & "' And GridName='" & SalesType.Text & "'") And FLAG
         End If
 
 
