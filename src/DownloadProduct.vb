@@ -188,13 +188,9 @@ Public Class DownloadProduct
     End Sub
 
     Private Sub BW1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BW1.DoWork
-        Try
-            SQL_LoadData()
-            AccountUpdate()
-            Order_Update()
-        Catch ex As Exception
-            Throw
-        End Try
+        SQL_LoadData()
+        AccountUpdate()
+        Order_Update()
 
     End Sub
 

@@ -122,15 +122,18 @@ Public Class frmAndroidImage
     End Sub
 
     Private Sub BW1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BW1.DoWork
-        Try
-            If LStatus.Tag = "Load" Then SQL_LoadData()
-            If LStatus.Tag = "Image" And I_ID <> 0 Then SQL_IMG_Update(I_ID, P_ID)
-            If LStatus.Tag = "Product" And U_ID <> 0 Then SQL_Update(U_ID)
-        Catch ex As Exception
-            Throw
-        End Try
+        If LStatus.Tag = "Load" Then SQL_LoadData()
+        If LStatus.Tag = "Image" And I_ID <> 0 Then SQL_IMG_Update(I_ID, P_ID)
+        If LStatus.Tag = "Product" And U_ID <> 0 Then SQL_Update(U_ID)
     End Sub
 
+
+    ' A job still running keeps its IDs and status tag, so a new one waits for it.
+    Private Function Busy() As Boolean
+        If Not BW1.IsBusy Then Return False
+        MessageBox.Show("Please Wait, Data In Processing..")
+        Return True
+    End Function
 
     Private Sub BW1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BW1.RunWorkerCompleted
         If e.Error Is Nothing Then
@@ -146,10 +149,7 @@ Public Class frmAndroidImage
 
     Private Sub dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellClick
         Try
-            If BW1.IsBusy Then
-                MessageBox.Show("Please Wait, Data In Processing..")
-                Exit Sub
-            End If
+            If Busy() Then Exit Sub
             U_ID = 0
             I_ID = 0
             P_ID = 0
@@ -178,10 +178,7 @@ Public Class frmAndroidImage
 
     Private Sub BTN_AddITEMS_Click(sender As Object, e As EventArgs) Handles BTN_AddITEMS.Click
         Try
-            If BW1.IsBusy Then
-                MessageBox.Show("Please Wait, Data In Processing..")
-                Exit Sub
-            End If
+            If Busy() Then Exit Sub
             U_ID = 0
             I_ID = 0
             Dim SQ As New frmSEARCH_ONLINE
@@ -203,10 +200,7 @@ Public Class frmAndroidImage
 
     Private Sub BTN_LoadItems_Click(sender As Object, e As EventArgs) Handles BTN_LoadItems.Click
         Try
-            If BW1.IsBusy Then
-                MessageBox.Show("Please Wait, Data In Processing..")
-                Exit Sub
-            End If
+            If Busy() Then Exit Sub
             I = 1
             LStatus.Tag = "Load"
             Timer1.Enabled = True
