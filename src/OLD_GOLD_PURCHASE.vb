@@ -220,7 +220,6 @@ Public Class OLD_GOLD_PURCHASE
     Sub LoadColumnEdges()
         ' ColumnEdges(i) is the running sum of visible widths in display order up to column i,
         ' e.g. widths 100, 100, 80 give 100, 200, 280.
-        h = 0
         For i As Integer = 0 To Me.DGV.Columns.Count - 1
             h = 0
             For Each c As DataGridViewColumn In Me.DGV.Columns
