@@ -83,9 +83,9 @@ Partial Public Class frmReservationform
         Dim TroomQty As Integer = RGrid.Rows.Count
         Dim VarGSTBill As Integer = 0
         If BTN_GST_Bill_Issued.CheckState = CheckState.Checked Then VarGSTBill = 1
-        ' A split room always clears ID, so it is saved as a new booking. After that insert,
-        ' Splitroom is set to 2.
-        If Splitroom = 1 Then ID = 0
+        ' A split room always clears ID, so it is saved as a new booking under a new number.
+        ' After that insert, Splitroom is set to 2.
+        If Splitroom = 1 Then ID = 0 : GenerateVNO("VNo")
         ' DONE turns the stay into a check-in before the status text is built.
         If BTNSave.Text = "DONE" Then LStatus.Text = "CHECKIN"
         Dim CheckInOutUp As String

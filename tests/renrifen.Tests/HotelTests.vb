@@ -117,6 +117,24 @@ Public Class HotelTests
         Assert.Equal(2, General_Class.SingleInteger("Select TDays from HotelBooking_Body Where ID=" & ID, False))
     End Sub
 
+    ' A room split from a stay is saved as a new booking under a new number, with its own room
+    ' line; the stay keeps its number and its line.
+    <Fact>
+    Public Sub A_split_room_is_saved_as_a_new_booking_under_a_new_number()
+        Dim S As Setup = Seed()
+        Dim ID As Integer = SeedStay(S, "CHECKIN", Now.AddHours(-5), Now.AddHours(19), 2, 0)
+        Pick(ID, S.Key)
+        OnForm(Sub(F)
+                   F.Splitroom = 1
+                   F.BTNSave.PerformClick()
+               End Sub)
+        TestDatabase.MenuClick("Hotel Booking", "Booking / Check In")
+        Dim Split As Integer = General_Class.SingleInteger("Select Max(ID) from HotelBooking_Body Where AccountID=" & S.Guest, False)
+        Assert.NotEqual(ID, Split)
+        Assert.Equal(1, General_Class.SingleInteger("Select Count(*) from HotelBooking_Body Where VNo='" & S.Key & "'", False))
+        Assert.Equal({1, 1}, {General_Class.SingleInteger("Select Count(*) from HotelRoomBooking_Body Where VNo=" & ID, False), General_Class.SingleInteger("Select Count(*) from HotelRoomBooking_Body Where VNo=" & Split, False)})
+    End Sub
+
     ' 50 hours stayed: 3 days of 1500 plus one extra person at 300.25 a day, less 100 discount,
     ' and a 200 expense; an advance of 1000 and a cash receipt of 3000 leave 1500.75, which stops
     ' the check-out until a card receipt pays it.
