@@ -21,7 +21,7 @@ Public Class frmGROUP
             For j = 0 To dts.Rows.Count - 1
                 TName.Text = dts.Rows(j)("Name")
                 TName.Tag = Val(dts.Rows(j)("ID"))
-                TDate.Value = Format(dts.Rows(j)("Date"), "MM/dd/yyyy")
+                TDate.Value = dts.Rows(j)("Date")
                 TAmount.Text = Val(dts.Rows(j)("Amount"))
                 TTime.Text = dts.Rows(j)("Time")
                 Schemecmb.Text = dts.Rows(j)("Scheme")
@@ -94,7 +94,7 @@ Public Class frmGROUP
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Public Sub DropGenerate()

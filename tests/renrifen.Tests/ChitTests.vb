@@ -79,14 +79,21 @@ Public Class ChitTests
         Assert.Equal(9, Number("Select Count(*) from Chitreceipt Where ChitGroup=" & ID))
         Assert.Equal("03/15/2024", General_Class.SingleString("Select Convert(nvarchar(10),ActionDate,101) from ChitPayment Where Name='" & Name & "/3'"))
 
+        ' Edited under a day-first locale, the group's date is read back as stored.
         Dim Row As Integer = Column(F.DGV, "Groupname").IndexOf(Name)
         Dim Loaded As String = ""
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         TestDatabase.Answer("frmGROUP", Sub(G)
-                                            Loaded = CType(G, frmGROUP).TAmount.Text
+                                            Loaded = CType(G, frmGROUP).TAmount.Text & " " & CType(G, frmGROUP).TDate.Value.ToString("yyyy-MM-dd")
                                             FillAndSave(G, Name, "6000", "3", "PM:07:30")
                                         End Sub)
-        ClickCell(F.DGV, "Edit", Row)
-        Assert.Equal("3000", Loaded)
+        Try
+            ClickCell(F.DGV, "Edit", Row)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
+        Assert.Equal("3000 2024-01-15", Loaded)
         Assert.Equal(6000, Number("Select Amount from ChitGroup Where ID=" & ID))
         Assert.Equal(2000, Number("Select Due from ChitGroup Where ID=" & ID))
 
