@@ -84,7 +84,7 @@ Public Class Hotel_Report
                 ' VB's "/" gives a Double, which is rounded when stored in an Integer. Hidden
                 ' columns are counted too. Example: a width of 800 over 6 columns gives 133.33,
                 ' stored as 133. With zero columns the conversion throws, and the export ends with
-                ' no message.
+                ' the error's message.
                 Dim oneCellHX As Integer = My.Settings.Super_DGV.Width / My.Settings.Super_DGV.Columns.Count
 
                 For I As Integer = 0 To My.Settings.Super_DGV.ColumnCount - 1 Step 1
@@ -108,8 +108,8 @@ Public Class Hotel_Report
                         If IsDBNull(CellValue) Then CellValue = ""
                         Dim cell As CarlosAg.ExcelXmlWriter.WorksheetCell
                         ' Every column's Tag must be set, because ToString on a missing Tag throws
-                        ' and the export stops with no message. A tag containing "num", in any
-                        ' case, writes the cell as a Number.
+                        ' and the export stops with the error's message. A tag containing "num", in
+                        ' any case, writes the cell as a Number.
                         If My.Settings.Super_DGV.Columns(III).Tag.ToString.ToLower.Contains("num") = True Then
                             cell = New CarlosAg.ExcelXmlWriter.WorksheetCell(CellValue, CarlosAg.ExcelXmlWriter.DataType.Number)
                         Else
@@ -119,14 +119,14 @@ Public Class Hotel_Report
                     Next
                 Next
                 w.Save(file.FileName)
-                ' This message appears only after Save returns. Any earlier error is swallowed by
-                ' the empty Catch, so the user sees neither this nor the cancel message.
+                ' This message appears only after Save returns. Any earlier error shows its own
+                ' message instead.
                 MsgBox("Exported")
             Else
                 MsgBox("Exported Cancelled")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
 

@@ -297,7 +297,7 @@ Public Class REP_GENERATE
     End Sub
     ''' <summary>
     ''' Writes the visible columns of the grid, with the header row first, through ExcelXmlWriter.
-    ''' Any failure ends silently with no message.
+    ''' A failure to write the file shows its message.
     ''' </summary>
     Public Sub ExportToExcel(ByVal M_DGV As DataGridView, ByVal ReportTitle As String)
         Try
@@ -378,7 +378,7 @@ Public Class REP_GENERATE
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     ''' <summary>

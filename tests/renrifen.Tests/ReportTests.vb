@@ -167,6 +167,22 @@ Public Class ReportTests
         Assert.Equal({"", Seeded("Party")}, {Cleaning(Rows(0).IndexOf("Finish")), Cleaning(Rows(0).IndexOf("Service Man"))})
     End Sub
 
+    ' A file that cannot be written, in a folder that is not there, is reported by both exports.
+    <Fact>
+    Public Sub Excel_exports_report_a_file_they_cannot_write()
+        Seed()
+        Dim Target As String = Path.Combine(Path.GetTempPath(), TestDatabase.Unique("RTMissing"), "report.xls")
+        Dim Seen As New List(Of String)
+        SaveAs(Target, Seen)
+        Report("SALES").Excel_BTN.PerformClick()
+        Dim H As Hotel_Report = HotelReport()
+        H.Receipt_Details.PerformClick()
+        SaveAs(Target, Seen)
+        H.Excel_BTN.PerformClick()
+        Assert.Equal(2, Seen.Count)
+        Assert.All(Seen, Sub(M) Assert.Contains("report.xls", M))
+    End Sub
+
     Private Shared Function Exported(ByVal Target As String) As List(Of List(Of String))
         Dim SS As XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
         Return XDocument.Load(Target).Descendants(SS + "Row").Select(Function(R) R.Descendants(SS + "Data").Select(Function(D) D.Value).ToList).ToList
@@ -177,12 +193,12 @@ Public Class ReportTests
         Return TestDatabase.Main.MDITAB.SelectedTab.Controls(0)
     End Function
 
-    ' Answers the export's save dialog with Target, then the "Exported" message.
-    Private Shared Sub SaveAs(ByVal Target As String)
+    ' Answers the export's save dialog with Target, then the message that follows, kept in Seen.
+    Private Shared Sub SaveAs(ByVal Target As String, Optional ByVal Seen As List(Of String) = Nothing)
         TestDatabase.Answer("", Sub(D)
                                     All(D).Where(Function(C) C.GetType Is GetType(ComboBox)).Last.Text = Target
                                     All(D).OfType(Of Button).First(Function(B) B.Text = "Save").PerformClick()
-                                    TestDatabase.Answer("MessageBoxForm", Sub(M) M.Close())
+                                    TestDatabase.AnswerMsg(Seen)
                                 End Sub)
     End Sub
 
