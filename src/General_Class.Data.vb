@@ -123,6 +123,7 @@ Partial Module General_Class
                 Dt = New DataTable
                 COM.Fill(Dt)
             End Using
+            Con1.Close()
             Return Dt
         Catch ex As Exception
             If ex.Message.Contains("Timeout expired.  The timeout period elapsed prior to completion of the operation or the server is not responding") Then

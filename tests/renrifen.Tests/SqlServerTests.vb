@@ -111,8 +111,12 @@ Public Class SqlServerTests
         Dim Name As String = TestDatabase.Unique("SRV")
         Assert.True(General_Class.Cmd_SearchDB_Execute("IF OBJECT_ID('SecondList') IS NULL CREATE TABLE SecondList(ID int IDENTITY(1,1) PRIMARY KEY, Name nvarchar(50))", B.ConnectionString))
         Assert.True(General_Class.Cmd_SearchDB_Execute("Insert Into SecondList(Name) Values(N'" & Name & "')", B.ConnectionString))
-        Dim Dt As DataTable = General_Class.Get_SearchDB_Datatable("Select Name From SecondList Where Name='" & Name & "'", B.ConnectionString)
-        Assert.Equal(1, Dt.Rows.Count)
+        ' Each read gives its connection back: with a pool of one, the next read still gets in.
+        B.MaxPoolSize = 1 : B.ConnectTimeout = 5
+        For I As Integer = 1 To 2
+            Dim Dt As DataTable = General_Class.Get_SearchDB_Datatable("Select Name From SecondList Where Name='" & Name & "'", B.ConnectionString)
+            Assert.Equal(1, Dt.Rows.Count)
+        Next
         Assert.Equal(0, General_Class.SingleInteger("Select Count(*) From INFORMATION_SCHEMA.TABLES Where TABLE_NAME='SecondList'", False))
     End Sub
 
