@@ -126,7 +126,7 @@ Public Class DownloadProduct
                 End If
             Next
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Sub Order_Update()
@@ -148,7 +148,7 @@ Public Class DownloadProduct
                 General_Class.Cmd_Execute(StrCmd)
             Next
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Sub LoadData()

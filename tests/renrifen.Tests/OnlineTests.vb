@@ -105,16 +105,23 @@ Public Class OnlineTests
         Assert.Equal({"Asha", "Ravi"}, Column(D.dgv, "AccountID"))
         Assert.Equal({"100.00", "120.00"}, Column(D.dgv, "Amount"))
 
-        ' Out of the store's reach, the status shows the error instead of a finished download.
-        Settings.OnlineStoreServer = "127.0.0.1,1"
-        D.BTN_Upload.PerformClick()
-        Do While D.BW1.IsBusy
+        ' Out of the store's reach, or with a posted order that has no number, the status shows
+        ' the error instead of a finished download.
+        For Each Fault As Action In {Sub() Settings.OnlineStoreServer = "127.0.0.1,1",
+                                     Sub()
+                                         Settings.OnlineStoreServer = "127.0.0.1,1433"
+                                         Store("Insert Into Online_Postorder(ID,Customer,Ref_ID,Status) Values(4," & Customer(1) & ",NULL,'ORDER POSTED')")
+                                     End Sub}
+            Fault()
+            D.BTN_Upload.PerformClick()
+            Do While D.BW1.IsBusy
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
             Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-        Assert.NotEqual("100% Finished", D.LStatus.Text)
-        Assert.NotEqual("No DATA's Found", D.LStatus.Text)
+            Assert.NotEqual("100% Finished", D.LStatus.Text)
+            Assert.NotEqual("No DATA's Found", D.LStatus.Text)
+        Next
     End Sub
 
     <Fact>
