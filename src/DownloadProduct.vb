@@ -48,8 +48,8 @@ Public Class DownloadProduct
         Try
             Dim ServerName As String = My.Settings.OnlineStoreServer
             Dim DatabaseName As String = "OnlineStore"
-            Dim UserName As String = "sa"
-            Dim Password As String = "<password>"
+            Dim UserName As String = My.Settings.OnlineStoreUserID
+            Dim Password As String = My.Settings.OnlineStorePassword
 
 
             Order_Dt = Nothing
@@ -80,8 +80,8 @@ Public Class DownloadProduct
         Try
             Dim ServerName As String = My.Settings.OnlineStoreServer
             Dim DatabaseName As String = "OnlineStore"
-            Dim UserName As String = "sa"
-            Dim Password As String = "<password>"
+            Dim UserName As String = My.Settings.OnlineStoreUserID
+            Dim Password As String = My.Settings.OnlineStorePassword
 
 
             Order_Dt = Nothing

@@ -19,8 +19,8 @@ Public Class frmAndroidImage
     Dim L_VNo As Integer = 0
     Dim Servername As String = My.Settings.StoreCatalogServer
     Dim Database As String = "StoreCatalog"
-    Dim A_ID As String = "sa"
-    Dim A_Password As String = "YOUR_PASSWORD"
+    Dim A_ID As String = My.Settings.StoreCatalogUserID
+    Dim A_Password As String = My.Settings.StoreCatalogPassword
     Dim Dt As New DataTable
     Dim A_Dt As New DataTable
     Dim U_ID As Integer = 0

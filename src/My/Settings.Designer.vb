@@ -593,6 +593,54 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("sa")>  _
+        Public Property OnlineStoreUserID() As String
+            Get
+                Return CType(Me("OnlineStoreUserID"),String)
+            End Get
+            Set
+                Me("OnlineStoreUserID") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<password>")>  _
+        Public Property OnlineStorePassword() As String
+            Get
+                Return CType(Me("OnlineStorePassword"),String)
+            End Get
+            Set
+                Me("OnlineStorePassword") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("sa")>  _
+        Public Property StoreCatalogUserID() As String
+            Get
+                Return CType(Me("StoreCatalogUserID"),String)
+            End Get
+            Set
+                Me("StoreCatalogUserID") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_PASSWORD")>  _
+        Public Property StoreCatalogPassword() As String
+            Get
+                Return CType(Me("StoreCatalogPassword"),String)
+            End Get
+            Set
+                Me("StoreCatalogPassword") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Server=db.example; User Id=YOUR_USER_ID; Password=YOUR_PASSWORD; Database=appdata")>  _
         Public Property MySQLConnectionString() As String
             Get
