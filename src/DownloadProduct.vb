@@ -131,6 +131,7 @@ Public Class DownloadProduct
     End Sub
     Public Sub Order_Update()
         Dim Str As String = "Insert Into OnlineSales_Order(VNo,AccountID,ProductID,BatchID,Quantity,Discount,MRP,Rate,Date)Select  '#Ref_ID#','#AccountID#','#ProductID#','#BatchID#','#Quantity#','#Discount#','#MRP#','#Rate#','#Date#' "
+        Dim NotSaved As String = ""
         Try
             For i As Integer = 0 To Order_Dt.Rows.Count - 1
 
@@ -145,8 +146,9 @@ Public Class DownloadProduct
                 StrCmd = StrCmd.Replace("#MRP#", General_Class.SingleDecimal("Select MRP from Master_Batchlist Where ID='" & Order_Dt.Rows(i).Item("BatchID").ToString.Replace("'", "''") & "'"))
                 StrCmd = StrCmd.Replace("#Date#", Format(Order_Dt.Rows(i).Item("Date"), "MM/dd/yyyy"))
 
-                General_Class.Cmd_Execute(StrCmd)
+                If Not General_Class.Cmd_Execute(StrCmd) Then NotSaved &= " " & Order_Dt.Rows(i).Item("Ref_ID").ToString
             Next
+            If NotSaved <> "" Then Throw New Exception("Orders not saved:" & NotSaved)
         Catch ex As Exception
             Throw
         End Try

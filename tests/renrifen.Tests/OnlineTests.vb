@@ -105,13 +105,14 @@ Public Class OnlineTests
         Assert.Equal({"Asha", "Ravi"}, Column(D.dgv, "AccountID"))
         Assert.Equal({"100.00", "120.00"}, Column(D.dgv, "Amount"))
 
-        ' Out of the store's reach, or with a posted order that has no number, the status shows
-        ' the error instead of a finished download.
+        ' Out of the store's reach, with a posted order that has no number, or with one of no
+        ' known item, the status shows the error instead of a finished download.
         For Each Fault As Action In {Sub() Settings.OnlineStoreServer = "127.0.0.1,1",
                                      Sub()
                                          Settings.OnlineStoreServer = "127.0.0.1,1433"
                                          Store("Insert Into Online_Postorder(ID,Customer,Ref_ID,Status) Values(4," & Customer(1) & ",NULL,'ORDER POSTED')")
-                                     End Sub}
+                                     End Sub,
+                                     Sub() Store("Update Online_Postorder Set Ref_ID=" & Ref(1) + 5 & ",Product=0,Batch=0,Qty=1,Rate=10,Date='2024-03-07' Where ID=4")}
             Fault()
             D.BTN_Upload.PerformClick()
             Do While D.BW1.IsBusy
@@ -122,6 +123,8 @@ Public Class OnlineTests
             Assert.NotEqual("100% Finished", D.LStatus.Text)
             Assert.NotEqual("No DATA's Found", D.LStatus.Text)
         Next
+        ' The other orders are in.
+        Assert.Equal({Ref(0).ToString, Ref(1).ToString}, Column(D.dgv, "OrderID"))
     End Sub
 
     <Fact>
